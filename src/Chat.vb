@@ -1,0 +1,126 @@
+Imports System
+Imports System.Net
+
+Public Class Chat
+
+    Public user As String
+    Private WithEvents webclient1 As New WebClient
+
+    Private Sub uploadchat()
+
+        Dim reserve As String
+        reserve = TextBox1.Text.Replace(Environment.NewLine, "")
+
+        Dim request As WebRequest
+        request = WebRequest.Create("http://chat.example/chat/chatsend.php?w=" + user + ": " + TextBox1.Text.Replace(Environment.NewLine, "") + "\n")
+        request.Credentials = New NetworkCredential("chatuser", Form1.ftpass)
+        request.Timeout = 3000
+
+        Try
+            Dim response As WebResponse = request.GetResponse()
+            TextBox1.Text = ""
+        Catch ex As Exception
+            request.Abort()
+            TextBox1.Text = reserve
+        End Try
+
+    End Sub
+
+    Private Sub enterchat()
+
+        Dim request As WebRequest
+        request = WebRequest.Create("http://chat.example/chat/chatsend.php?w=" + user + " has entered the chat\n")
+        request.Credentials = New NetworkCredential("chatuser", Form1.ftpass)
+        request.Timeout = 3000
+
+        Try
+            Dim response As WebResponse = request.GetResponse()
+        Catch ex As Exception
+            request.Abort()
+        End Try
+
+    End Sub
+
+    Private Sub exitchat()
+
+        Dim request As WebRequest
+        request = WebRequest.Create("http://chat.example/chat/chatsend.php?w=" + user + " has leaved the chat\n")
+        request.Credentials = New NetworkCredential("chatuser", Form1.ftpass)
+        request.Timeout = 3000
+
+        Try
+            Dim response As WebResponse = request.GetResponse()
+        Catch ex As Exception
+            request.Abort()
+        End Try
+
+        Dim date11 As String
+        webclient1.Credentials = New NetworkCredential("chatuser", Form1.ftpass)
+        Dim updateread = "ftp://chatuser@chat.example/public_html/chat/chatusers.txt"
+        date11 = webclient1.DownloadString(updateread).Replace(user + "\\n", "")
+        webclient1.UploadString("ftp://chatuser@chat.example/public_html/chat/chatusers.txt", date11)
+
+    End Sub
+
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        uploadchat()
+    End Sub
+
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
+
+        webclient1.Credentials = New NetworkCredential("chatuser", Form1.ftpass)
+        Dim updateread = "ftp://chatuser@chat.example/public_html/chat/chat.txt"
+        RichTextBox1.Text = webclient1.DownloadString(updateread).Replace("\\n", Environment.NewLine)
+        RichTextBox1.Select(RichTextBox1.TextLength, 0)
+        TextBox1.Focus()
+
+    End Sub
+
+    Private Sub TextBox1_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyDown
+
+        If e.KeyValue = 13 Then
+            uploadchat()
+        End If
+
+    End Sub
+
+    Private Sub Chat_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        exitchat()
+    End Sub
+
+    Private Sub Chat_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+
+        Dim request As WebRequest
+        request = WebRequest.Create("http://chat.example/chat/chatlist.php?w=" + user + "\n")
+        request.Credentials = New NetworkCredential("chatuser", Form1.ftpass)
+        Dim response As WebResponse = request.GetResponse()
+
+        enterchat()
+
+        Timer1.Start()
+        Timer2.Start()
+
+    End Sub
+
+    Private Sub Timer2_Tick(sender As System.Object, e As System.EventArgs) Handles Timer2.Tick
+
+        webclient1.Credentials = New NetworkCredential("chatuser", Form1.ftpass)
+        Dim updateread = "ftp://chatuser@chat.example/public_html/chat/chatusers.txt"
+        Dim date12 As String
+        date12 = webclient1.DownloadString(updateread).Replace("\\n", Environment.NewLine)
+
+        Dim toks As [String]() = date12.Split(New Char() {CChar(Environment.NewLine)})
+        Dim yuu As Integer
+        yuu = 0
+
+        ListBox1.Items.Clear()
+
+        While yuu < toks.Length
+
+            ListBox1.Items.Add(toks(yuu))
+            yuu = (yuu + 1)
+        End While
+
+    End Sub
+
+End Class

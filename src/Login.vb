@@ -1,0 +1,210 @@
+Imports System.IO
+Imports System.Net
+
+Public Class Login
+
+    Public user() As String
+    Public pass() As String
+    Private WithEvents webclient1 As New System.Net.WebClient
+    Private privatepkm3 As String = ""
+    Private wr As String = ""
+    Private code As String = ""
+
+    Private Sub Button1_Click(ByVal sender As System.Object, _
+        ByVal e As System.EventArgs) _
+        Handles Button1.Click
+
+        Dim loca As Integer = 0, logged As Boolean = False
+        While loca < UBound(user) + 1
+            If user(loca) = TextBox1.Text Then
+                If pass(loca) = TextBox2.Text Then
+                    logged = True
+                End If
+            End If
+            loca += 1
+        End While
+
+        If logged = True Then
+            Privatepkm.Label1.Text = "Username: " & TextBox1.Text
+            Privatepkm.user = TextBox1.Text
+            Privatepkm.pass = TextBox2.Text
+            webclient1.Credentials = New NetworkCredential("siteuser", Form1.ftpass)
+            wr = webclient1.DownloadString("ftp://siteuser@pkmhost.example/public_html/private/privatepkm.txt")
+            wr = wr.Replace("\\n", Environment.NewLine)
+            wr = wr.Replace("\\", "\")
+            privatedown()
+
+        Else
+            MsgBox("Wrong username/password, if you haven't registered, use the register button", , "Login")
+        End If
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, _
+        ByVal e As System.EventArgs) _
+        Handles Button2.Click
+
+        If TextBox1.Text <> "" And TextBox2.Text <> "" Then
+            Dim loca As Integer = 0
+            If user.Contains(TextBox1.Text) = True Then
+                MsgBox("Username alredy exists", , "Register")
+
+            Else
+                Dim ua As String = TextBox1.Text & vbTab & TextBox2.Text & "\n"
+                Dim request As WebRequest = WebRequest.Create("http://pkmhost.example/register.php?w=" & Uri.EscapeDataString(ua))
+                request.Credentials = New NetworkCredential("siteuser", Form1.ftpass)
+                Dim response As WebResponse = request.GetResponse()
+                MsgBox("Username registered, you can now login", , "Register complete")
+                webclient1.Credentials = New NetworkCredential("siteuser", Form1.ftpass)
+                privatepkm3 = webclient1.DownloadString("ftp://siteuser@pkmhost.example/public_html/users.txt")
+                privatepkm3 = privatepkm3.Replace("\\n", Environment.NewLine)
+                privatepkm3 = privatepkm3.Replace("\\", "\")
+                users2()
+            End If
+
+        Else
+            MsgBox("Give a username and password", , "Register")
+        End If
+
+    End Sub
+
+    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, _
+        ByVal e As System.EventArgs) _
+        Handles TextBox1.TextChanged
+
+        If user.Contains(TextBox1.Text) = True Then
+            Button2.Enabled = False
+            Button2.Visible = False
+            Button1.Enabled = True
+            Button1.Visible = True
+        Else
+            Button2.Enabled = True
+            Button2.Visible = True
+            Button1.Enabled = False
+            Button1.Visible = False
+        End If
+    End Sub
+
+    Private Sub users2()
+        Dim textfile1 As New StreamWriter("private.txt")
+        textfile1.Write(privatepkm3)
+        textfile1.Close()
+        Dim textfile As New StreamReader("private.txt")
+        Dim fields As String()
+        Dim loca As Integer
+        Dim loca2 As Integer
+        Dim dl As String
+        Dim link As String
+        loca = 0
+        loca2 = 0
+        dl = ""
+        link = ""
+        While textfile.Peek() <> -1
+            Dim line As String = textfile.ReadLine()
+            fields = line.Split(vbTab)
+            If dl = "" Then
+                dl = fields(0)
+            Else
+                dl = dl & vbTab & fields(0)
+            End If
+            If link = "" Then
+                link = fields(1)
+            Else
+                link = link & vbTab & fields(1)
+            End If
+        End While
+        textfile.Close()
+        My.Computer.FileSystem.DeleteFile("private.txt")
+        user = dl.Split(vbTab)
+        pass = link.Split(vbTab)
+        loca = 0
+        If user.Contains(TextBox1.Text) = True Then
+            Button2.Enabled = False
+            Button2.Visible = False
+            Button1.Enabled = True
+            Button1.Visible = True
+        Else
+            Button2.Enabled = True
+            Button2.Visible = True
+            Button1.Enabled = False
+            Button1.Visible = False
+        End If
+    End Sub
+
+    Private Sub privatedown()
+        Dim textfile1 As New StreamWriter("ppkm.txt")
+        textfile1.Write(wr)
+        textfile1.Close()
+        Dim textfile As New StreamReader("ppkm.txt")
+        Dim fields As String()
+        Dim loca As Integer
+        Dim loca2 As Integer
+        loca = 0
+        loca2 = 0
+        Privatepkm.CheckedListBox1.Items.Clear()
+        Dim dl As String 'ID for editing
+        Dim link As String 'Link for the DL
+        Dim info As String
+        Dim codes As String
+        Dim userr As String = TextBox1.Text
+        dl = ""
+        link = ""
+        info = ""
+        codes = ""
+        While textfile.Peek() <> -1
+            Dim line As String = textfile.ReadLine()
+            fields = line.Split(vbTab)
+            If fields(3).Contains(TextBox1.Text) Then
+                If dl = "" Then
+                    dl = fields(0)
+                Else
+                    dl = dl & vbTab & fields(0)
+                End If
+                If link = "" Then
+                    link = fields(1)
+                Else
+                    link = link & vbTab & fields(1)
+                End If
+                If fields(2) <> "" Then
+                    If info = "" Then
+                        info = fields(2).Replace(",", Environment.NewLine)
+                    Else
+                        info = info & vbTab & fields(2).Replace(",", Environment.NewLine)
+                    End If
+                    If fields(3) <> "" Then
+                        If codes = "" Then
+                            codes = fields(4)
+                        Else
+                            codes = codes & vbTab & fields(4)
+                        End If
+                    Else
+                        codes = codes & vbTab
+                    End If
+                Else
+                    info = info & vbTab
+                End If
+            End If
+        End While
+        textfile.Close()
+        My.Computer.FileSystem.DeleteFile("ppkm.txt")
+        Privatepkm.dl = dl.Split(vbTab)
+        Privatepkm.link = link.Split(vbTab)
+        Privatepkm.info = info.Split(vbTab)
+        Privatepkm.codes = codes.Split(vbTab)
+
+        loca = 0
+        While loca < Privatepkm.dl.Length
+            Privatepkm.CheckedListBox1.Items.Add(Privatepkm.dl(loca))
+            loca += 1
+        End While
+        Me.Close()
+        Privatepkm.ShowDialog()
+    End Sub
+
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, _
+        ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) _
+        Handles LinkLabel1.LinkClicked
+
+        MsgBox("You need to register to allow you upload/download your pkm and entering the chat. It is recommended that you enter a password you don't use, do not use email adresses, phone numbers, or any personal information", , "About Registering")
+    End Sub
+End Class

@@ -1,0 +1,625 @@
+Partial Public Class MysteryGift
+    Inherits Form
+
+    ''' <summary>
+    ''' Reads a fixed-layout card file by absolute offsets and fills the form. A file shorter than
+    ''' 0xB5 bytes makes a read throw EndOfStreamException. Controls set during reading (card ID
+    ''' radios, ribbon, moves, species text, message checkbox) will already have changed if a later
+    ''' read fails.
+    ''' </summary>
+    Private Sub LoadCardToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LoadCardToolStripMenuItem.Click
+        Dim x As DialogResult = OpenFileDialog1.ShowDialog()
+        If (x = DialogResult.OK) Then
+
+            Dim filepath As String = OpenFileDialog1.FileName
+            Dim archive As New IO.FileStream(filepath, IO.FileMode.Open)
+            Dim infoRd As New IO.BinaryReader(archive)
+
+            ' For both
+            Dim slotship As String = infoRd.ReadUInt16()
+            Dim itemno As String
+            Dim pokeID As String
+            Dim gender As String
+            Dim specialform As String
+            Dim version As String
+            Dim messagestr As String
+
+            Dim ribboncheck As UInt16
+            Dim ribbontemp As Integer = 0
+            Dim ribbonstr As Integer = 0
+            '---------------------------
+            ' Read Item Card Info
+            '---------------------------
+            Dim cardtype As String = infoRd.ReadUInt16()
+            ' Bytes read into String variables hold decimal text, such as "20". Select Case
+            ' converts that text back to a number for the Integer cases. Values with no case (6,
+            ' 9, 13, 14, 16–19, above 23) stay as digit text, which the combo box may not contain.
+            Dim cardtype0 As String = infoRd.ReadByte()
+
+            Select Case cardtype0
+                Case 0
+                    cardtype0 = "Game received"
+                Case 1
+                    cardtype0 = "Ruby"
+                Case 2
+                    cardtype0 = "Sapphire"
+                Case 3
+                    cardtype0 = "Emerald"
+                Case 4
+                    cardtype0 = "Fire Red"
+                Case 5
+                    cardtype0 = "Leaf Green"
+                Case 7
+                    cardtype0 = "Heart Gold"
+                Case 8
+                    cardtype0 = "Soul Silver"
+                Case 10
+                    cardtype0 = "Diamond"
+                Case 11
+                    cardtype0 = "Pearl"
+                Case 12
+                    cardtype0 = "Platinum"
+                Case 15
+                    cardtype0 = "Colosseum/XD"
+                Case 20
+                    cardtype0 = "White"
+                Case 21
+                    cardtype0 = "Black"
+                Case 22
+                    cardtype0 = "White 2"
+                Case 23
+                    cardtype0 = "Black 2"
+            End Select
+
+            ' These three skipped bytes put the card ID at offset 0x08. The layout so far is 0x00
+            ' slotship, 0x02 card type, 0x04 game, then padding.
+            infoRd.ReadByte()
+            infoRd.ReadByte()
+            infoRd.ReadByte()
+
+            Dim cardID As UInt32 = infoRd.ReadUInt32()
+            If (cardID = 0) Then
+                RadioButton1.Checked = True
+                RadioButton2.Checked = False
+            Else
+                RadioButton1.Checked = False
+                RadioButton2.Checked = True
+            End If
+
+            ribboncheck = infoRd.ReadInt16()
+            ' Bits are tested from 0 to 15 and each set bit overwrites the selection, so only the
+            ' highest set bit is shown. For example, 0x0005 (bits 0 and 2) shows "Earth Ribbon".
+            ' Bit 15 maps to "None".
+            While (ribbontemp < 16)
+                If ribboncheck = 0 Then
+                    ComboBox14.SelectedItem = "None"
+                Else
+                    ribbonstr = (ribboncheck >> ribbontemp) And 1
+                    If ribbonstr = 1 Then
+                        Select Case ribbontemp
+                            Case 0
+                                ComboBox14.SelectedItem = "Country Ribbon"
+                            Case 1
+                                ComboBox14.SelectedItem = "National Ribbon"
+                            Case 2
+                                ComboBox14.SelectedItem = "Earth Ribbon"
+                            Case 3
+                                ComboBox14.SelectedItem = "World Ribbon"
+                            Case 4
+                                ComboBox14.SelectedItem = "Classic Ribbon"
+                            Case 5
+                                ComboBox14.SelectedItem = "Premiere Ribbon"
+                            Case 6
+                                ComboBox14.SelectedItem = "Event Ribbon"
+                            Case 7
+                                ComboBox14.SelectedItem = "Birthday Ribbon"
+                            Case 8
+                                ComboBox14.SelectedItem = "Special Ribbon"
+                            Case 9
+                                ComboBox14.SelectedItem = "Memorial Ribbon"
+                            Case 10
+                                ComboBox14.SelectedItem = "Wishing Ribbon"
+                            Case 11
+                                ComboBox14.SelectedItem = "Battle Champ Ribbon"
+                            Case 12
+                                ComboBox14.SelectedItem = "Regional Champ Ribbon"
+                            Case 13
+                                ComboBox14.SelectedItem = "National Champ Ribbon"
+                            Case 14
+                                ComboBox14.SelectedItem = "World Champ Ribbon"
+                            Case 15
+                                ComboBox14.SelectedItem = "None"
+                        End Select
+                    End If
+                End If
+                ribbontemp = ribbontemp + 1
+            End While
+
+            ' The ball byte is at 0x0E. Both 0 and 4 map to "Poké Ball".
+            Dim ballID As String = infoRd.ReadByte()
+            Select Case ballID
+                Case 0
+                    ballID = "Poké Ball"
+                Case 1
+                    ballID = "Master Ball"
+                Case 2
+                    ballID = "Ultra Ball"
+                Case 3
+                    ballID = "Great Ball"
+                Case 4
+                    ballID = "Poké Ball"
+                Case 5
+                    ballID = "Safari Ball"
+                Case 6
+                    ballID = "Net Ball"
+                Case 7
+                    ballID = "Dive Ball"
+                Case 8
+                    ballID = "Nest Ball"
+                Case 9
+                    ballID = "Repeat Ball"
+                Case 10
+                    ballID = "Timer Ball"
+                Case 11
+                    ballID = "Luxury Ball"
+                Case 12
+                    ballID = "Premier Ball"
+                Case 13
+                    ballID = "Dusk Ball"
+                Case 14
+                    ballID = "Heal Ball"
+                Case 15
+                    ballID = "Quick Ball"
+                Case 16
+                    ballID = "Cherish Ball"
+                Case 17
+                    ballID = "Fast Ball"
+                Case 18
+                    ballID = "Level Ball"
+                Case 19
+                    ballID = "Lure Ball"
+                Case 20
+                    ballID = "Heavy Ball"
+                Case 21
+                    ballID = "Love Ball"
+                Case 22
+                    ballID = "Friend Ball"
+                Case 23
+                    ballID = "Moon Ball"
+                Case 24
+                    ballID = "Sport Ball"
+                Case 25
+                    ballID = "Dream Ball"
+            End Select
+            infoRd.ReadByte()
+
+            ' The item ID is at 0x10, followed by four move IDs at 0x12–0x19 and the species at
+            ' 0x1A.
+            Dim itemid As Integer = infoRd.ReadUInt16()
+            itemno = Itemsid.itemidcard(itemid)
+
+            Dim movespp0_1 As String = infoRd.ReadUInt16()
+            Dim movespp2_3 As String = infoRd.ReadUInt16()
+            Dim movespp4_5 As String = infoRd.ReadUInt16()
+            Dim movespp6_7 As String = infoRd.ReadUInt16()
+
+            ComboBox11.SelectedItem = moveid.b(movespp0_1)
+            ComboBox6.SelectedItem = moveid.b(movespp2_3)
+            ComboBox7.SelectedItem = moveid.b(movespp4_5)
+            ComboBox8.SelectedItem = moveid.b(movespp6_7)
+            ' The checkbox is checked only when all four move IDs resolve to "None".
+            If (ComboBox11.SelectedItem = "None" And ComboBox6.SelectedItem = "None" And ComboBox7.SelectedItem = "None" And ComboBox8.SelectedItem = "None") Then
+                CheckBox12.Checked = True
+            Else
+                CheckBox12.Checked = False
+            End If
+
+            pokeID = infoRd.ReadUInt16()
+            ComboBox12.Text = Pokemonid.pkmid(pokeID)
+            infoRd.ReadByte()
+            ' The language byte is at 0x1D, after one skipped byte at 0x1C.
+            version = infoRd.ReadByte()
+            Select Case version
+                Case 0
+                    version = "Game received"
+                Case 1
+                    version = "Japan"
+                Case 2
+                    version = "English"
+                Case 3
+                    version = "French"
+                Case 4
+                    version = "Italian"
+                Case 5
+                    version = "German"
+                Case 7
+                    version = "Spanish"
+                Case 8
+                    version = "Korean"
+            End Select
+
+            '------------------------
+            ' Read Item Card Info
+            '------------------------
+            messagestr = infoRd.ReadUInt16()
+            Dim messagetemp As Integer = 0
+            Dim messagestr1 As String = ""
+            Dim messagestr2 As String = ""
+            Dim messagestr3 As String = ""
+            Dim brea As Boolean = False
+            If (messagestr = "65535") Then
+                messagestr = ""
+                CheckBox2.Checked = False
+            Else
+                CheckBox2.Checked = True
+                ' Units before the first 0xFFFF become text. Every 0x0000 and 0xFFFF, and every
+                ' unit after the first 0xFFFF, is collected separately as a backslash code and
+                ' appended after the text. For example, 0x48, 0x69, 0xFFFF, 0x12, then zeros,
+                ' gives "Hi\FFFF\12\0000..." (Hex does not pad, so 0x12 becomes "\12").
+                While (messagetemp < 11)
+                    If (messagetemp = 0) Then
+                        messagestr2 = messagestr
+                    Else
+                        messagestr2 = infoRd.ReadUInt16()
+                    End If
+
+                    messagetemp = messagetemp + 1
+                    If (messagestr2 = 65535) Then
+                        messagestr1 = "\FFFF"
+                        messagestr2 = ""
+                        brea = True
+                    ElseIf (messagestr2 = 0) Then
+                        messagestr1 = "\0000"
+                        messagestr2 = ""
+                    ElseIf (brea = False) Then
+                        messagestr1 = ""
+                        messagestr2 = ChrW(messagestr2)
+                    Else
+                        ' Any non-zero, non-0xFFFF unit after the terminator also changes controls
+                        ' on Form1, not just on this form.
+                        Form1.Button5.Text = "Auto"
+                        Form1.TextBox2.Enabled = True
+                        messagestr1 = "\" + Hex(messagestr2)
+                        messagestr2 = ""
+                    End If
+
+
+                    messagestr = messagestr + messagestr2
+                    messagestr3 = messagestr3 + messagestr1
+                End While
+                messagestr = messagestr + messagestr3
+            End If
+
+            ' The seek skips 0x1E–0x33, so the fields after it are found at fixed offsets no
+            ' matter how many message units were consumed.
+            archive.Seek(&H34, IO.SeekOrigin.Begin)
+            Dim nature As String = infoRd.ReadByte()
+            Select Case nature
+                Case 0
+                    nature = "Hardy"
+                Case 1
+                    nature = "Lonely"
+                Case 2
+                    nature = "Brave"
+                Case 3
+                    nature = "Adamant"
+                Case 4
+                    nature = "Naughty"
+                Case 5
+                    nature = "Bold"
+                Case 6
+                    nature = "Docile"
+                Case 7
+                    nature = "Relaxed"
+                Case 8
+                    nature = "Impish"
+                Case 9
+                    nature = "Lax"
+                Case 10
+                    nature = "Timid"
+                Case 11
+                    nature = "Hasty"
+                Case 12
+                    nature = "Serious"
+                Case 13
+                    nature = "Jolly"
+                Case 14
+                    nature = "Naive"
+                Case 15
+                    nature = "Modest"
+                Case 16
+                    nature = "Mild"
+                Case 17
+                    nature = "Quiet"
+                Case 18
+                    nature = "Bashful"
+                Case 19
+                    nature = "Rash"
+                Case 20
+                    nature = "Calm"
+                Case 21
+                    nature = "Gentle"
+                Case 22
+                    nature = "Sassy"
+                Case 23
+                    nature = "Careful"
+                Case 24
+                    nature = "Quirky"
+                ' 0xFF is the only value outside 0–24 that gets a name.
+                Case &HFF
+                    nature = "Random"
+            End Select
+
+            gender = infoRd.ReadByte()
+            Select Case gender
+                Case "0"
+                    gender = "Male"
+                Case "1"
+                    gender = "Female"
+                Case "2"
+                    gender = "Random"
+            End Select
+
+
+            specialform = infoRd.ReadByte()
+            Select Case specialform
+                Case "0"
+                    specialform = "0"
+                Case "1"
+                    specialform = "1"
+                Case "2"
+                    specialform = "DW"
+                Case "3"
+                    specialform = "Random"
+                Case "4"
+                    specialform = "Random (Includes DW)"
+            End Select
+            Dim caughtball As String = infoRd.ReadByte() 'Caughtball
+
+            '''''''''''''''''
+            ' Read Location
+            '''''''''''''''''
+            archive.Seek(&H38, IO.SeekOrigin.Begin)
+            Dim locatedisguise As UInt16 = infoRd.ReadUInt16()
+
+            If (locatedisguise = 0) Then
+                CheckBox11.Checked = False
+            Else
+                CheckBox11.Checked = True
+            End If
+
+            Dim location As Integer = infoRd.ReadUInt16()
+
+            Dim eggreceived As String = infoRd.ReadByte()
+            infoRd.ReadByte()
+            infoRd.ReadByte()
+            infoRd.ReadByte()
+            infoRd.ReadByte()
+            infoRd.ReadByte()
+            infoRd.ReadByte()
+
+            'Trainer Info
+            archive.Seek(&H43, IO.SeekOrigin.Begin)
+            ' Six trainer ID digits are at 0x43–0x48. They are read in the order c, g, p, o, n, m,
+            ' which is not the order of the text boxes they fill further down.
+            Dim tsvc As String = infoRd.ReadByte()
+            Dim tsvg As String = infoRd.ReadByte()
+            Dim tsvp As String = infoRd.ReadByte()
+            Dim tsvo As String = infoRd.ReadByte()
+            Dim tsvn As String = infoRd.ReadByte()
+            Dim tsvm As String = infoRd.ReadByte()
+            infoRd.ReadByte()
+
+            messagetemp = 0
+            messagestr1 = ""
+            Dim tname As String = ""
+
+            archive.Seek(&H4A, IO.SeekOrigin.Begin)
+
+            'Trainer Name
+            messagestr2 = ""
+            ' The trainer name is 8 UTF-16 units at 0x4A–0x59. Both 0x0000 and 0xFFFF are dropped,
+            ' but reading continues, so characters after a terminator are still joined to the
+            ' name.
+            While (messagetemp < 8)
+                messagetemp = messagetemp + 1
+                messagestr2 = infoRd.ReadUInt16()
+                If messagestr2 = "65535" Then
+                    messagestr2 = ""
+                ElseIf messagestr2 = "0" Then
+                    messagestr2 = ""
+                Else
+                    messagestr2 = ChrW(messagestr2)
+                End If
+
+                tname = tname + messagestr2
+            End While
+
+            'Pokerus and Balls
+            archive.Seek(&H5A, IO.SeekOrigin.Begin)
+            ' Bytes 0x5A–0x5C hold pokerus, the ball count and the ball type.
+            Dim pokerus As String = infoRd.ReadByte()
+            Dim npokeballs As String = infoRd.ReadByte()
+            Dim pokeballtype As String = infoRd.ReadByte()
+            ' Memories
+            Dim storymessage As String
+            messagetemp = 0
+            archive.Seek(&H60, IO.SeekOrigin.Begin)
+            ' The story text is 37 UTF-16 units at 0x60–0xA9, filtered the same way as the trainer
+            ' name.
+            While (messagetemp < 37)
+                messagetemp = messagetemp + 1
+                messagestr2 = infoRd.ReadUInt16()
+                If messagestr2 = "65535" Then
+                    messagestr2 = ""
+                ElseIf messagestr2 = "0" Then
+                    messagestr2 = ""
+                Else
+                    messagestr2 = ChrW(messagestr2)
+                End If
+
+                storymessage = storymessage + messagestr2
+            End While
+
+            ' Meeting Location
+            archive.Seek(&HAC, IO.SeekOrigin.Begin)
+            ' The date is month, day, then a 16-bit year starting at 0xAC, joined without padding.
+            ' For example, 3, 7, 2011 gives "3/7/2011".
+            Dim metmonth As String = infoRd.ReadByte()
+            Dim metday As String = infoRd.ReadByte()
+            Dim metyear As String = infoRd.ReadUInt16()
+
+            Dim metlocationdate As String = metmonth + "/" + metday + "/" + metyear
+            ' This 16-bit value at 0xB0 is shown as a raw number.
+            Dim metdate As String = infoRd.ReadUInt16()
+
+            infoRd.ReadByte()
+            ' Offset 0xB3 is read after skipping 0xB2. Values 1–3 select an entry, and any other
+            ' value leaves ComboBox1 unchanged.
+            Dim rankmon As String = infoRd.ReadByte()
+
+            ' Offset 0xB4. Only 1 and 3 change CheckBox1.
+            Dim dataformat As String = infoRd.ReadByte()
+
+            ' Every read from the file is finished at this point. The code below only moves the
+            ' values already read into controls.
+            archive.Dispose()
+            infoRd.Dispose()
+            '---------------------------------------------
+            '------- Update to Text Boxes/ComboBoxes ----
+            '--------------------------------------------
+
+            'Receiver 
+            TextBox4.Text = slotship
+            TextBox5.Text = cardtype
+            ComboBox9.SelectedItem = cardtype0
+            TextBox6.Text = cardID
+
+            'Card Information
+            ComboBox15.SelectedItem = ballID
+            ComboBox3.SelectedItem = itemno
+            ComboBox12.SelectedItem = pokeID
+            ComboBox13.SelectedItem = version
+            If CheckBox2.Checked = True Then
+                TextBox7.Text = messagestr
+            Else
+                TextBox7.Text = ""
+            End If
+            ComboBox10.SelectedItem = nature
+            ComboBox2.SelectedItem = gender
+            ComboBox4.SelectedItem = specialform
+            ComboBox5.SelectedItem = location
+
+            ' Show the Hex IDs
+            If tsvc = "255" Then
+                CheckBox3.Checked = True
+            Else
+                TextBox44.Text = tsvc
+            End If
+
+            If tsvg = "255" Then
+                CheckBox4.Checked = True
+            Else
+                TextBox43.Text = tsvg
+            End If
+
+            If tsvp = "255" Then
+                CheckBox5.Checked = True
+            Else
+                TextBox42.Text = tsvp
+            End If
+
+            If tsvn = "255" Then
+                CheckBox6.Checked = True
+            Else
+                TextBox41.Text = tsvn
+            End If
+
+            If tsvm = "255" Then
+                CheckBox7.Checked = True
+            Else
+                TextBox40.Text = tsvm
+            End If
+
+            If tsvo = "255" Then
+                CheckBox8.Checked = True
+            Else
+                TextBox39.Text = tsvo
+            End If
+
+            'Trainer Info
+            If tname = "" Then
+                CheckBox13.Checked = True
+            Else
+                CheckBox13.Checked = False
+            End If
+            TextBox46.Text = tname
+            ' Only 0, 1 and 3 change the radio buttons. Any other value, including 2, leaves the
+            ' previous state.
+            Select Case pokerus
+                Case "0"
+                    RadioButton7.Checked = True
+                    RadioButton6.Checked = False
+                    RadioButton8.Checked = False
+                Case "1"
+                    RadioButton7.Checked = False
+                    RadioButton6.Checked = True
+                    RadioButton8.Checked = False
+                Case "3"
+                    RadioButton7.Checked = False
+                    RadioButton6.Checked = False
+                    RadioButton8.Checked = True
+            End Select
+            TextBox8.Text = npokeballs ' Number of Pokeballs
+            ' Only 0 and 1 change CheckBox10.
+            Select Case pokeballtype
+                Case "0"
+                    CheckBox10.Checked = False
+                Case "1"
+                    CheckBox10.Checked = True
+            End Select
+            'Memories
+            TextBox1.Text = storymessage
+            TextBox2.Text = metlocationdate
+            TextBox3.Text = metdate
+            Select Case rankmon
+                Case "1"
+                    ComboBox1.SelectedItem = "Pokémon"
+                Case "2"
+                    ComboBox1.SelectedItem = "Item"
+                Case "3"
+                    ComboBox1.SelectedItem = "Power"
+            End Select
+
+            ' General Card Info
+            Select Case dataformat
+                Case "1"
+                    CheckBox1.Checked = False
+                Case "3"
+                    CheckBox1.Checked = True
+            End Select
+
+            Select Case caughtball
+                Case "0"
+                    RadioButton3.Checked = True
+                    RadioButton4.Checked = False
+                    RadioButton5.Checked = False
+                Case "1"
+                    RadioButton3.Checked = False
+                    RadioButton4.Checked = True
+                    RadioButton5.Checked = False
+                Case "2"
+                    RadioButton3.Checked = False
+                    RadioButton4.Checked = False
+                    RadioButton5.Checked = True
+            End Select
+
+            If CheckBox11.Checked = False Then
+                ComboBox5.SelectedItem = locationid.locid(location)
+            Else
+                ComboBox5.SelectedItem = locationid.locid(locatedisguise)
+            End If
+
+        End If
+    End Sub
+End Class

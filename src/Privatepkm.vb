@@ -1,0 +1,198 @@
+Imports System.IO
+Imports System.Net
+Public Class Privatepkm
+    Public user, pass As String
+    Public link(), dl() As String
+    Dim WithEvents webclient1 As New WebClient
+    Public x As Integer = 0
+    Public l As Integer = -1
+    Public t As Integer = 0
+    Public r As Integer = 0
+    Public file As String = ""
+    Public info() As String
+    Public type As String
+    Public codes() As String
+    Dim WithEvents webclient2 As New WebClient
+    Dim de As String = ""
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If Not My.Computer.FileSystem.DirectoryExists("Private") Then
+            My.Computer.FileSystem.CreateDirectory("Private")
+        End If
+        If Me.CheckedListBox1.CheckedItems.Count > 0 Then
+            x = 0
+            t = 0
+            Me.TextBox1.Clear()
+            Dim k As Integer = 0
+            For i = 0 To Me.CheckedListBox1.Items.Count - 1
+                If Me.CheckedListBox1.CheckedItems.Count = k Then
+                    Exit For
+                End If
+                If Me.CheckedListBox1.Items(i) = Me.CheckedListBox1.CheckedItems(k) Then
+                    l = i
+                    If l <> -1 Then
+                        x = 0
+                        Try
+                            Dim download, name As String
+                            download = link(l)
+                            name = dl(l)
+                            If name.Contains("[WC]") Then
+                                type = ".pgf"
+                            Else
+                                type = ".pkm"
+                            End If
+                            webclient1.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
+                            file = name + type
+                            Dim baseDir As String = Path.GetFullPath(Application.StartupPath & "\Private\")
+                            Dim target As String = Path.GetFullPath(Path.Combine(baseDir, file))
+                            If target.StartsWith(baseDir, StringComparison.OrdinalIgnoreCase) AndAlso target.Length > baseDir.Length Then
+                                webclient1.DownloadFile(download, target)
+                                k += 1
+                                MsgBox("Download completed " & file, , "Download")
+                            Else
+                                k += 1
+                            End If
+                        Catch ex As Exception
+
+                        End Try
+                    End If
+                    i = -1
+                End If
+            Next
+        Else
+            MsgBox("No private pkm checked", , "Error")
+        End If
+
+    End Sub
+
+    Private Sub CheckedListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckedListBox1.SelectedIndexChanged
+        Me.TextBox1.Text = Me.info(Me.CheckedListBox1.SelectedIndex)
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Pkmprivateupload.TextBox3.Text = ""
+        Pkmprivateupload.TextBox2.Text = ""
+        Pkmprivateupload.TextBox5.Text = ""
+
+        Pkmprivateupload.ShowDialog()
+
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        Dim j As Integer = 0
+        Dim k As Integer = 0
+        If Me.CheckedListBox1.CheckedItems.Count > 0 Then
+            x = 0
+            t = 0
+            Me.TextBox1.Clear()
+            While j < Me.CheckedListBox1.Items.Count
+                If Me.CheckedListBox1.CheckedItems.Count = k Then
+                    Exit While
+                End If
+                If Me.CheckedListBox1.Items(j) = Me.CheckedListBox1.CheckedItems(k) Then
+
+                    l = j
+                    If l <> -1 Then
+                        x = 0
+                        Try
+                            Dim download, name, files, x, entry As String
+                            Dim request As FtpWebRequest
+
+                            download = link(l)
+                            name = dl(l)
+                            If name.Contains("[WC]") Then
+                                type = ".pgf"
+                            Else
+                                type = ".pkm"
+                            End If
+                            files = name & type
+
+                            entry = dl(l) + vbTab + link(l) + vbTab + info(l) + vbTab + user + vbTab + codes(l) + "\n"
+                            entry = entry.Replace(Environment.NewLine, ",")
+                            entry = entry.Replace("\", "\\")
+                            webclient2.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
+                            x = webclient2.DownloadString("ftp://ftpuser@files.example/public_html/private/privatepkm.txt")
+                            x = x.Replace(entry, "")
+                            webclient2.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
+                            webclient2.UploadString("ftp://ftpuser@files.example/public_html/private/privatepkm.txt", x)
+                            request = DirectCast(WebRequest.Create(link(l)), FtpWebRequest)
+
+
+                            request.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
+
+                            request.Method = "DELE"
+
+
+                            request.GetResponse()
+                            MsgBox("Deleted " & files, , "Delete Completed")
+                            k += 1
+                        Catch ex As Exception
+
+                        End Try
+                    End If
+                    j = -1
+                End If
+                j += 1
+            End While
+            de = webclient2.DownloadString("ftp://ftpuser@files.example/public_html/private/privatepkm.txt")
+            de = de.Replace("\\n", Environment.NewLine)
+            de = de.Replace("\\", "\")
+            updatelist()
+        Else
+            MsgBox("No private pkm checked to delete", , "Error")
+        End If
+
+    End Sub
+    Private Sub updatelist()
+        Dim sw As New StreamWriter("ppkm.txt")
+        sw.Write(de)
+        sw.Close()
+        Dim sr As New StreamReader("ppkm.txt")
+        Dim line() As String
+        Dim j As Integer = 0
+        Dim k As Integer = 0
+        Dim new_dl, new_link, new_info, new_user As String
+        Me.CheckedListBox1.Items.Clear()
+        new_dl = ""
+        new_link = ""
+        new_info = ""
+        new_user = user
+        While sr.Peek <> -1
+            line = sr.ReadLine.Split(vbTab)
+
+            If line(3).Contains(new_user) Then
+                If new_dl = "" Then
+                    new_dl = line(0)
+                Else
+                    new_dl = new_dl + vbTab + line(0)
+                End If
+                If new_link = "" Then
+                    new_link = line(1)
+                Else
+                    new_link = new_link + vbTab + line(1)
+                End If
+                If Not line(2) = "" Then
+                    If new_info = "" Then
+                        new_info = line(2).Replace(",", Environment.NewLine)
+                    Else
+                        new_info = new_info + vbTab + line(2).Replace(",", Environment.NewLine)
+                    End If
+                Else
+                    new_info = new_info + vbTab
+                End If
+            End If
+        End While
+        sr.Close()
+        My.Computer.FileSystem.DeleteFile("ppkm.txt")
+        dl = new_dl.Split(vbTab)
+        link = new_link.Split(vbTab)
+        info = new_info.Split(vbTab)
+
+        j = 0
+        For Each number As String In dl
+            Me.CheckedListBox1.Items.Add(dl(j))
+
+            j += 1
+        Next
+    End Sub
+End Class
