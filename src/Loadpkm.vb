@@ -140,10 +140,10 @@ Module Loadpkm
                 hexbyte2A = br.ReadUInt16
                 hexbyte2C = br.ReadUInt16
                 hexbyte2E = br.ReadUInt16
-                Form1.ComboBox5.SelectedItem = moveid.moveid(CInt(hexbyte28))
-                Form1.ComboBox6.SelectedItem = moveid.moveid(CInt(hexbyte2A))
-                Form1.ComboBox7.SelectedItem = moveid.moveid(CInt(hexbyte2C))
-                Form1.ComboBox8.SelectedItem = moveid.moveid(CInt(hexbyte2E))
+                Form1.ComboBox5.SelectedItem = moveid.b(CInt(hexbyte28))
+                Form1.ComboBox6.SelectedItem = moveid.b(CInt(hexbyte2A))
+                Form1.ComboBox7.SelectedItem = moveid.b(CInt(hexbyte2C))
+                Form1.ComboBox8.SelectedItem = moveid.b(CInt(hexbyte2E))
                 ' Eight single bytes at 0x30–0x37 go to TextBox34 through TextBox35.
                 ' hexbyte35up is filled from 0x34 and hexbyte34up from 0x35, so swapping these
                 ' lines changes which box shows which byte.
@@ -190,17 +190,18 @@ Module Loadpkm
                 ' Skips 0x3C–0x3F.
                 br.ReadUInt16()
                 br.ReadUInt16()
-                ' Offset 0x40. Bits 0–2 are the shadow flags. The rest of the byte, less 8,
-                ' selects the form below in steps of 8.
+                ' Offset 0x40. Bits 0–2 are the shadow flags. The rest of the byte selects the
+                ' form below in steps of 8.
                 hexbyte44 = br.ReadByte
                 shadowed = hexbyte44 >> 0 And &H1
                 heartgauge = hexbyte44 >> 1 And &H1
                 shadowlocked = hexbyte44 >> 2 And &H1
                 hexbyte44up = hexbyte44 << 0 And &HFF
-                ' With bits 0–2 clear, &H08 gives 0, the base form. &H18 gives 24 - 8 = 16,
-                ' the third entry ("Unown C", "Black Kyurem"). A zero byte gives -8 and falls
-                ' to Case Else.
-                hexbyte44up = hexbyte44up - shadowed - (heartgauge * 2) - (shadowlocked * 4) - 8
+                ' The three flag bits are taken off, as savepkm writes form index × 8 plus the
+                ' flags: &H00 gives 0, the base form, and &H12 gives 16, the third entry
+                ' ("Unown C", "Black Kyurem"). heartgauge and shadowlocked are Boolean, and
+                ' True is -1, so they are added.
+                hexbyte44up = hexbyte44up - shadowed + (heartgauge * 2) + (shadowlocked * 4)
                 ' A value that matches a case but whose species is not listed under it keeps
                 ' its numeric text, and that text is what ComboBox14.SelectedItem receives.
                 Select Case hexbyte44up
@@ -901,13 +902,13 @@ Module Loadpkm
                 If filelength < 220 Then
                     Form1.ComboBox18.SelectedItem = "None"
                 Else
-                    ' Offset 0x88. Bits 2–4 hold a sleep count. Each later test overwrites
+                    ' Offset 0x88. Bits 0–2 hold a sleep count. Each later test overwrites
                     ' abnormal, so when several bits are set the last test wins, giving bit 7
-                    ' the highest priority. Example: &H04 shows "Asleep 1 Turn(s)" and &H44
+                    ' the highest priority. Example: &H01 shows "Asleep 1 Turn(s)" and &H41
                     ' shows "Paralyzed".
                     hextempbyte223 = br.ReadByte
 
-                    bit2 = hextempbyte223 >> 2 And 7
+                    bit2 = hextempbyte223 >> 0 And 7
                     bit3 = hextempbyte223 >> 3 And 1
                     bit4 = hextempbyte223 >> 4 And 1
                     bit5 = hextempbyte223 >> 5 And 1

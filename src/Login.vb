@@ -54,12 +54,9 @@ Public Class Login
                 Dim request As WebRequest = WebRequest.Create("http://pkmhost.example/register.php?w=" & Uri.EscapeDataString(ua))
                 request.Credentials = New NetworkCredential("siteuser", Form1.ftpass)
                 Dim response As WebResponse = request.GetResponse()
+                response.Close()
                 MsgBox("Username registered, you can now login", , "Register complete")
-                webclient1.Credentials = New NetworkCredential("siteuser", Form1.ftpass)
-                privatepkm3 = webclient1.DownloadString("ftp://siteuser@pkmhost.example/public_html/users.txt")
-                privatepkm3 = privatepkm3.Replace("\\n", Environment.NewLine)
-                privatepkm3 = privatepkm3.Replace("\\", "\")
-                users2()
+                loadusers()
             End If
 
         Else
@@ -83,6 +80,17 @@ Public Class Login
             Button1.Enabled = False
             Button1.Visible = False
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Reads the site's users.txt into user and pass.
+    ''' </summary>
+    Friend Sub loadusers()
+        webclient1.Credentials = New NetworkCredential("siteuser", Form1.ftpass)
+        privatepkm3 = webclient1.DownloadString("ftp://siteuser@pkmhost.example/public_html/users.txt")
+        privatepkm3 = privatepkm3.Replace("\\n", Environment.NewLine)
+        privatepkm3 = privatepkm3.Replace("\\", "\")
+        users2()
     End Sub
 
     Private Sub users2()

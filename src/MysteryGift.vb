@@ -2,6 +2,15 @@ Partial Public Class MysteryGift
     Inherits Form
 
     ''' <summary>
+    ''' The long lists are the main window's: items, moves, species and locations.
+    ''' </summary>
+    Private Sub MysteryGift_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        For Each pair In {(ComboBox3, Form1.ComboBox3), (ComboBox11, Form1.ComboBox5), (ComboBox6, Form1.ComboBox5), (ComboBox7, Form1.ComboBox5), (ComboBox8, Form1.ComboBox5), (ComboBox12, Form1.ComboBox12), (ComboBox5, Form1.ComboBox1)}
+            pair.Item1.Items.AddRange(pair.Item2.Items.Cast(Of Object).ToArray())
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Reads a fixed-layout card file by absolute offsets and fills the form. A file shorter than
     ''' 0xB5 bytes makes a read throw EndOfStreamException. Controls set during reading (card ID
     ''' radios, ribbon, moves, species text, message checkbox) will already have changed if a later
@@ -86,7 +95,7 @@ Partial Public Class MysteryGift
                 RadioButton2.Checked = True
             End If
 
-            ribboncheck = infoRd.ReadInt16()
+            ribboncheck = infoRd.ReadUInt16()
             ' Bits are tested from 0 to 15 and each set bit overwrites the selection, so only the
             ' highest set bit is shown. For example, 0x0005 (bits 0 and 2) shows "Earth Ribbon".
             ' Bit 15 maps to "None".

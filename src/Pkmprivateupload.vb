@@ -166,7 +166,7 @@ Public Class Pkmprivateupload
             female = (flag50 >> 1) And 1
             genderless = (flag50 >> 2) And 1
             form = (flag50 << 0) And 255
-            form = form - fateful - female * 2 - genderless * 4 - 8
+            form = form - fateful + female * 2 + genderless * 4
             Select Case form
                 Case 0
                     If id = "Unown" Then

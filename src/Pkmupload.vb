@@ -31,14 +31,10 @@ Public Class Pkmupload
 
             Dim toitd As System.Net.WebRequest = System.Net.WebRequest.Create("http://files.example/post.php?w=" + no)
             toitd.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
-            toitd.GetResponse()
+            toitd.GetResponse().Close()
             MsgBox("Upload complete, updating list", , "Upload")
             'update list
-            Webclient2.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
-            publicpkm3 = Webclient2.DownloadString("ftp://ftpuser@files.example/public_html/public.txt")
-            publicpkm3 = publicpkm3.Replace("\\n", Environment.NewLine)
-            publicpkm3 = publicpkm3.Replace("\\", "\")
-            updatelist()
+            loadlist()
         Else
             MsgBox("Missing info, add username, password, title, file and a description", , "Error")
         End If
@@ -59,6 +55,17 @@ Public Class Pkmupload
             End If
         End If
     End Sub
+    ''' <summary>
+    ''' Reads the site's public.txt into Publicpkm's list.
+    ''' </summary>
+    Friend Sub loadlist()
+        Webclient2.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
+        publicpkm3 = Webclient2.DownloadString("ftp://ftpuser@files.example/public_html/public.txt")
+        publicpkm3 = publicpkm3.Replace("\\n", Environment.NewLine)
+        publicpkm3 = publicpkm3.Replace("\\", "\")
+        updatelist()
+    End Sub
+
     Private Sub updatelist()
         'save file
         Dim writer As System.IO.StreamWriter
@@ -237,7 +244,7 @@ Public Class Pkmupload
             friend1 = (contest >> 1 And &H1) <> 0
             friend2 = (contest >> 2 And &H1) <> 0
             corss = contest << 0 And &HFF
-            corss = corss - shinyleaf - (friend1) * 2 - (friend2) * 4 - 8
+            corss = corss - shinyleaf + (friend1) * 2 + (friend2) * 4
             Select Case corss
                 Case 0
                     If specieses = "Unown" Then corss = "Unown A"

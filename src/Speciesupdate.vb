@@ -717,4 +717,20 @@ Partial Module Speciesupdate
         ' selection. Readers of genderratio must allow for Nothing.
         Form1.genderratio = genderrat
     End Sub
+
+    ''' <summary>
+    ''' Called by Loadpkm right after the species is selected. ComboBox4 holds every ability name, as
+    ''' no table limits them per species, and the form box is enabled for species that have forms.
+    ''' </summary>
+    Sub specabchange()
+        If Form1.ComboBox4.Items.Count = 0 Then
+            For i = 1 To 164
+                Form1.ComboBox4.Items.Add(abid(CStr(i)))
+            Next
+        End If
+        Select Case Form1.ComboBox12.SelectedItem
+            Case "Unown", "Deoxys", "Burmy", "Wormadam", "Shellos", "Gastrodon", "Rotom", "Giratina", "Shaymin", "Tornadus", "Thundurus", "Landorus", "Kyurem", "Keldeo"
+                Form1.ComboBox14.Enabled = True
+        End Select
+    End Sub
 End Module

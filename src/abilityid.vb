@@ -368,4 +368,18 @@ Module abilityid
         ' example CStr(idab()) before passing it to abid.
         Return ability
     End Function
+
+    ''' <summary>
+    ''' Sets the ability slot ComboBox16 from the record: "DW" when CheckBox5 is checked, otherwise
+    ''' the PID's ability bit, bit 16 for gen 5 and bit 0 for gens 3 and 4.
+    ''' </summary>
+    Sub abload()
+        If Form1.CheckBox5.Checked Then
+            Form1.ComboBox16.SelectedItem = "DW"
+        ElseIf IsNumeric(Form1.TextBox1.Text) Then
+            Dim pidnum As UInt32 = CType(Form1.TextBox1.Text, UInt32)
+            If Form1.gen = 5 Then pidnum >>= 16
+            Form1.ComboBox16.SelectedItem = CStr(pidnum And 1)
+        End If
+    End Sub
 End Module
