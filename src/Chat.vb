@@ -18,6 +18,7 @@ Public Class Chat
 
         Try
             Dim response As WebResponse = request.GetResponse()
+            response.Close()
             TextBox1.Text = ""
         Catch ex As Exception
             request.Abort()
@@ -35,6 +36,7 @@ Public Class Chat
 
         Try
             Dim response As WebResponse = request.GetResponse()
+            response.Close()
         Catch ex As Exception
             request.Abort()
         End Try
@@ -50,6 +52,7 @@ Public Class Chat
 
         Try
             Dim response As WebResponse = request.GetResponse()
+            response.Close()
         Catch ex As Exception
             request.Abort()
         End Try
@@ -94,6 +97,7 @@ Public Class Chat
         request = WebRequest.Create("http://chat.example/chat/chatlist.php?w=" + user + "\n")
         request.Credentials = New NetworkCredential("chatuser", Form1.ftpass)
         Dim response As WebResponse = request.GetResponse()
+        response.Close()
 
         enterchat()
 

@@ -816,7 +816,7 @@ Public Class Pkmprivateupload
             Dim link As String = wc & shorttitle & ChrW(9) & "ftp://uploaduser@files.example/public_html/private/" & Privatepkm.user & " " & OpenFileDialog1.SafeFileName & ChrW(9) & "Username: " & Privatepkm.user & "," & descbb & ",Code to let other people download this private pkm " & randomized & ChrW(9) & Privatepkm.user & ChrW(9) & randomized & " \n"
             Dim info As Net.WebRequest = Net.WebRequest.Create("http://files.example/private/pupload.php?w=" & Uri.EscapeDataString(link))
             info.Credentials = New System.Net.NetworkCredential("uploaduser", Form1.ftpass)
-            info.GetResponse()
+            info.GetResponse().Close()
             MsgBox("Upload complete, updating list", MsgBoxStyle.OkOnly, "Upload")
 
 
