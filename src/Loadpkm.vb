@@ -34,7 +34,6 @@ Module Loadpkm
         Dim virus, ball, hextempbyte9d, bit8, hexbyte9E, hexbytea2 As String
         Dim hextempbyte223, bit2, bit4, bit5 As String
         Dim level, hp2, hpmax, hexbyte34, hexbyte30, hexbyte38, hexbyte3A, hexbyte36 As String
-        Form1.loaded = True
         Dim kana As String = ""
         Dim trainsex As String = ""
         Dim pokestr As String = ""
@@ -55,6 +54,7 @@ Module Loadpkm
         Select Case filelength
 
             Case 136, 220
+                Form1.loaded = True
 
                 ' ComboBox14 starts disabled and showing "None" on every load. The branches
                 ' below only ever disable it again and never enable it.

@@ -1,3 +1,5 @@
+Imports System.IO
+
 Public Class MainWindowTests
 
     <Fact>
@@ -36,6 +38,115 @@ Public Class MainWindowTests
                    Assert.False(Form1.loaded)
                    Records.Load(Records.Save(Records.Make(136)))
                    Assert.Equal("None", Form1.ComboBox18.SelectedItem)
+               End Sub)
+    End Sub
+End Class
+
+Public Class FileTests
+
+    <Fact>
+    Sub WrongSizeShowsTheMessageAndLoadsNothing()
+        Ui.Run(Sub()
+                   Records.Load(Records.Save(Records.Make(220)))
+                   Records.Load(Records.Save(New Byte(99) {}, "short.pkm"))
+                   Assert.Equal({"Invalid size: Invalid file size, only 136-byte and 220-byte pkm files are valid only"}, Ui.Messages)
+                   Assert.Equal("Pikachu", Form1.ComboBox12.SelectedItem)
+                   Assert.False(Form1.loaded)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub LoadEncryptedShowsThePlainRecord()
+        Ui.Run(Sub()
+                   Dim plain = Records.Save(Records.Make(220))
+                   Dim encrypted = Path.Combine(Path.GetDirectoryName(plain), "encrypted.pkm")
+                   encryptpkm(plain, encrypted)
+                   Assert.NotEqual(File.ReadAllBytes(plain), File.ReadAllBytes(encrypted))
+                   Form1.OpenFileDialog1.FileName = encrypted
+                   loadencrypted()
+                   Assert.Equal("Pikachu", Form1.ComboBox12.SelectedItem)
+                   Assert.Equal("PIKA", Form1.TextBox3.Text)
+                   Assert.Equal("Asleep 3 Turn(s)", Form1.ComboBox18.SelectedItem)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub SaveWritesTheRecordBackWithItsChecksum()
+        Ui.Run(Sub()
+                   ' Rotom Wash (form 2), female: the form byte is 2 × 8 + 2.
+                   Dim original = Records.Make(220, &H12, 479)
+                   Records.Load(Records.Save(original))
+                   Assert.Equal("Rotom Wash", Form1.ComboBox14.SelectedItem)
+                   Form1.TextBox8.Text = ""
+                   Form1.SaveFileDialog1.FileName = Path.Combine(Path.GetTempPath(), "pdc-tests", "saved.pkm")
+                   Form1.SaveFileDialog1.FilterIndex = 1
+                   Savepkm.savepkm()
+                   Assert.Equal(original, File.ReadAllBytes(Form1.SaveFileDialog1.FileName))
+                   Assert.Equal(CStr(BitConverter.ToUInt16(original, 6)), Form1.TextBox8.Text)
+                   Form1.SaveFileDialog1.FilterIndex = 2
+                   Savepkm.savepkm()
+                   Assert.Equal(original.Take(136), File.ReadAllBytes(Form1.SaveFileDialog1.FileName))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub SaveEncryptedLoadsBackEncrypted()
+        Ui.Run(Sub()
+                   Dim original = Records.Make(220, &H12, 479)
+                   Records.Load(Records.Save(original))
+                   Form1.SaveFileDialog1.FileName = Path.Combine(Path.GetTempPath(), "pdc-tests", "saved-encrypted.pkm")
+                   Form1.SaveFileDialog1.FilterIndex = 1
+                   Savepkm.savepkm()
+                   saveencrypted()
+                   Assert.NotEqual(original, File.ReadAllBytes(Form1.SaveFileDialog1.FileName))
+                   Records.Load(Records.Save(Records.Make(136)))
+                   Form1.OpenFileDialog1.FileName = Form1.SaveFileDialog1.FileName
+                   loadencrypted()
+                   Assert.Equal("Rotom", Form1.ComboBox12.SelectedItem)
+                   Assert.Equal("Rotom Wash", Form1.ComboBox14.SelectedItem)
+                   Assert.True(Form1.RadioButton2.Checked)
+                   Assert.Equal("Asleep 3 Turn(s)", Form1.ComboBox18.SelectedItem)
+               End Sub)
+    End Sub
+End Class
+
+Public Class EditingTests
+
+    <Fact>
+    Sub SpeciesLevelAndExpUpdateEachOtherOutsideALoad()
+        Ui.Run(Sub()
+                   Records.Load(Records.Save(Records.Make(220)))
+                   Assert.Equal("8000", Form1.TextBox16.Text)
+                   Form1.ComboBox12.SelectedItem = "Nidoking"
+                   Assert.Equal("100% Male", Form1.genderratio)
+                   Assert.Equal("100% Male", PID.ComboBox1.SelectedItem)
+                   Form1.TextBox4.Text = "10"
+                   Assert.Equal(CStr(explist()), Form1.TextBox16.Text)
+                   Form1.TextBox16.Text = "1000000"
+                   Assert.Equal("98", Form1.TextBox4.Text)
+                   Assert.Equal("1000000", Form1.TextBox16.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub CaptionsSwitchBetweenEnglishAndSpanish()
+        Ui.Run(Sub()
+                   Form1.Show()
+                   Form1.EspañolToolStripMenuItem.PerformClick()
+                   Assert.Equal("Especie", Form1.Label2.Text)
+                   Form1.EnglishToolStripMenuItem.PerformClick()
+                   Assert.Equal("Species", Form1.Label2.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub AnalysesShowTheirResults()
+        Ui.Run(Sub()
+                   Records.Load(Records.Save(Records.Make(220)))
+                   Form1.LegalityAnalysisToolStripMenuItem.PerformClick()
+                   Form1.Button1.PerformClick()
+                   Assert.Equal({"Legality Analysis: Ability: Valid" & vbLf & "Location met: Valid" & vbLf & "DW ability on a gen 3/4 pkm: Valid",
+                                 "Moveset Analysis: Thunderbolt: 15 PP, 15 PP" & vbLf & "Quick Attack: 30 PP, 30 PP" & vbLf & "None: 0 PP, 0 PP" & vbLf & "None: 0 PP, 0 PP" & vbLf}, Ui.Messages)
                End Sub)
     End Sub
 End Class

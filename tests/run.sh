@@ -3,8 +3,8 @@
 # for the site, mail and chat tests, the stand-in started by stubs/start.sh.
 set -e
 cd "$(dirname "$0")"
-dotnet build ../src/PokemonDataCheckerBW2.vbproj -nologo -v q
-dotnet build Tests.vbproj -nologo -v q
+dotnet build ../src/PokemonDataCheckerBW2.vbproj -nologo -v q -clp:ErrorsOnly
+dotnet build Tests.vbproj -nologo -v q -clp:ErrorsOnly
 cd bin/Debug/net48
 set +e
 MONO_IOMAP=all mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" Tests.dll -parallel none -noshadow | tee /tmp/pdc-tests.log
