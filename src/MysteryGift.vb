@@ -507,7 +507,7 @@ Partial Public Class MysteryGift
             'Card Information
             ComboBox15.SelectedItem = ballID
             ComboBox3.SelectedItem = itemno
-            ComboBox12.SelectedItem = pokeID
+            ComboBox12.SelectedItem = Pokemonid.pkmid(pokeID)
             ComboBox13.SelectedItem = version
             If CheckBox2.Checked = True Then
                 TextBox7.Text = messagestr

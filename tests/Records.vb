@@ -4,7 +4,7 @@ Imports System.IO
 ''' Builds plain pkm records for the tests: a level 20 female Pikachu from Black, 136 or 220 bytes.
 ''' </summary>
 Module Records
-    Function Make(size As Integer, Optional formbyte As Byte = &H2, Optional species As UShort = 25) As Byte()
+    Function Make(size As Integer, Optional formbyte As Byte = &H2, Optional species As UShort = 25, Optional origin As Byte = 21) As Byte()
         Dim data(size - 1) As Byte
         Dim w As New BinaryWriter(New MemoryStream(data))
         w.Write(&HABCD1234UI)
@@ -20,7 +20,7 @@ Module Records
         For Each unit In {&H50US, &H49US, &H4BUS, &H41US, &HFFFFUS, 0US, 0US, 0US, 0US, 0US, 0US}
             w.Write(unit)
         Next
-        w.Seek(&H5F, SeekOrigin.Begin) : w.Write(CByte(21))
+        w.Seek(&H5F, SeekOrigin.Begin) : w.Write(origin)
         w.Seek(&H68, SeekOrigin.Begin)
         For Each unit In {&H41US, &H53US, &H48US, &HFFFFUS, 0US, 0US, 0US, 0US}
             w.Write(unit)

@@ -9,10 +9,14 @@ Module Ui
     Private ReadOnly jobs As New BlockingCollection(Of Action)
     Private worker As Thread
     Public Messages As New List(Of String)
+    ' Names typed into the file dialogs that the code opens, in order.
+    Public Files As New Queue(Of String)
 
     Sub Run(job As Action)
         If worker Is Nothing Then
             worker = New Thread(Sub()
+                                    ' As Application.Run does, so worker completions come back to this thread.
+                                    SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
                                     For Each queued In jobs.GetConsumingEnumerable()
                                         queued()
                                     Next
@@ -25,6 +29,7 @@ Module Ui
         Dim done As New ManualResetEventSlim()
         jobs.Add(Sub()
                      Messages.Clear()
+                     Files.Clear()
                      Dim closer As New Windows.Forms.Timer With {.Interval = 300}
                      AddHandler closer.Tick, AddressOf CloseMessageBoxes
                      closer.Start()
@@ -41,8 +46,12 @@ Module Ui
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
-    ' Each open message box is recorded as "title: text" and closed.
+    ' Each open message box is recorded as "title: text" and closed; a file dialog gets the next name.
     Private Sub CloseMessageBoxes(sender As Object, e As EventArgs)
+        For Each dialog In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "DialogForm" And Files.Count > 0).ToList()
+            dialog.Controls.OfType(Of ComboBox).Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = Files.Dequeue()
+            dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" Or b.Text = "Save").PerformClick()
+        Next
         For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
             Dim text = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Messages.Add(box.Text & ": " & CStr(text?.GetValue(box)))

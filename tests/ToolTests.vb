@@ -1,0 +1,106 @@
+Imports System.IO
+
+Public Class ToolTests
+
+    <Fact>
+    Sub GeneratePidOpensTheRecordsGeneratorAndWritesThePidBack()
+        Ui.Run(Sub()
+                   Records.Load(Records.Save(Records.Make(220)))
+                   Form1.Button2.PerformClick()
+                   Assert.True(PID.Visible)
+                   Assert.Equal("1", PID.ComboBox2.SelectedItem)
+                   Assert.Equal("50% Male-50% Female", PID.ComboBox1.SelectedItem)
+                   PID.RadioButton2.Checked = True
+                   PID.Button1.PerformClick()
+                   Ui.WaitFor(Function() Form1.TextBox1.Text <> CStr(&HABCD1234UI))
+                   Dim pidnum = CUInt(Form1.TextBox1.Text)
+                   Assert.Equal(1UI, (pidnum >> 16) And 1UI)
+                   Assert.InRange(pidnum And 255UI, 0UI, 128UI)
+                   PID.Close()
+                   Records.Load(Records.Save(Records.Make(220, origin:=10)))
+                   Form1.Button2.PerformClick()
+                   Assert.True(PID4gen.Visible)
+                   Assert.Equal("12345", PID4gen.TextBox3.Text)
+                   PID4gen.Close()
+                   Records.Load(Records.Save(Records.Make(220, origin:=1)))
+                   Form1.Button2.PerformClick()
+                   Assert.True(PID3gen.Visible)
+                   PID3gen.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub TrashBytesAreMadeAndPassedToTheNickname()
+        Ui.Run(Sub()
+                   Records.Load(Records.Save(Records.Make(220)))
+                   Form1.Button5.PerformClick()
+                   Assert.True(Form1.TextBox2.Enabled)
+                   Assert.Equal("PIKA", Nicktrashbytes.TextBox2.Text)
+                   Nicktrashbytes.TextBox1.Text = "Pikachuu"
+                   Nicktrashbytes.Button1.PerformClick()
+                   Nicktrashbytes.Button2.PerformClick()
+                   Assert.Equal("PIKA\FFFF\68\75\75\FFFF\0000\FFFF", Form1.TextBox2.Text)
+                   Nicktrashbytes.Close()
+                   Form1.Button5.PerformClick()
+                   Assert.False(Form1.TextBox2.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub MysteryGiftCardIsSavedAndLoadedBack()
+        Ui.Run(Sub()
+                   Form1.Show()
+                   Form1.MysteryGiftToolStripMenuItem.PerformClick()
+                   With MysteryGift
+                       .ComboBox1.SelectedItem = "Pokémon"
+                       .TextBox1.Text = "Test card"
+                       .TextBox2.Text = "3/7/2012"
+                       .TextBox3.Text = "1234"
+                       .TextBox4.Text = "12345"
+                       .TextBox5.Text = "54321"
+                       .ComboBox9.SelectedItem = "Black"
+                       .TextBox6.Text = "0"
+                       .ComboBox14.SelectedItem = "None"
+                       .ComboBox15.SelectedItem = "Cherish Ball"
+                       .ComboBox3.SelectedItem = "Master Ball"
+                       .ComboBox11.SelectedItem = "Thunderbolt"
+                       .ComboBox6.SelectedItem = "None"
+                       .ComboBox7.SelectedItem = "None"
+                       .ComboBox8.SelectedItem = "None"
+                       .ComboBox12.SelectedItem = "Pikachu"
+                       .ComboBox13.SelectedItem = "English"
+                       .TextBox7.Text = ""
+                       .ComboBox10.SelectedItem = "Random"
+                       .ComboBox2.SelectedItem = "Female"
+                       .ComboBox4.SelectedItem = "1"
+                       .RadioButton4.Checked = True
+                       .ComboBox5.SelectedItem = "Nuvema Town"
+                       .TextBox8.Text = "10"
+                       For Each box In { .TextBox39, .TextBox40, .TextBox41, .TextBox42, .TextBox43, .TextBox44}
+                           box.Text = "31"
+                       Next
+                       .TextBox46.Text = "ASH"
+                       .RadioButton7.Checked = True
+                       Dim card = Path.Combine(Path.GetTempPath(), "pdc-tests", "card.pgf")
+                       File.Delete(card)
+                       Ui.Files.Enqueue(card)
+                       .SaveCardToolStripMenuItem.PerformClick()
+                       Assert.Equal(204L, New FileInfo(card).Length)
+                       .ComboBox12.SelectedItem = "Bulbasaur"
+                       .ComboBox14.SelectedItem = "Country Ribbon"
+                       .TextBox1.Text = ""
+                       Ui.Files.Enqueue(card)
+                       .LoadCardToolStripMenuItem.PerformClick()
+                       Assert.Equal("Pikachu", .ComboBox12.SelectedItem)
+                       Assert.Equal("None", .ComboBox14.SelectedItem)
+                       Assert.Equal("Test card", .TextBox1.Text)
+                       Assert.Equal("Cherish Ball", .ComboBox15.SelectedItem)
+                       Assert.Equal("Thunderbolt", .ComboBox11.SelectedItem)
+                       Assert.Equal("Female", .ComboBox2.SelectedItem)
+                       Assert.Equal("Nuvema Town", .ComboBox5.SelectedItem)
+                       Assert.Equal("ASH", .TextBox46.Text)
+                       .Close()
+                   End With
+               End Sub)
+    End Sub
+End Class
