@@ -850,6 +850,7 @@ Public Class Pkmprivateupload
         Dim announcedll As String
         Dim announcelink As String
         Dim announceinfo As String
+        Dim announcecodes As String = Nothing
         Dim subtract As String
         Dim max As Integer = 0
         Dim count As Integer = 0
@@ -867,6 +868,11 @@ Public Class Pkmprivateupload
                     announcedll = announceline(0)
                 Else
                     announcedll = announcedll & Chr(9) & announceline(0)
+                End If
+                If announcecodes Is Nothing Then
+                    announcecodes = announceline(4)
+                Else
+                    announcecodes = announcecodes & Chr(9) & announceline(4)
                 End If
                 If announcelink = "" Then
                     announcelink = announceline(1)
@@ -891,6 +897,7 @@ Public Class Pkmprivateupload
         Privatepkm.dl = announcedll.Split(Chr(9))
         Privatepkm.link = announcelink.Split(Chr(9))
         Privatepkm.info = announceinfo.Split(Chr(9))
+        Privatepkm.codes = (announcecodes & "").Split(Chr(9))
         max = 0
         While max < Privatepkm.dl.Length
             Privatepkm.CheckedListBox1.Items.Add(Privatepkm.dl(max))

@@ -152,6 +152,7 @@ Public Class Privatepkm
         Dim j As Integer = 0
         Dim k As Integer = 0
         Dim new_dl, new_link, new_info, new_user As String
+        Dim new_codes As String = Nothing
         Me.CheckedListBox1.Items.Clear()
         new_dl = ""
         new_link = ""
@@ -165,6 +166,11 @@ Public Class Privatepkm
                     new_dl = line(0)
                 Else
                     new_dl = new_dl + vbTab + line(0)
+                End If
+                If new_codes Is Nothing Then
+                    new_codes = line(4)
+                Else
+                    new_codes = new_codes + vbTab + line(4)
                 End If
                 If new_link = "" Then
                     new_link = line(1)
@@ -187,6 +193,7 @@ Public Class Privatepkm
         dl = new_dl.Split(vbTab)
         link = new_link.Split(vbTab)
         info = new_info.Split(vbTab)
+        codes = (new_codes & "").Split(vbTab)
 
         j = 0
         For Each number As String In dl

@@ -11,6 +11,9 @@ Module Ui
     Public Messages As New List(Of String)
     ' Names typed into the file dialogs that the code opens, in order.
     Public Files As New Queue(Of String)
+    ' Steps run one a tick, so a test can work in a window that the code shows with ShowDialog.
+    Public Steps As New Queue(Of Action)
+    Private stepFailure As Runtime.ExceptionServices.ExceptionDispatchInfo
 
     Sub Run(job As Action)
         If worker Is Nothing Then
@@ -30,6 +33,8 @@ Module Ui
         jobs.Add(Sub()
                      Messages.Clear()
                      Files.Clear()
+                     Steps.Clear()
+                     stepFailure = Nothing
                      Dim closer As New Windows.Forms.Timer With {.Interval = 300}
                      AddHandler closer.Tick, AddressOf CloseMessageBoxes
                      closer.Start()
@@ -43,20 +48,44 @@ Module Ui
                      End Try
                  End Sub)
         done.Wait()
+        If stepFailure IsNot Nothing Then stepFailure.Throw()
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
-    ' Each open message box is recorded as "title: text" and closed; a file dialog gets the next name.
+    ' Each tick does one thing: it records ("title: text") and closes the open message boxes, or
+    ' gives a file dialog the next name, or runs the next step. A failed step closes the windows.
     Private Sub CloseMessageBoxes(sender As Object, e As EventArgs)
-        For Each dialog In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "DialogForm" And Files.Count > 0).ToList()
+        Dim open = Application.OpenForms.Cast(Of Form).ToList()
+        Dim boxes = open.Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+        Dim dialog = open.FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
+        If boxes.Count > 0 Then
+            For Each box In boxes
+                Dim text = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Messages.Add(box.Text & ": " & CStr(text?.GetValue(box)))
+                box.Close()
+            Next
+        ElseIf dialog IsNot Nothing And Files.Count > 0 Then
             dialog.Controls.OfType(Of ComboBox).Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = Files.Dequeue()
             dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" Or b.Text = "Save").PerformClick()
-        Next
-        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-            Dim text = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            Messages.Add(box.Text & ": " & CStr(text?.GetValue(box)))
-            box.Close()
-        Next
+        ElseIf dialog Is Nothing And Steps.Count > 0 Then
+            ' A timer of its own, as a timer does not tick again while its handler runs.
+            Dim [step] = Steps.Dequeue()
+            Dim once As New Windows.Forms.Timer With {.Interval = 1}
+            AddHandler once.Tick, Sub()
+                                      once.Stop()
+                                      Try
+                                          [step]()
+                                      Catch ex As Exception
+                                          stepFailure = Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
+                                          Steps.Clear()
+                                          For Each window In Application.OpenForms.Cast(Of Form).Where(Function(f) Not TypeOf f Is Form1).ToList()
+                                              window.Close()
+                                          Next
+                                      End Try
+                                      once.Dispose()
+                                  End Sub
+            once.Start()
+        End If
     End Sub
 
     ' Lets queued events, worker completions and timers run until done() is true or 20 s pass.

@@ -7,7 +7,9 @@ dotnet build ../src/PokemonDataCheckerBW2.vbproj -nologo -v q -clp:ErrorsOnly
 dotnet build Tests.vbproj -nologo -v q -clp:ErrorsOnly
 cd bin/Debug/net48
 set +e
-MONO_IOMAP=all mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" Tests.dll -parallel none -noshadow | tee /tmp/pdc-tests.log
+# The runner sits beside the tests, so Application.StartupPath is this folder, as for the program.
+cp "$HOME"/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* .
+MONO_IOMAP=all mono xunit.console.exe Tests.dll -parallel none -noshadow | tee /tmp/pdc-tests.log
 code=${PIPESTATUS[0]}
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' /tmp/pdc-tests.log |
   awk '{ print $1 - $2 - $3 - $4 " passed, " $2 + $3 " failed, " $4 " skipped" }'

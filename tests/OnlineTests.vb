@@ -1,0 +1,68 @@
+Imports System.IO
+
+''' <summary>
+''' Runs against the site stand-in that stubs/start.sh starts, with its files in stubs/data.
+''' </summary>
+Public Class OnlineTests
+
+    Private Shared Function Site(ParamArray parts As String()) As String
+        Dim folder = AppDomain.CurrentDomain.BaseDirectory
+        While Not Directory.Exists(Path.Combine(folder, "stubs"))
+            folder = Path.GetDirectoryName(folder.TrimEnd("/"c))
+        End While
+        Return Path.Combine({folder, "stubs", "data", "public_html"}.Concat(parts).ToArray())
+    End Function
+
+    <Fact>
+    Sub PublicListIsShownAndDownloads()
+        Ui.Run(Sub()
+                   Dim title = "Listed " & Date.Now.Ticks
+                   File.WriteAllBytes(Site("uploads", "lister " & title & ".pkm"), Records.Make(136))
+                   File.AppendAllText(Site("public.txt"), title & vbTab & "ftp://ftpuser@files.example/public_html/uploads/lister " & title & ".pkm" & vbTab & "Username: lister,A Pikachu" & vbTab & "lister" & vbTab & "pw \\n")
+                   Form1.Show()
+                   Ui.Steps.Enqueue(Sub()
+                                        Dim i = Publicpkm.CheckedListBox1.Items.IndexOf(title)
+                                        Publicpkm.CheckedListBox1.SelectedIndex = i
+                                        Assert.Equal("Username: lister" & Environment.NewLine & "A Pikachu", Publicpkm.TextBox1.Text)
+                                        Publicpkm.CheckedListBox1.SetItemChecked(i, True)
+                                        Publicpkm.Button1.PerformClick()
+                                        Publicpkm.Close()
+                                    End Sub)
+                   Form1.DownloadEventPkmToolStripMenuItem.PerformClick()
+                   Assert.Equal({"Download: Download completed " & title & ".pkm"}, Ui.Messages)
+                   Assert.Equal(Records.Make(136), File.ReadAllBytes(Path.Combine(Application.StartupPath, "Public", title & ".pkm")))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub PublicUploadSendsTheFileAndItsRecord()
+        Ui.Run(Sub()
+                   Dim title = "Uploaded " & Date.Now.Ticks
+                   Dim upload = Records.Save(Records.Make(220), title & ".pkm")
+                   Form1.Show()
+                   Ui.Steps.Enqueue(Sub() Publicpkm.Button2.PerformClick())
+                   Ui.Steps.Enqueue(Sub()
+                                        Pkmupload.TextBox1.Text = "uploader"
+                                        Pkmupload.TextBox4.Text = "pw"
+                                        Pkmupload.TextBox5.Text = title
+                                        Pkmupload.Button2.PerformClick()
+                                        Pkmupload.TextBox3.Text = "From a test"
+                                        Ui.Files.Enqueue(upload)
+                                        Pkmupload.Button1.PerformClick()
+                                    End Sub)
+                   Ui.Steps.Enqueue(Sub()
+                                        Ui.WaitFor(Function() Pkmupload.Button2.Enabled)
+                                        Pkmupload.Button2.PerformClick()
+                                        Pkmupload.Close()
+                                    End Sub)
+                   Ui.Steps.Enqueue(Sub()
+                                        Assert.Contains(title, Publicpkm.CheckedListBox1.Items.Cast(Of String))
+                                        Publicpkm.Close()
+                                    End Sub)
+                   Form1.DownloadEventPkmToolStripMenuItem.PerformClick()
+                   Assert.Equal({"Error: Missing info, add username, password, title, file and a description", "Upload: Upload complete, updating list"}, Ui.Messages)
+                   Assert.Equal(Records.Make(220), File.ReadAllBytes(Site("uploads", "uploader " & title & ".pkm")))
+                   Assert.Contains(title & vbTab & "ftp://ftpuser@files.example/public_html/uploads/uploader " & title & ".pkm" & vbTab & "Username: uploader,From a test,Pikachu,Nickname: PIKA\\FFFF", File.ReadAllText(Site("public.txt")))
+               End Sub)
+    End Sub
+End Class
