@@ -27,6 +27,12 @@ Module Ui
             worker.SetApartmentState(ApartmentState.STA)
             worker.IsBackground = True
             worker.Start()
+            ' The default forms, left to the finalizer at unload, fail in GDI+ and stall the runner's exit.
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Run(Sub()
+                                                                          For Each field In My.Forms.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public)
+                                                                              CType(field.GetValue(My.Forms), Form)?.Dispose()
+                                                                          Next
+                                                                      End Sub)
         End If
         Dim failure As Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
         Dim done As New ManualResetEventSlim()
