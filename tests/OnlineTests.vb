@@ -65,4 +65,67 @@ Public Class OnlineTests
                    Assert.Contains(title & vbTab & "ftp://ftpuser@files.example/public_html/uploads/uploader " & title & ".pkm" & vbTab & "Username: uploader,From a test,Pikachu,Nickname: PIKA\\FFFF", File.ReadAllText(Site("public.txt")))
                End Sub)
     End Sub
+    <Fact>
+    Sub RegisterThenLogInListsTheUsersPkm()
+        Ui.Run(Sub()
+                   Dim name = "user" & Date.Now.Ticks
+                   Form1.Show()
+                   Ui.Steps.Enqueue(Sub()
+                                        Login.TextBox1.Text = name
+                                        Login.TextBox2.Text = "secret"
+                                        Login.Button2.PerformClick()
+                                        Login.TextBox2.Text = "wrong"
+                                        Login.Button1.PerformClick()
+                                        Login.TextBox2.Text = "secret"
+                                        Login.Button1.PerformClick()
+                                    End Sub)
+                   Ui.Steps.Enqueue(Sub()
+                                        Assert.Equal("Username: " & name, Privatepkm.Label1.Text)
+                                        Privatepkm.Close()
+                                    End Sub)
+                   Form1.PrivatePkmToolStripMenuItem.PerformClick()
+                   Assert.Equal({"Register complete: Username registered, you can now login", "Login: Wrong username/password, if you haven't registered, use the register button"}, Ui.Messages)
+                   Assert.Contains(name & vbTab & "secret\\n", File.ReadAllText(Site("users.txt")))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub PrivateUploadDownloadAndDelete()
+        Ui.Run(Sub()
+                   Dim name = "owner" & Date.Now.Ticks
+                   File.AppendAllText(Site("users.txt"), name & vbTab & "pw\\n")
+                   Dim upload = Records.Save(Records.Make(220), name & ".pkm")
+                   Form1.Show()
+                   Ui.Steps.Enqueue(Sub()
+                                        Login.TextBox1.Text = name
+                                        Login.TextBox2.Text = "pw"
+                                        Login.Button1.PerformClick()
+                                    End Sub)
+                   Ui.Steps.Enqueue(Sub() Privatepkm.Button2.PerformClick())
+                   Ui.Steps.Enqueue(Sub()
+                                        Pkmprivateupload.TextBox5.Text = "Private Pika"
+                                        Pkmprivateupload.TextBox3.Text = "Mine"
+                                        Ui.Files.Enqueue(upload)
+                                        Pkmprivateupload.Button1.PerformClick()
+                                    End Sub)
+                   Ui.Steps.Enqueue(Sub()
+                                        Ui.WaitFor(Function() Pkmprivateupload.Button2.Enabled)
+                                        Pkmprivateupload.Button2.PerformClick()
+                                        Pkmprivateupload.Close()
+                                    End Sub)
+                   Ui.Steps.Enqueue(Sub()
+                                        Dim i = Privatepkm.CheckedListBox1.Items.IndexOf("Private Pika")
+                                        Privatepkm.CheckedListBox1.SetItemChecked(i, True)
+                                        Privatepkm.Button1.PerformClick()
+                                        Privatepkm.Button4.PerformClick()
+                                        Assert.DoesNotContain("Private Pika", Privatepkm.CheckedListBox1.Items.Cast(Of String))
+                                        Privatepkm.Close()
+                                    End Sub)
+                   Form1.PrivatePkmToolStripMenuItem.PerformClick()
+                   Assert.Equal({"Upload: Upload complete, updating list", "Download: Download completed Private Pika.pkm", "Delete Completed: Deleted Private Pika.pkm"}, Ui.Messages)
+                   Assert.Equal(Records.Make(220), File.ReadAllBytes(Path.Combine(Application.StartupPath, "Private", "Private Pika.pkm")))
+                   Assert.False(File.Exists(Site("private", name & " " & name & ".pkm")))
+                   Assert.DoesNotContain(name & " ", File.ReadAllText(Site("private", "privatepkm.txt")))
+               End Sub)
+    End Sub
 End Class
