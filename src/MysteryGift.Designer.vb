@@ -846,7 +846,7 @@ Partial Class MysteryGift
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1004, 420)
+        Me.ClientSize = New System.Drawing.Size(1004, 500)
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.MenuStrip1, Me.Label1, Me.ComboBox1, Me.Label2, Me.TextBox1, Me.Label3, Me.TextBox2, Me.Label4, Me.TextBox3, Me.CheckBox1, Me.Label5, Me.TextBox4, Me.Label6, Me.TextBox5, Me.Label7, Me.ComboBox9, Me.Label8, Me.TextBox6, Me.Panel1, Me.Label9, Me.ComboBox14, Me.Label10, Me.ComboBox15, Me.Label11, Me.ComboBox3, Me.Label12, Me.ComboBox11, Me.ComboBox6, Me.ComboBox7, Me.ComboBox8, Me.CheckBox12, Me.Label13, Me.ComboBox12, Me.Label14, Me.ComboBox13, Me.Label15, Me.TextBox7, Me.CheckBox2, Me.Label16, Me.ComboBox10, Me.Label17, Me.ComboBox2, Me.Label18, Me.ComboBox4, Me.Label19, Me.Panel2, Me.Label20, Me.ComboBox5, Me.CheckBox11, Me.Label21, Me.TextBox8, Me.Label22, Me.Label31, Me.Label23, Me.TextBox44, Me.CheckBox3, Me.Label24, Me.TextBox43, Me.CheckBox4, Me.Label25, Me.TextBox42, Me.CheckBox5, Me.Label26, Me.TextBox41, Me.CheckBox6, Me.Label27, Me.TextBox40, Me.CheckBox7, Me.Label28, Me.TextBox39, Me.CheckBox8, Me.Label29, Me.TextBox46, Me.CheckBox13, Me.Label30, Me.Panel3, Me.CheckBox10})
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "MysteryGift"
