@@ -1039,8 +1039,8 @@ Module Loadpkm
 
 
 
-                ' Everything from here runs with Form1.loaded False, after it was set True at
-                ' the start of the routine. The nature and shadow controls are assigned a
+                ' Everything from here runs with Form1.loaded False, after it was set True when
+                ' the file's size was accepted. The nature and shadow controls are assigned a
                 ' second time below, after this change.
                 Form1.loaded = False
                 Form1.ComboBox10.SelectedItem = hexbyte45

@@ -5,20 +5,12 @@ Imports System.IO
 ''' </summary>
 Public Class OnlineTests
 
-    Private Shared Function Site(ParamArray parts As String()) As String
-        Dim folder = AppDomain.CurrentDomain.BaseDirectory
-        While Not Directory.Exists(Path.Combine(folder, "stubs"))
-            folder = Path.GetDirectoryName(folder.TrimEnd("/"c))
-        End While
-        Return Path.Combine({folder, "stubs", "data", "public_html"}.Concat(parts).ToArray())
-    End Function
-
     <Fact>
     Sub PublicListIsShownAndDownloads()
         Ui.Run(Sub()
                    Dim title = "Listed " & Date.Now.Ticks
-                   File.WriteAllBytes(Site("uploads", "lister " & title & ".pkm"), Records.Make(136))
-                   File.AppendAllText(Site("public.txt"), title & vbTab & "ftp://ftpuser@files.example/public_html/uploads/lister " & title & ".pkm" & vbTab & "Username: lister,A Pikachu" & vbTab & "lister" & vbTab & "pw \\n")
+                   File.WriteAllBytes(SiteData("public_html", "uploads", "lister " & title & ".pkm"), Records.Make(136))
+                   File.AppendAllText(SiteData("public_html", "public.txt"), title & vbTab & "ftp://ftpuser@files.example/public_html/uploads/lister " & title & ".pkm" & vbTab & "Username: lister,A Pikachu" & vbTab & "lister" & vbTab & "pw \\n")
                    Form1.Show()
                    Ui.Steps.Enqueue(Sub()
                                         Dim i = Publicpkm.CheckedListBox1.Items.IndexOf(title)
@@ -61,8 +53,8 @@ Public Class OnlineTests
                                     End Sub)
                    Form1.DownloadEventPkmToolStripMenuItem.PerformClick()
                    Assert.Equal({"Error: Missing info, add username, password, title, file and a description", "Upload: Upload complete, updating list"}, Ui.Messages)
-                   Assert.Equal(Records.Make(220), File.ReadAllBytes(Site("uploads", "uploader " & title & ".pkm")))
-                   Assert.Contains(title & vbTab & "ftp://ftpuser@files.example/public_html/uploads/uploader " & title & ".pkm" & vbTab & "Username: uploader,From a test,Pikachu,Nickname: PIKA\\FFFF", File.ReadAllText(Site("public.txt")))
+                   Assert.Equal(Records.Make(220), File.ReadAllBytes(SiteData("public_html", "uploads", "uploader " & title & ".pkm")))
+                   Assert.Contains(title & vbTab & "ftp://ftpuser@files.example/public_html/uploads/uploader " & title & ".pkm" & vbTab & "Username: uploader,From a test,Pikachu,Nickname: PIKA\\FFFF", File.ReadAllText(SiteData("public_html", "public.txt")))
                End Sub)
     End Sub
     <Fact>
@@ -85,7 +77,7 @@ Public Class OnlineTests
                                     End Sub)
                    Form1.PrivatePkmToolStripMenuItem.PerformClick()
                    Assert.Equal({"Register complete: Username registered, you can now login", "Login: Wrong username/password, if you haven't registered, use the register button"}, Ui.Messages)
-                   Assert.Contains(name & vbTab & "secret\\n", File.ReadAllText(Site("users.txt")))
+                   Assert.Contains(name & vbTab & "secret\\n", File.ReadAllText(SiteData("public_html", "users.txt")))
                End Sub)
     End Sub
 
@@ -93,7 +85,7 @@ Public Class OnlineTests
     Sub PrivateUploadDownloadAndDelete()
         Ui.Run(Sub()
                    Dim name = "owner" & Date.Now.Ticks
-                   File.AppendAllText(Site("users.txt"), name & vbTab & "pw\\n")
+                   File.AppendAllText(SiteData("public_html", "users.txt"), name & vbTab & "pw\\n")
                    Dim upload = Records.Save(Records.Make(220), name & ".pkm")
                    Form1.Show()
                    Ui.Steps.Enqueue(Sub()
@@ -124,8 +116,8 @@ Public Class OnlineTests
                    Form1.PrivatePkmToolStripMenuItem.PerformClick()
                    Assert.Equal({"Upload: Upload complete, updating list", "Download: Download completed Private Pika.pkm", "Delete Completed: Deleted Private Pika.pkm"}, Ui.Messages)
                    Assert.Equal(Records.Make(220), File.ReadAllBytes(Path.Combine(Application.StartupPath, "Private", "Private Pika.pkm")))
-                   Assert.False(File.Exists(Site("private", name & " " & name & ".pkm")))
-                   Assert.DoesNotContain(name & " ", File.ReadAllText(Site("private", "privatepkm.txt")))
+                   Assert.False(File.Exists(SiteData("public_html", "private", name & " " & name & ".pkm")))
+                   Assert.DoesNotContain(name & " ", File.ReadAllText(SiteData("public_html", "private", "privatepkm.txt")))
                End Sub)
     End Sub
 End Class

@@ -52,6 +52,15 @@ Module Records
         Return file
     End Function
 
+    ' A path in the data of the site stand-in that stubs/start.sh starts.
+    Function SiteData(ParamArray parts As String()) As String
+        Dim folder = AppDomain.CurrentDomain.BaseDirectory
+        While Not Directory.Exists(Path.Combine(folder, "stubs"))
+            folder = Path.GetDirectoryName(folder.TrimEnd("/"c))
+        End While
+        Return Path.Combine({folder, "stubs", "data"}.Concat(parts).ToArray())
+    End Function
+
     ' Shows the main window, which fills its lists, and loads a file into it.
     Sub Load(file As String)
         If Not Form1.Visible Then Form1.Show()

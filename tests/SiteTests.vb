@@ -5,19 +5,11 @@ Imports System.IO
 ''' </summary>
 Public Class SiteTests
 
-    Private Shared Function Data(ParamArray parts As String()) As String
-        Dim folder = AppDomain.CurrentDomain.BaseDirectory
-        While Not Directory.Exists(Path.Combine(folder, "stubs"))
-            folder = Path.GetDirectoryName(folder.TrimEnd("/"c))
-        End While
-        Return Path.Combine({folder, "stubs", "data"}.Concat(parts).ToArray())
-    End Function
-
     <Fact>
     Sub ChatSendsALineAndShowsIt()
         Ui.Run(Sub()
                    Dim name = "chatter" & Date.Now.Ticks
-                   File.AppendAllText(Data("public_html", "users.txt"), name & vbTab & "pw\\n")
+                   File.AppendAllText(SiteData("public_html", "users.txt"), name & vbTab & "pw\\n")
                    Form1.Show()
                    Ui.Steps.Enqueue(Sub()
                                         Chatlogin.TextBox1.Text = name
@@ -35,8 +27,8 @@ Public Class SiteTests
                    Assert.Contains(name, Chat.ListBox1.Items.Cast(Of String))
                    Chat.Close()
                    Assert.Equal({"Login: Wrong username/password, if you haven't registered, go to private pokemon and register"}, Ui.Messages)
-                   Assert.Contains(name & " has leaved the chat\\n", File.ReadAllText(Data("public_html", "chat", "chat.txt")))
-                   Assert.DoesNotContain(name, File.ReadAllText(Data("public_html", "chat", "chatusers.txt")))
+                   Assert.Contains(name & " has leaved the chat\\n", File.ReadAllText(SiteData("public_html", "chat", "chat.txt")))
+                   Assert.DoesNotContain(name, File.ReadAllText(SiteData("public_html", "chat", "chatusers.txt")))
                End Sub)
     End Sub
 
@@ -44,7 +36,7 @@ Public Class SiteTests
     Sub ReportIsMailedWithItsPkm()
         Ui.Run(Sub()
                    Dim pkm = Records.Save(Records.Make(136), "report.pkm")
-                   Dim before = Directory.GetFiles(Data("mail")).Length
+                   Dim before = Directory.GetFiles(SiteData("mail")).Length
                    Form1.Show()
                    Ui.Steps.Enqueue(Sub()
                                         Report.RadioButton1.Checked = True
@@ -57,9 +49,9 @@ Public Class SiteTests
                                     End Sub)
                    Form1.SendMessageReportBugToolStripMenuItem.PerformClick()
                    Assert.Equal({"Name missing: Give a name"}, Ui.Messages)
-                   Dim mails = Directory.GetFiles(Data("mail"))
+                   Dim mails = Directory.GetFiles(SiteData("mail"))
                    Assert.Equal(before + 1, mails.Length)
-                   Dim mail = File.ReadAllText(Path.Combine(Data("mail"), mails.Length & ".eml"))
+                   Dim mail = File.ReadAllText(Path.Combine(SiteData("mail"), mails.Length & ".eml"))
                    Assert.Contains("Subject: Bug report", mail)
                    Assert.Contains("Name: Tester" & vbLf & "It broke", mail.Replace(vbCrLf, vbLf))
                    Assert.Contains(Convert.ToBase64String(Records.Make(136)).Substring(0, 60), mail)
