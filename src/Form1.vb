@@ -15,13 +15,14 @@ Public Class Form1
             ComboBox12.Items.Add(pkmid(i))
         Next
         For i = 0 To 626
-            If Not ComboBox3.Items.Contains(itemidcard(i)) Then ComboBox3.Items.Add(itemidcard(i))
+            Dim item As String = itemidcard(i)
+            If Not ComboBox3.Items.Contains(item) Then ComboBox3.Items.Add(item)
         Next
         For i = 0 To 559
             ComboBox5.Items.Add(moveid.b(i))
-            ComboBox6.Items.Add(moveid.b(i))
-            ComboBox7.Items.Add(moveid.b(i))
-            ComboBox8.Items.Add(moveid.b(i))
+        Next
+        For Each moves In {ComboBox6, ComboBox7, ComboBox8}
+            moves.Items.AddRange(ComboBox5.Items.Cast(Of Object).ToArray())
         Next
         specabchange()
         For Each code In Enumerable.Range(0, 144).Concat({2000, 30001, 30002, 30015, 40001, 40002, 40006, 40050, 40059, 40069, 60002})

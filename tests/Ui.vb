@@ -42,7 +42,7 @@ Module Ui
                      Steps.Clear()
                      stepFailure = Nothing
                      Dim closer As New Windows.Forms.Timer With {.Interval = 300}
-                     AddHandler closer.Tick, AddressOf CloseMessageBoxes
+                     AddHandler closer.Tick, AddressOf AnswerDialogs
                      closer.Start()
                      Try
                          job()
@@ -60,7 +60,7 @@ Module Ui
 
     ' Each tick does one thing: it records ("title: text") and closes the open message boxes, or
     ' gives a file dialog the next name, or runs the next step. A failed step closes the windows.
-    Private Sub CloseMessageBoxes(sender As Object, e As EventArgs)
+    Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         Dim open = Application.OpenForms.Cast(Of Form).ToList()
         Dim boxes = open.Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
         Dim dialog = open.FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
