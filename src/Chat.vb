@@ -12,7 +12,7 @@ Public Class Chat
         reserve = TextBox1.Text.Replace(Environment.NewLine, "")
 
         Dim request As WebRequest
-        request = WebRequest.Create("http://chat.example/chat/chatsend.php?w=" + user + ": " + TextBox1.Text.Replace(Environment.NewLine, "") + "\n")
+        request = WebRequest.Create("http://chat.example/chat/chatsend.php?w=" + Uri.EscapeDataString(user + ": " + TextBox1.Text.Replace(Environment.NewLine, "") + "\n"))
         request.Credentials = New NetworkCredential("chatuser", Form1.ftpass)
         request.Timeout = 3000
 

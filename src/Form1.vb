@@ -85,6 +85,14 @@ Public Class Form1
         If loaded = False Then genderratioupdate()
     End Sub
 
+    ' A typed nickname becomes TextBox2's 11 units, as Loadpkm shows a plain name, unless the
+    ' trash bytes are edited by hand.
+    Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs) Handles TextBox3.TextChanged
+        If loaded = False And ready = 1 And TextBox2.Enabled = False Then
+            TextBox2.Text = TextBox3.Text & "\FFFF" & String.Concat(Enumerable.Repeat("\0000", 10 - TextBox3.Text.Length))
+        End If
+    End Sub
+
     Private Sub TextBox4_TextChanged(sender As Object, e As EventArgs) Handles TextBox4.TextChanged
         If loaded = False And ready = 1 Then
             ready = 0
@@ -135,9 +143,11 @@ Public Class Form1
         Select Case gen
             Case 3
                 PID3gen.TextBox3.Text = TextBox14.Text
+                PID3gen.TextBox2.Text = TextBox13.Text
                 PID3gen.Show()
             Case 4
                 PID4gen.TextBox3.Text = TextBox14.Text
+                PID4gen.TextBox2.Text = TextBox13.Text
                 PID4gen.Show()
             Case Else
                 PID.ComboBox2.SelectedItem = ComboBox16.SelectedItem

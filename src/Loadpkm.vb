@@ -55,6 +55,7 @@ Module Loadpkm
 
             Case 136, 220
                 Form1.loaded = True
+                Form1.dwgen4 = ""
 
                 ' ComboBox14 starts disabled and showing "None" on every load. The branches
                 ' below only ever disable it again and never enable it.
@@ -562,9 +563,9 @@ Module Loadpkm
                     Form1.ready = 1
                 End If
 
-                ' Values without a case leave ver empty and leave Form1.gen and Form1.dwgen4
-                ' as the previous load set them. That gen then decides between trashbyte54 and
-                ' palpark. Gen 5 origins clear dwgen4 whatever holdnick is.
+                ' Values without a case leave ver empty and leave Form1.gen as the previous load
+                ' set it. That gen then decides between trashbyte54 and palpark. dwgen4 is
+                ' cleared when the load starts, and only a flagged gen 4 origin sets it.
                 Select Case trainsex
                     Case 1
                         ver = "Ruby"
@@ -897,11 +898,15 @@ Module Loadpkm
 
                 br.ReadByte()
                 Dim bit3, abnormal, bit6 As String
-                ' A 136-byte record has no battle block. Only the status box is reset, and
-                ' level, HP and the five stat boxes keep what the previous load showed.
+                ' A 136-byte record has no battle block. The status box is reset, the level is
+                ' worked out from the EXP, and HP and the five stat boxes keep what the previous
+                ' load showed. The Save dialog's type follows the size loaded.
                 If filelength < 220 Then
                     Form1.ComboBox18.SelectedItem = "None"
+                    levelcalc()
+                    Form1.SaveFileDialog1.FilterIndex = 2
                 Else
+                    Form1.SaveFileDialog1.FilterIndex = 1
                     ' Offset 0x88. Bits 0–2 hold a sleep count. Each later test overwrites
                     ' abnormal, so when several bits are set the last test wins, giving bit 7
                     ' the highest priority. Example: &H01 shows "Asleep 1 Turn(s)" and &H41

@@ -162,7 +162,7 @@ Public Class Login
         While textfile.Peek() <> -1
             Dim line As String = textfile.ReadLine()
             fields = line.Split(vbTab)
-            If fields(3).Contains(TextBox1.Text) Then
+            If fields(3) = TextBox1.Text Then
                 If dl = "" Then
                     dl = fields(0)
                 Else

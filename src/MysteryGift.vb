@@ -268,6 +268,7 @@ Partial Public Class MysteryGift
                 While (messagetemp < 11)
                     If (messagetemp = 0) Then
                         messagestr2 = messagestr
+                        messagestr = ""
                     Else
                         messagestr2 = infoRd.ReadUInt16()
                     End If
@@ -523,36 +524,42 @@ Partial Public Class MysteryGift
             If tsvc = "255" Then
                 CheckBox3.Checked = True
             Else
+                CheckBox3.Checked = False
                 TextBox44.Text = tsvc
             End If
 
             If tsvg = "255" Then
                 CheckBox4.Checked = True
             Else
+                CheckBox4.Checked = False
                 TextBox43.Text = tsvg
             End If
 
             If tsvp = "255" Then
                 CheckBox5.Checked = True
             Else
+                CheckBox5.Checked = False
                 TextBox42.Text = tsvp
             End If
 
             If tsvn = "255" Then
                 CheckBox6.Checked = True
             Else
+                CheckBox6.Checked = False
                 TextBox41.Text = tsvn
             End If
 
             If tsvm = "255" Then
                 CheckBox7.Checked = True
             Else
+                CheckBox7.Checked = False
                 TextBox40.Text = tsvm
             End If
 
             If tsvo = "255" Then
                 CheckBox8.Checked = True
             Else
+                CheckBox8.Checked = False
                 TextBox39.Text = tsvo
             End If
 

@@ -264,9 +264,11 @@ Public Class PID
             ElseIf Me.ProgressBar1.Value <> Me.ProgressBar1.Maximum Then
                 abilitychk = 0
                 PIDa = PIDgen.pids(ability, ratio)
-                Me.ProgressBar1.Value += 1
-                Me.Label3.Text = "Searching shiny PID " & (ProgressBar1.Value / ProgressBar1.Maximum) * 100 & "%" & vbTab & " No. of PID generated: " & Me.ProgressBar1.Value
-                Me.Label3.Refresh()
+                Me.Invoke(Sub()
+                              Me.ProgressBar1.Value += 1
+                              Me.Label3.Text = "Searching shiny PID " & (ProgressBar1.Value / ProgressBar1.Maximum) * 100 & "%" & vbTab & " No. of PID generated: " & Me.ProgressBar1.Value
+                              Me.Label3.Refresh()
+                          End Sub)
                 Do While abilitychk = 0
                     ar = PIDa.Split("/")
                     pidstr = ar(0)
@@ -292,39 +294,39 @@ Public Class PID
                 ' Setting idxor to 0 ends the loop. Clearing CheckBox1 makes the label and
                 ' Form1.CheckBox6 report a non-shiny result.
                 If Me.BackgroundWorker1.CancellationPending = True Then
-                    CheckBox1.Checked = False
+                    Me.Invoke(Sub() CheckBox1.Checked = False)
                     idxor = 0
-                    CheckBox1.Checked = False
+                    Me.Invoke(Sub() CheckBox1.Checked = False)
                     BackgroundWorker1.Dispose()
                 End If
 
             Else
                 ' Attempt cap reached: the last non-shiny candidate is used.
                 idxor = 0
-                CheckBox1.Checked = False
+                Me.Invoke(Sub() CheckBox1.Checked = False)
             End If
         Loop
 
         If CheckBox1.Checked = True Then
-            Me.Label3.Text = "PID found at " & (Me.ProgressBar1.Value / Me.ProgressBar1.Maximum) * 100 & "%" & vbTab & " PID No. " & Me.ProgressBar1.Value
+            Me.Invoke(Sub() Me.Label3.Text = "PID found at " & (Me.ProgressBar1.Value / Me.ProgressBar1.Maximum) * 100 & "%" & vbTab & " PID No. " & Me.ProgressBar1.Value)
         Else
-            Me.Label3.Text = "No shiny PID found, generating a normal PID"
+            Me.Invoke(Sub() Me.Label3.Text = "No shiny PID found, generating a normal PID")
         End If
 
         If Me.gender = "Male" Then
-            Form1.RadioButton1.Checked = 1
+            Me.Invoke(Sub() Form1.RadioButton1.Checked = 1)
         End If
 
         If Me.gender = "Female" Then
-            Form1.RadioButton2.Checked = 1
+            Me.Invoke(Sub() Form1.RadioButton2.Checked = 1)
         End If
 
         If Me.gender = "Unknown" Then
-            Form1.RadioButton3.Checked = 1
+            Me.Invoke(Sub() Form1.RadioButton3.Checked = 1)
         End If
 
         PIDa = CDec("&H" & PIDa)
-        TextBox1.Text = PIDa
+        Me.Invoke(Sub() TextBox1.Text = PIDa)
     End Sub
 
     ''' <summary>
@@ -338,8 +340,8 @@ Public Class PID
     End Sub
 
     Private Sub PID_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The DoWork handlers read and write controls from the worker thread. This turns off the
-        ' check that would throw on such calls.
+        ' The DoWork handlers read controls from the worker thread, and worker 2 writes them; the
+        ' shiny searches write through Invoke. This turns off the check that would throw on such calls.
         Control.CheckForIllegalCrossThreadCalls = False
         Dim str As String = Application.ProductVersion.Replace(".0", "")
 
@@ -585,9 +587,9 @@ Public Class PID
         Dim idstr9 As Long
         Dim count As Integer
 
-        ProgressBar1.Value = 0
-        ProgressBar1.Maximum = 544225
-        Label3.Text = "0%"
+        Me.Invoke(Sub() ProgressBar1.Value = 0)
+        Me.Invoke(Sub() ProgressBar1.Maximum = 544225)
+        Me.Invoke(Sub() Label3.Text = "0%")
         abilitychk = 0
         idxor6 = ""
         count = 0
@@ -659,7 +661,7 @@ Public Class PID
 
         ' Stops on a shiny match or once Maximum valid candidates have failed the shiny test.
         While (idxor1 = False And ProgressBar1.Value <> ProgressBar1.Maximum)
-            Label3.Text = "Searching shiny PID " & (ProgressBar1.Value / ProgressBar1.Maximum) * 100 & "%" & vbTab & " No. of valid PID generated: " & ProgressBar1.Value
+            Me.Invoke(Sub() Label3.Text = "Searching shiny PID " & (ProgressBar1.Value / ProgressBar1.Maximum) * 100 & "%" & vbTab & " No. of valid PID generated: " & ProgressBar1.Value)
             pidc = (rand.Next(0, 1) * 2147483648) + (de * 65536) + (rand.Next(0, 32766) * 65536) + rand.Next(0, 65535)
             pidnum = pidc Xor 65536
             idc = sid And 1
@@ -718,7 +720,7 @@ Public Class PID
                         idxor1 = True
 
                     Else
-                        ProgressBar1.Value += 1
+                        Me.Invoke(Sub() ProgressBar1.Value += 1)
                         idxor1 = False
                     End If
 
@@ -736,10 +738,10 @@ Public Class PID
         ' TextBox1 is left unchanged here, so the completed handler passes its previous text to
         ' Form1.
         If idxor1 = False And ProgressBar1.Maximum = ProgressBar1.Value Then
-            Label3.Text = "No shiny PID found"
+            Me.Invoke(Sub() Label3.Text = "No shiny PID found")
         Else
-            TextBox1.Text = pidnum
-            Label3.Text = "Shiny PID found at " & (ProgressBar1.Value / ProgressBar1.Maximum) * 100 & "%" & vbTab & " No. of valid PID generated: " & ProgressBar1.Value
+            Me.Invoke(Sub() TextBox1.Text = pidnum)
+            Me.Invoke(Sub() Label3.Text = "Shiny PID found at " & (ProgressBar1.Value / ProgressBar1.Maximum) * 100 & "%" & vbTab & " No. of valid PID generated: " & ProgressBar1.Value)
         End If
     End Sub
 

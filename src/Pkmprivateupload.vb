@@ -863,7 +863,7 @@ Public Class Pkmprivateupload
         Do While fileReader.Peek() <> -1
             line = fileReader.ReadLine()
             announceline = line.Split(ChrW(9))
-            If announceline(3).Contains(Privatepkm.user) Then
+            If announceline(3) = Privatepkm.user Then
                 If announcedll = "" Then
                     announcedll = announceline(0)
                 Else

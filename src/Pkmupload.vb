@@ -19,7 +19,7 @@ Public Class Pkmupload
         information = information.Replace(Environment.NewLine, ",") + "," + desc.Replace(Environment.NewLine, ",")
         pass = TextBox4.Text
         pkmtitle3 = TextBox5.Text
-        If user <> "" And TextBox3.Text <> "" And TextBox4.Text <> "" And TextBox5.Text <> "" Then
+        If user <> "" And TextBox2.Text <> "" And TextBox3.Text <> "" And TextBox4.Text <> "" And TextBox5.Text <> "" Then
             Webclient1.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
             Try
                 Webclient1.UploadFile("ftp://ftpuser@files.example/public_html/uploads/" + user + " " + OpenFileDialog1.SafeFileName, TextBox2.Text)
@@ -29,7 +29,7 @@ Public Class Pkmupload
             End Try
             Dim no As String = wc + pkmtitle3 + vbTab + "ftp://ftpuser@files.example/public_html/uploads/" + user + " " + OpenFileDialog1.SafeFileName + vbTab + "Username: " + user + "," + information + vbTab + user + vbTab + pass + " \n"
 
-            Dim toitd As System.Net.WebRequest = System.Net.WebRequest.Create("http://files.example/post.php?w=" + no)
+            Dim toitd As System.Net.WebRequest = System.Net.WebRequest.Create("http://files.example/post.php?w=" + Uri.EscapeDataString(no))
             toitd.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
             toitd.GetResponse().Close()
             MsgBox("Upload complete, updating list", , "Upload")
@@ -338,16 +338,13 @@ Public Class Pkmupload
             gender = ""
 
 
-            If friend1 = 0 Then
+            If friend1 = False And friend2 = False Then
                 'male
                 gender = "Male"
-
+            ElseIf friend2 = True Then
+                gender = "Genderless"
             Else
-                If friend2 = 1 Then
-                    gender = "Genderless"
-                Else
-                    gender = "Female"
-                End If
+                gender = "Female"
             End If
             nextegg = readpkm.ReadByte
 

@@ -52,7 +52,7 @@ Public Class Privatepkm
                                 k += 1
                             End If
                         Catch ex As Exception
-
+                            k += 1
                         End Try
                     End If
                     i = -1
@@ -161,7 +161,7 @@ Public Class Privatepkm
         While sr.Peek <> -1
             line = sr.ReadLine.Split(vbTab)
 
-            If line(3).Contains(new_user) Then
+            If line(3) = new_user Then
                 If new_dl = "" Then
                     new_dl = line(0)
                 Else

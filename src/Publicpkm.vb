@@ -48,7 +48,7 @@ Public Class Publicpkm
                                 k += 1
                             End If
                         Catch ex As Exception
-
+                            k += 1
                         End Try
                     End If
                     i = -1

@@ -1644,7 +1644,7 @@ Module moveid
             moveName = "Leaf Tornado"
         End If
         If move = 537 Then
-            moveName = "Streamroller"
+            moveName = "Steamroller"
         End If
         If move = 538 Then
             moveName = "Cotton Guard"
@@ -3363,7 +3363,7 @@ Module moveid
         If move = "Leaf Tornado" Then
             moveId = "536"
         End If
-        If move = "Streamroller" Then
+        If move = "Steamroller" Then
             moveId = "537"
         End If
         If move = "Cotton Guard" Then

@@ -36,8 +36,14 @@ Public Class MainWindowTests
                    Assert.Equal("20", Form1.TextBox4.Text)
                    Assert.Equal("8000", Form1.TextBox16.Text)
                    Assert.False(Form1.loaded)
-                   Records.Load(Records.Save(Records.Make(136)))
+                   Assert.Equal(1, Form1.SaveFileDialog1.FilterIndex)
+                   ' A box record has no level byte: level 30 comes from its 27000 EXP.
+                   Dim box = Records.Make(136)
+                   Array.Copy(BitConverter.GetBytes(27000UI), 0, box, &H10, 4)
+                   Records.Load(Records.Save(box))
                    Assert.Equal("None", Form1.ComboBox18.SelectedItem)
+                   Assert.Equal("30", Form1.TextBox4.Text)
+                   Assert.Equal(2, Form1.SaveFileDialog1.FilterIndex)
                End Sub)
     End Sub
 End Class
@@ -86,6 +92,11 @@ Public Class FileTests
                    Form1.SaveFileDialog1.FilterIndex = 2
                    Savepkm.savepkm()
                    Assert.Equal(original.Take(136), File.ReadAllBytes(Form1.SaveFileDialog1.FileName))
+                   Form1.TextBox3.Text = "Foxy"
+                   Assert.Equal("Foxy\FFFF\0000\0000\0000\0000\0000\0000", Form1.TextBox2.Text)
+                   Savepkm.savepkm()
+                   Dim saved = File.ReadAllBytes(Form1.SaveFileDialog1.FileName)
+                   Assert.Equal({&H46US, &H6FUS, &H78US, &H79US, &HFFFFUS, 0US, 0US, 0US, 0US, 0US, 0US}, Enumerable.Range(0, 11).Select(Function(n) BitConverter.ToUInt16(saved, &H48 + 2 * n)))
                End Sub)
     End Sub
 
@@ -147,6 +158,22 @@ Public Class EditingTests
                    Form1.Button1.PerformClick()
                    Assert.Equal({"Legality Analysis: Ability: Valid" & vbLf & "Location met: Valid" & vbLf & "DW ability on a gen 3/4 pkm: Valid",
                                  "Moveset Analysis: Thunderbolt: 15 PP, 15 PP" & vbLf & "Quick Attack: 30 PP, 30 PP" & vbLf & "None: 0 PP, 0 PP" & vbLf & "None: 0 PP, 0 PP" & vbLf}, Ui.Messages)
+                   ' Move 537 in the third slot, with its 20 PP.
+                   Dim steamroller = Records.Make(220)
+                   Array.Copy(BitConverter.GetBytes(537US), 0, steamroller, &H2C, 2)
+                   steamroller(&H32) = 20
+                   Records.Load(Records.Save(steamroller))
+                   Form1.Button1.PerformClick()
+                   Assert.Contains("Steamroller: 20 PP, 20 PP", Ui.Messages.Last())
+                   ' A flagged Heart Gold record, then an unflagged Platinum one.
+                   Dim flagged = Records.Make(220, origin:=7)
+                   flagged(&H42) = 1
+                   Records.Load(Records.Save(flagged))
+                   Form1.LegalityAnalysisToolStripMenuItem.PerformClick()
+                   Assert.EndsWith("DW ability on a gen 3/4 pkm: Invalid", Ui.Messages.Last())
+                   Records.Load(Records.Save(Records.Make(220, origin:=12)))
+                   Form1.LegalityAnalysisToolStripMenuItem.PerformClick()
+                   Assert.EndsWith("DW ability on a gen 3/4 pkm: Valid", Ui.Messages.Last())
                End Sub)
     End Sub
 End Class

@@ -30,15 +30,16 @@ Public Class OnlineTests
     Sub PublicUploadSendsTheFileAndItsRecord()
         Ui.Run(Sub()
                    Dim title = "Uploaded " & Date.Now.Ticks
-                   Dim upload = Records.Save(Records.Make(220), title & ".pkm")
+                   ' A genderless record, posted first without its file.
+                   Dim upload = Records.Save(Records.Make(220, &H4), title & ".pkm")
                    Form1.Show()
                    Ui.Steps.Enqueue(Sub() Publicpkm.Button2.PerformClick())
                    Ui.Steps.Enqueue(Sub()
                                         Pkmupload.TextBox1.Text = "uploader"
                                         Pkmupload.TextBox4.Text = "pw"
                                         Pkmupload.TextBox5.Text = title
+                                        Pkmupload.TextBox3.Text = "From a C# test"
                                         Pkmupload.Button2.PerformClick()
-                                        Pkmupload.TextBox3.Text = "From a test"
                                         Ui.Files.Enqueue(upload)
                                         Pkmupload.Button1.PerformClick()
                                     End Sub)
@@ -53,8 +54,11 @@ Public Class OnlineTests
                                     End Sub)
                    Form1.DownloadEventPkmToolStripMenuItem.PerformClick()
                    Assert.Equal({"Error: Missing info, add username, password, title, file and a description", "Upload: Upload complete, updating list"}, Ui.Messages)
-                   Assert.Equal(Records.Make(220), File.ReadAllBytes(SiteData("public_html", "uploads", "uploader " & title & ".pkm")))
-                   Assert.Contains(title & vbTab & "ftp://ftpuser@files.example/public_html/uploads/uploader " & title & ".pkm" & vbTab & "Username: uploader,From a test,Pikachu,Nickname: PIKA\\FFFF", File.ReadAllText(SiteData("public_html", "public.txt")))
+                   Assert.Equal(Records.Make(220, &H4), File.ReadAllBytes(SiteData("public_html", "uploads", "uploader " & title & ".pkm")))
+                   Dim list = File.ReadAllText(SiteData("public_html", "public.txt"))
+                   Assert.Contains(title & vbTab & "ftp://ftpuser@files.example/public_html/uploads/uploader " & title & ".pkm" & vbTab & "Username: uploader,From a C# test,Pikachu,Nickname: PIKA\\FFFF", list)
+                   Assert.Contains(",Gender: Genderless,", list)
+                   Assert.Contains(vbTab & "uploader" & vbTab & "pw \\n", list)
                End Sub)
     End Sub
     <Fact>
@@ -87,13 +91,19 @@ Public Class OnlineTests
                    Dim name = "owner" & Date.Now.Ticks
                    File.AppendAllText(SiteData("public_html", "users.txt"), name & vbTab & "pw\\n")
                    Dim upload = Records.Save(Records.Make(220), name & ".pkm")
+                   ' A record of a user whose name holds this one's, never shown to this one.
+                   File.AppendAllText(SiteData("public_html", "private", "privatepkm.txt"), "Other Pika" & vbTab & "ftp://uploaduser@files.example/public_html/private/other.pkm" & vbTab & "Username: " & name & "ley,Theirs" & vbTab & name & "ley" & vbTab & "1234 \\n")
+                   Dim others = Function() Privatepkm.CheckedListBox1.Items.Contains("Other Pika")
                    Form1.Show()
                    Ui.Steps.Enqueue(Sub()
                                         Login.TextBox1.Text = name
                                         Login.TextBox2.Text = "pw"
                                         Login.Button1.PerformClick()
                                     End Sub)
-                   Ui.Steps.Enqueue(Sub() Privatepkm.Button2.PerformClick())
+                   Ui.Steps.Enqueue(Sub()
+                                        Assert.False(others())
+                                        Privatepkm.Button2.PerformClick()
+                                    End Sub)
                    Ui.Steps.Enqueue(Sub()
                                         Pkmprivateupload.TextBox5.Text = "Private Pika"
                                         Pkmprivateupload.TextBox3.Text = "Mine"
@@ -106,11 +116,13 @@ Public Class OnlineTests
                                         Pkmprivateupload.Close()
                                     End Sub)
                    Ui.Steps.Enqueue(Sub()
+                                        Assert.False(others())
                                         Dim i = Privatepkm.CheckedListBox1.Items.IndexOf("Private Pika")
                                         Privatepkm.CheckedListBox1.SetItemChecked(i, True)
                                         Privatepkm.Button1.PerformClick()
                                         Privatepkm.Button4.PerformClick()
                                         Assert.DoesNotContain("Private Pika", Privatepkm.CheckedListBox1.Items.Cast(Of String))
+                                        Assert.False(others())
                                         Privatepkm.Close()
                                     End Sub)
                    Form1.PrivatePkmToolStripMenuItem.PerformClick()

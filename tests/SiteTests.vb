@@ -19,11 +19,11 @@ Public Class SiteTests
                                         Chatlogin.Button1.PerformClick()
                                     End Sub)
                    Form1.ChatToolStripMenuItem.PerformClick()
-                   Chat.TextBox1.Text = "Hello from " & name
+                   Chat.TextBox1.Text = "C# and 50% from " & name
                    Chat.Button1.PerformClick()
                    Assert.Equal("", Chat.TextBox1.Text)
-                   Ui.WaitFor(Function() Chat.RichTextBox1.Text.Contains(name & ": Hello from " & name) And Chat.ListBox1.Items.Contains(name))
-                   Assert.Contains(name & " has entered the chat" & vbLf & name & ": Hello from " & name & vbLf, Chat.RichTextBox1.Text)
+                   Ui.WaitFor(Function() Chat.RichTextBox1.Text.Contains(name & ": C# and 50% from " & name) And Chat.ListBox1.Items.Contains(name))
+                   Assert.Contains(name & " has entered the chat" & vbLf & name & ": C# and 50% from " & name & vbLf, Chat.RichTextBox1.Text)
                    Assert.Contains(name, Chat.ListBox1.Items.Cast(Of String))
                    Chat.Close()
                    Assert.Equal({"Login: Wrong username/password, if you haven't registered, go to private pokemon and register"}, Ui.Messages)

@@ -16,11 +16,20 @@ Public Class ToolTests
                    Dim pidnum = CUInt(Form1.TextBox1.Text)
                    Assert.Equal(1UI, (pidnum >> 16) And 1UI)
                    Assert.InRange(pidnum And 255UI, 0UI, 128UI)
+                   ' The shiny search runs to its end and writes a shiny PID back.
+                   PID.CheckBox1.Checked = True
+                   PID.Button1.PerformClick()
+                   Ui.WaitFor(Function() PID.Button1.Enabled)
+                   Assert.True(Form1.CheckBox6.Checked)
+                   Assert.StartsWith("Shiny PID found at", PID.Label3.Text)
+                   pidnum = CUInt(Form1.TextBox1.Text)
+                   Assert.InRange((pidnum >> 16) Xor (pidnum And &HFFFFUI) Xor 12345UI Xor 54321UI, 0UI, 8UI)
                    PID.Close()
                    Records.Load(Records.Save(Records.Make(220, origin:=10)))
                    Form1.Button2.PerformClick()
                    Assert.True(PID4gen.Visible)
                    Assert.Equal("12345", PID4gen.TextBox3.Text)
+                   Assert.Equal("54321", PID4gen.TextBox2.Text)
                    PID4gen.Close()
                    Records.Load(Records.Save(Records.Make(220, origin:=1)))
                    Form1.Button2.PerformClick()
@@ -69,7 +78,7 @@ Public Class ToolTests
                        .ComboBox8.SelectedItem = "None"
                        .ComboBox12.SelectedItem = "Pikachu"
                        .ComboBox13.SelectedItem = "English"
-                       .TextBox7.Text = ""
+                       .TextBox7.Text = "EVEE"
                        .ComboBox10.SelectedItem = "Random"
                        .ComboBox2.SelectedItem = "Female"
                        .ComboBox4.SelectedItem = "1"
@@ -88,6 +97,10 @@ Public Class ToolTests
                        Assert.Equal(204L, New FileInfo(card).Length)
                        .ComboBox12.SelectedItem = "Bulbasaur"
                        .ComboBox14.SelectedItem = "Country Ribbon"
+                       ' As a card with random IVs leaves them.
+                       For Each random In { .CheckBox3, .CheckBox4, .CheckBox5, .CheckBox6, .CheckBox7, .CheckBox8}
+                           random.Checked = True
+                       Next
                        .TextBox1.Text = ""
                        Ui.Files.Enqueue(card)
                        .LoadCardToolStripMenuItem.PerformClick()
@@ -99,6 +112,12 @@ Public Class ToolTests
                        Assert.Equal("Female", .ComboBox2.SelectedItem)
                        Assert.Equal("Nuvema Town", .ComboBox5.SelectedItem)
                        Assert.Equal("ASH", .TextBox46.Text)
+                       Assert.False(.CheckBox3.Checked Or .CheckBox8.Checked)
+                       Dim again = Path.Combine(Path.GetTempPath(), "pdc-tests", "again.pgf")
+                       File.Delete(again)
+                       Ui.Files.Enqueue(again)
+                       .SaveCardToolStripMenuItem.PerformClick()
+                       Assert.Equal(File.ReadAllBytes(card), File.ReadAllBytes(again))
                        .Close()
                    End With
                End Sub)

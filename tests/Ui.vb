@@ -94,12 +94,13 @@ Module Ui
         End If
     End Sub
 
-    ' Lets queued events, worker completions and timers run until done() is true or 20 s pass.
+    ' Lets queued events, worker completions and timers run until done() is true or 20 s pass,
+    ' without sleeping, so that a worker's Invoke is answered at once.
     Sub WaitFor(done As Func(Of Boolean))
         Dim limit = Date.Now.AddSeconds(20)
         While Not done() And Date.Now < limit
             Application.DoEvents()
-            Thread.Sleep(20)
+            Thread.Sleep(0)
         End While
     End Sub
 End Module
