@@ -587,9 +587,11 @@ Public Class PID
         Dim idstr9 As Long
         Dim count As Integer
 
-        Me.Invoke(Sub() ProgressBar1.Value = 0)
-        Me.Invoke(Sub() ProgressBar1.Maximum = 544225)
-        Me.Invoke(Sub() Label3.Text = "0%")
+        Me.Invoke(Sub()
+                      ProgressBar1.Value = 0
+                      ProgressBar1.Maximum = 544225
+                      Label3.Text = "0%"
+                  End Sub)
         abilitychk = 0
         idxor6 = ""
         count = 0
@@ -740,8 +742,10 @@ Public Class PID
         If idxor1 = False And ProgressBar1.Maximum = ProgressBar1.Value Then
             Me.Invoke(Sub() Label3.Text = "No shiny PID found")
         Else
-            Me.Invoke(Sub() TextBox1.Text = pidnum)
-            Me.Invoke(Sub() Label3.Text = "Shiny PID found at " & (ProgressBar1.Value / ProgressBar1.Maximum) * 100 & "%" & vbTab & " No. of valid PID generated: " & ProgressBar1.Value)
+            Me.Invoke(Sub()
+                          TextBox1.Text = pidnum
+                          Label3.Text = "Shiny PID found at " & (ProgressBar1.Value / ProgressBar1.Maximum) * 100 & "%" & vbTab & " No. of valid PID generated: " & ProgressBar1.Value
+                      End Sub)
         End If
     End Sub
 
