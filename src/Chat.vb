@@ -60,7 +60,7 @@ Public Class Chat
         Dim date11 As String
         webclient1.Credentials = New NetworkCredential("chatuser", Form1.ftpass)
         Dim updateread = "ftp://chatuser@chat.example/public_html/chat/chatusers.txt"
-        date11 = webclient1.DownloadString(updateread).Replace(user + "\\n", "")
+        date11 = String.Join("\\n", webclient1.DownloadString(updateread).Split({"\\n"}, StringSplitOptions.None).Where(Function(entry) entry <> user))
         webclient1.UploadString("ftp://chatuser@chat.example/public_html/chat/chatusers.txt", date11)
 
     End Sub

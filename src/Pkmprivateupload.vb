@@ -805,7 +805,7 @@ Public Class Pkmprivateupload
         Do While Privatepkm.codes.Contains(randomized)
             randomized = SecureNext(generator, 999999)
         Loop
-        If TextBox3.Text <> "" And TextBox5.Text <> "" Then
+        If TextBox2.Text <> "" And TextBox3.Text <> "" And TextBox5.Text <> "" Then
 
             webclient1.Credentials = New System.Net.NetworkCredential("uploaduser", Form1.ftpass)
             Try

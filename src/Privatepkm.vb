@@ -127,7 +127,7 @@ Public Class Privatepkm
                             MsgBox("Deleted " & files, , "Delete Completed")
                             k += 1
                         Catch ex As Exception
-
+                            k += 1
                         End Try
                     End If
                     j = -1

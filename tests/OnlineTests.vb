@@ -94,6 +94,8 @@ Public Class OnlineTests
                    ' A record of a user whose name holds this one's, never shown to this one.
                    File.AppendAllText(SiteData("public_html", "private", "privatepkm.txt"), "Other Pika" & vbTab & "ftp://uploaduser@files.example/public_html/private/other.pkm" & vbTab & "Username: " & name & "ley,Theirs" & vbTab & name & "ley" & vbTab & "1234 \\n")
                    Dim others = Function() Privatepkm.CheckedListBox1.Items.Contains("Other Pika")
+                   ' One of this user's own, whose file is no longer on the site.
+                   File.AppendAllText(SiteData("public_html", "private", "privatepkm.txt"), "Gone Pika" & vbTab & "ftp://uploaduser@files.example/public_html/private/" & name & " gone.pkm" & vbTab & "Username: " & name & ",Gone" & vbTab & name & vbTab & "4321 \\n")
                    Form1.Show()
                    Ui.Steps.Enqueue(Sub()
                                         Login.TextBox1.Text = name
@@ -107,6 +109,8 @@ Public Class OnlineTests
                    Ui.Steps.Enqueue(Sub()
                                         Pkmprivateupload.TextBox5.Text = "Private Pika"
                                         Pkmprivateupload.TextBox3.Text = "Mine"
+                                        Pkmprivateupload.Button2.PerformClick()
+                                        Assert.DoesNotContain("Username: " & name & ",Mine", File.ReadAllText(SiteData("public_html", "private", "privatepkm.txt")))
                                         Ui.Files.Enqueue(upload)
                                         Pkmprivateupload.Button1.PerformClick()
                                     End Sub)
@@ -120,13 +124,14 @@ Public Class OnlineTests
                                         Dim i = Privatepkm.CheckedListBox1.Items.IndexOf("Private Pika")
                                         Privatepkm.CheckedListBox1.SetItemChecked(i, True)
                                         Privatepkm.Button1.PerformClick()
+                                        Privatepkm.CheckedListBox1.SetItemChecked(Privatepkm.CheckedListBox1.Items.IndexOf("Gone Pika"), True)
                                         Privatepkm.Button4.PerformClick()
                                         Assert.DoesNotContain("Private Pika", Privatepkm.CheckedListBox1.Items.Cast(Of String))
                                         Assert.False(others())
                                         Privatepkm.Close()
                                     End Sub)
                    Form1.PrivatePkmToolStripMenuItem.PerformClick()
-                   Assert.Equal({"Upload: Upload complete, updating list", "Download: Download completed Private Pika.pkm", "Delete Completed: Deleted Private Pika.pkm"}, Ui.Messages)
+                   Assert.Equal({"Error: Missing info, add username, password, title, file and a description", "Upload: Upload complete, updating list", "Download: Download completed Private Pika.pkm", "Delete Completed: Deleted Private Pika.pkm"}, Ui.Messages)
                    Assert.Equal(Records.Make(220), File.ReadAllBytes(Path.Combine(Application.StartupPath, "Private", "Private Pika.pkm")))
                    Assert.False(File.Exists(SiteData("public_html", "private", name & " " & name & ".pkm")))
                    Assert.DoesNotContain(name & " ", File.ReadAllText(SiteData("public_html", "private", "privatepkm.txt")))

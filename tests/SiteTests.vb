@@ -10,6 +10,7 @@ Public Class SiteTests
         Ui.Run(Sub()
                    Dim name = "chatter" & Date.Now.Ticks
                    File.AppendAllText(SiteData("public_html", "users.txt"), name & vbTab & "pw\\n")
+                   File.AppendAllText(SiteData("public_html", "chat", "chatusers.txt"), "fl" & name & "\\n")
                    Form1.Show()
                    Ui.Steps.Enqueue(Sub()
                                         Chatlogin.TextBox1.Text = name
@@ -28,7 +29,9 @@ Public Class SiteTests
                    Chat.Close()
                    Assert.Equal({"Login: Wrong username/password, if you haven't registered, go to private pokemon and register"}, Ui.Messages)
                    Assert.Contains(name & " has leaved the chat\\n", File.ReadAllText(SiteData("public_html", "chat", "chat.txt")))
-                   Assert.DoesNotContain(name, File.ReadAllText(SiteData("public_html", "chat", "chatusers.txt")))
+                   Dim users = File.ReadAllText(SiteData("public_html", "chat", "chatusers.txt"))
+                   Assert.Contains("fl" & name & "\\n", users)
+                   Assert.DoesNotContain(name, users.Replace("fl" & name, ""))
                End Sub)
     End Sub
 

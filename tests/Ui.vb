@@ -59,7 +59,8 @@ Module Ui
     End Sub
 
     ' Each tick does one thing: it records ("title: text") and closes the open message boxes, or
-    ' gives a file dialog the next name, or runs the next step. A failed step closes the windows.
+    ' gives a file dialog the next name, or runs the next step. After a failed step, each tick closes
+    ' the newest window, so that nested dialogs unwind in turn.
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         Dim open = Application.OpenForms.Cast(Of Form).ToList()
         Dim boxes = open.Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
@@ -73,6 +74,8 @@ Module Ui
         ElseIf dialog IsNot Nothing And Files.Count > 0 Then
             dialog.Controls.OfType(Of ComboBox).Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = Files.Dequeue()
             dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" Or b.Text = "Save").PerformClick()
+        ElseIf stepFailure IsNot Nothing Then
+            open.LastOrDefault(Function(f) Not TypeOf f Is Form1)?.Close()
         ElseIf dialog Is Nothing And Steps.Count > 0 Then
             ' A timer of its own, as a timer does not tick again while its handler runs.
             Dim [step] = Steps.Dequeue()
@@ -84,9 +87,6 @@ Module Ui
                                       Catch ex As Exception
                                           stepFailure = Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
                                           Steps.Clear()
-                                          For Each window In Application.OpenForms.Cast(Of Form).Where(Function(f) Not TypeOf f Is Form1).ToList()
-                                              window.Close()
-                                          Next
                                       End Try
                                       once.Dispose()
                                   End Sub
