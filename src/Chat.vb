@@ -73,7 +73,12 @@ Public Class Chat
 
         webclient1.Credentials = New NetworkCredential("chatuser", Form1.ftpass)
         Dim updateread = "ftp://chatuser@chat.example/public_html/chat/chat.txt"
-        RichTextBox1.Text = webclient1.DownloadString(updateread).Replace("\\n", Environment.NewLine)
+        ' A failed read leaves the chat as it was until the next tick.
+        Try
+            RichTextBox1.Text = webclient1.DownloadString(updateread).Replace("\\n", Environment.NewLine)
+        Catch ex As Exception
+            Exit Sub
+        End Try
         RichTextBox1.Select(RichTextBox1.TextLength, 0)
         TextBox1.Focus()
 
@@ -111,9 +116,13 @@ Public Class Chat
         webclient1.Credentials = New NetworkCredential("chatuser", Form1.ftpass)
         Dim updateread = "ftp://chatuser@chat.example/public_html/chat/chatusers.txt"
         Dim date12 As String
-        date12 = webclient1.DownloadString(updateread).Replace("\\n", Environment.NewLine)
+        Try
+            date12 = webclient1.DownloadString(updateread).Replace("\\n", Environment.NewLine)
+        Catch ex As Exception
+            Exit Sub
+        End Try
 
-        Dim toks As [String]() = date12.Split(New Char() {CChar(Environment.NewLine)})
+        Dim toks As [String]() = date12.Split({Environment.NewLine}, StringSplitOptions.None)
         Dim yuu As Integer
         yuu = 0
 

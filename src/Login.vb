@@ -50,7 +50,7 @@ Public Class Login
                 MsgBox("Username alredy exists", , "Register")
 
             Else
-                Dim ua As String = TextBox1.Text & vbTab & TextBox2.Text & "\n"
+                Dim ua As String = TextBox1.Text.Replace(vbTab, " ") & vbTab & TextBox2.Text.Replace(vbTab, " ") & "\n"
                 Dim request As WebRequest = WebRequest.Create("http://pkmhost.example/register.php?w=" & Uri.EscapeDataString(ua))
                 request.Credentials = New NetworkCredential("siteuser", Form1.ftpass)
                 Dim response As WebResponse = request.GetResponse()
@@ -157,8 +157,8 @@ Public Class Login
         Dim userr As String = TextBox1.Text
         dl = ""
         link = ""
-        info = ""
-        codes = ""
+        info = Nothing
+        codes = Nothing
         While textfile.Peek() <> -1
             Dim line As String = textfile.ReadLine()
             fields = line.Split(vbTab)
@@ -174,22 +174,22 @@ Public Class Login
                     link = link & vbTab & fields(1)
                 End If
                 If fields(2) <> "" Then
-                    If info = "" Then
+                    If info Is Nothing Then
                         info = fields(2).Replace(",", Environment.NewLine)
                     Else
                         info = info & vbTab & fields(2).Replace(",", Environment.NewLine)
                     End If
-                    If fields(3) <> "" Then
-                        If codes = "" Then
-                            codes = fields(4)
-                        Else
-                            codes = codes & vbTab & fields(4)
-                        End If
+                Else
+                    info = If(info Is Nothing, "", info & vbTab)
+                End If
+                If fields.Length > 4 AndAlso fields(4) <> "" Then
+                    If codes Is Nothing Then
+                        codes = fields(4)
                     Else
-                        codes = codes & vbTab
+                        codes = codes & vbTab & fields(4)
                     End If
                 Else
-                    info = info & vbTab
+                    codes = If(codes Is Nothing, "", codes & vbTab)
                 End If
             End If
         End While
@@ -197,8 +197,8 @@ Public Class Login
         My.Computer.FileSystem.DeleteFile("ppkm.txt")
         Privatepkm.dl = dl.Split(vbTab)
         Privatepkm.link = link.Split(vbTab)
-        Privatepkm.info = info.Split(vbTab)
-        Privatepkm.codes = codes.Split(vbTab)
+        Privatepkm.info = (info & "").Split(vbTab)
+        Privatepkm.codes = (codes & "").Split(vbTab)
 
         loca = 0
         While loca < Privatepkm.dl.Length

@@ -12,7 +12,7 @@ Public Class Nicktrashbytes
         counter = TextBox1.Text.Length + 1
         nick_count = TextBox2.Text.Length + 1
         '# While counter is less than 11 add line
-        If counter >= nick_count And counter >= gen5gen4 Then
+        If counter >= nick_count And (counter >= gen5gen4 Or Form1.gen = 5) Then
             ' Ten character slots plus the FFFF terminator in slot 11, matching MaxLength 10. With
             ' a 7-letter ComboBox12 text, "Sparkyy" gives Sparkyy\FFFF\0000\0000\FFFF.
             While counter < 11

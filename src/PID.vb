@@ -47,10 +47,10 @@ Public Class PID
 
                 'Dual ability check
                 If ability = "DW" Then
-                    ability = rand.Next(0, 1)
+                    ability = rand.Next(0, 2)
 
                 ElseIf pokestr = "Shaymin Land Form" Or pokestr = "Shaymin Sky Form" Or pokestr = "Giratina Altered Form" Or pokestr = "Giratina Origin Form" Or pokestr = "Tornadus Incarnate" Or pokestr = "Thundurus Incarnate" Or pokestr = "Landorus Incarnate" Or pokestr = "Thundurus Therian" Or pokestr = "Tornadus Therian" Or pokestr = "Landorus Therian" Then
-                    ability = rand.Next(0, 1)
+                    ability = rand.Next(0, 2)
                 End If
 
                 ' ComboBox2 items "0" and "1" convert to numbers here. "DW" must be replaced above
@@ -97,7 +97,7 @@ Public Class PID
                 End If
 
                 If RadioButton1.Checked = True Then
-                    If ratio = 254 Then
+                    If ratio = 254 Or ratio = 255 Then
                         ratio = rand.Next(0, 255)
                     Else
                         ' Random.Next excludes its upper bound. For 75/25 (64) this gives 65..254,
@@ -340,8 +340,8 @@ Public Class PID
     End Sub
 
     Private Sub PID_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The DoWork handlers read controls from the worker thread, and worker 2 writes them; the
-        ' shiny searches write through Invoke. This turns off the check that would throw on such calls.
+        ' The DoWork handlers read controls from the worker thread, and write them through Invoke.
+        ' This turns off the check that would throw on such reads.
         Control.CheckForIllegalCrossThreadCalls = False
         Dim str As String = Application.ProductVersion.Replace(".0", "")
 
@@ -395,20 +395,22 @@ Public Class PID
         Dim idstr5 As String
         Dim count As Integer
 
-        ProgressBar1.Value = 0
-        ProgressBar1.Maximum = 544225
-        Label3.Text = "0%"
-        Label3.Visible = False
+        Me.Invoke(Sub()
+                      ProgressBar1.Value = 0
+                      ProgressBar1.Maximum = 544225
+                      Label3.Text = "0%"
+                      Label3.Visible = False
+                  End Sub)
         abilitychk = 0
         idxor6 = ""
         count = 0
 
         'Dual ability check
         If ability = "DW" Then
-            ability = rand.Next(0, 1)
+            ability = rand.Next(0, 2)
 
         ElseIf pokestr = "Shaymin Land Form" Or pokestr = "Shaymin Sky Form" Or pokestr = "Giratina Altered Form" Or pokestr = "Giratina Origin Form" Or pokestr = "Tornadus Incarnate" Or pokestr = "Thundurus Incarnate" Or pokestr = "Landorus Incarnate" Or pokestr = "Thundurus Therian" Or pokestr = "Tornadus Therian" Or pokestr = "Landorus Therian" Then
-            ability = rand.Next(0, 1)
+            ability = rand.Next(0, 2)
         End If
 
         ability = ability Mod 2
@@ -484,9 +486,8 @@ Public Class PID
             idxor7 = idc Xor idc1
             idc6 = idstr5 Xor idxor
 
-            ' A True comparison converts to -1 in Xor. So this holds whenever bit 31 Xor bit 0 is
-            ' 1, or the low bits of id and sid differ.
-            If idxor7 Xor (idc6 = 1) Then
+            ' Flips bit 31 when bit 31 Xor bit 0 differs from the low bits of id Xor sid.
+            If (idxor7 Xor idc6) = 1 Then
                 pidnum = pidnum Xor 2147483648
             End If
 
@@ -496,8 +497,8 @@ Public Class PID
             idxor7 = idc Xor idc1
             idc6 = idstr5 Xor idxor
 
-            ' Holds whenever bits 31 and 0 now agree, or the low bits of id and sid differ.
-            If idxor7 Xor (idc6 = 0) Then
+            ' Holds when bit 31 Xor bit 0 now equals the low bits of id Xor sid.
+            If (idxor7 Xor idc6) = 0 Then
                 fetchID = ((pidnum >> 16) And 1)
 
                 If fetchID = fetchgen Then
@@ -508,8 +509,8 @@ Public Class PID
 
                 If gender = "Male" Then
                     ' Uses the threshold straight from the Select; this path does not re-randomize
-                    ' it.
-                    If (pidnum Mod 256) > ratio Then
+                    ' it. A genderless species takes any low byte.
+                    If (pidnum Mod 256) > ratio Or ratio = 255 Then
                         genders = True
                     Else
                         genders = False
@@ -539,7 +540,7 @@ Public Class PID
 
         End While
 
-        TextBox1.Text = pidnum
+        Me.Invoke(Sub() TextBox1.Text = pidnum)
     End Sub
 
     Private Sub BackgroundWorker2_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
@@ -598,10 +599,10 @@ Public Class PID
 
         'Dual ability check
         If ability = "DW" Then
-            ability = rand.Next(0, 1)
+            ability = rand.Next(0, 2)
 
         ElseIf pokestr = "Shaymin Land Form" Or pokestr = "Shaymin Sky Form" Or pokestr = "Giratina Altered Form" Or pokestr = "Giratina Origin Form" Or pokestr = "Tornadus Incarnate" Or pokestr = "Thundurus Incarnate" Or pokestr = "Landorus Incarnate" Or pokestr = "Thundurus Therian" Or pokestr = "Tornadus Therian" Or pokestr = "Landorus Therian" Then
-            ability = rand.Next(0, 1)
+            ability = rand.Next(0, 2)
         End If
 
         ability = ability Mod 2
@@ -674,7 +675,7 @@ Public Class PID
             idxor7 = idc Xor idc1
             idc6 = idstr5 Xor idxor
 
-            If idxor7 Xor (idc6 = 1) Then
+            If (idxor7 Xor idc6) = 1 Then
                 pidnum = pidnum Xor 2147483648
 
             End If
@@ -685,7 +686,7 @@ Public Class PID
             idxor7 = idc Xor idc1
             idc6 = idstr5 Xor idxor
 
-            If idxor7 Xor (idc6 = 0) Then
+            If (idxor7 Xor idc6) = 0 Then
                 fetchID = ((pidnum >> 16) And 1)
 
                 If fetchID = fetchgen Then
@@ -695,7 +696,7 @@ Public Class PID
                 End If
 
                 If gender = "Male" Then
-                    If (pidnum Mod 256) > ratio Then
+                    If (pidnum Mod 256) > ratio Or ratio = 255 Then
                         genders = True
                     Else
                         genders = False

@@ -62,7 +62,7 @@ Public Class PID3gen
                 Case Is = "87.5% Male-12.5% Female"
                     ratio = 30
                 Case Is = "75% Male-25% Female"
-                    ratio = 63
+                    ratio = 62
                 Case Is = "50% Male-50% Female"
                     ratio = 126
                 Case Is = "25% Male-75% Female"
@@ -90,7 +90,7 @@ Public Class PID3gen
             End If
             If gender2 = "DW" Then
                 gender2 = rand.Next(0, 2)
-                ComboBox2.SelectedItem = gender2
+                Me.Invoke(Sub() ComboBox2.SelectedItem = gender2)
             ElseIf pokename = "Shaymin Land Form" Or pokename = "Shaymin Sky Form" Or pokename = "Giratina Altered Form" Or pokename = "Giratina Origin Form" Then
 
                 gender2 = rand.Next(0, 2)
@@ -155,13 +155,13 @@ Public Class PID3gen
                     pp = 24
             End Select
             If gender = "Male" Then
-                Form1.RadioButton1.Checked = True
+                Me.Invoke(Sub() Form1.RadioButton1.Checked = True)
             End If
             If gender = "Female" Then
-                Form1.RadioButton2.Checked = True
+                Me.Invoke(Sub() Form1.RadioButton2.Checked = True)
             End If
-            If gender = "Unknown" Then
-                Form1.RadioButton3.Checked = True
+            If gender = "Unknown" Or gender = "Genderless" Then
+                Me.Invoke(Sub() Form1.RadioButton3.Checked = True)
             End If
             Dim question As Boolean
             Dim gender3 As Boolean
@@ -212,19 +212,19 @@ Public Class PID3gen
                     End If
 
                     If nature1 = True And question = True And gender3 = True Then
-                        ListView1.Items.Add(pid)
+                        Me.Invoke(Sub() ListView1.Items.Add(pid))
                         Dim a As Integer 'xoring inputs
                         a = secretID Xor shinyid
                         Dim b1 As Long
                         b1 = CLng(rand2) Xor CLng(rand1)
-                        If CLng(b1 Xor a) = 0 Or CLng(b1 Xor a) = 2 Or CLng(b1 Xor a) = 4 Then
+                        If CLng(b1 Xor a) < 8 Then
                             sidall(num1) = shinyid
                         Else
                             i = 0
                             Do Until i >= 65535
                                 a = secretID Xor i
                                 b1 = CLng(rand2) Xor CLng(rand1)
-                                If CLng(b1 Xor a) = 0 Or CLng(b1 Xor a) = 2 Or CLng(b1 Xor a) = 4 Then
+                                If CLng(b1 Xor a) < 8 Then
                                     sidall(num1) = i
                                     i = 65535
                                 End If
@@ -232,7 +232,7 @@ Public Class PID3gen
                             Loop
 
                         End If
-                        ListView1.Items(num1).SubItems.Add(sidall(num1))
+                        Me.Invoke(Sub() ListView1.Items(num1).SubItems.Add(sidall(num1)))
                         num1 = num1 + 1
                     End If
 
@@ -281,7 +281,7 @@ Public Class PID3gen
                 Case Is = "87.5% Male-12.5% Female"
                     ratio = 30
                 Case Is = "75% Male-25% Female"
-                    ratio = 63
+                    ratio = 62
                 Case Is = "50% Male-50% Female"
                     ratio = 126
                 Case Is = "25% Male-75% Female"
@@ -309,7 +309,7 @@ Public Class PID3gen
             End If
             If gender2 = "DW" Then
                 gender2 = rand.Next(0, 2)
-                ComboBox2.SelectedItem = gender2
+                Me.Invoke(Sub() ComboBox2.SelectedItem = gender2)
             ElseIf pokename = "Shaymin Land Form" Or pokename = "Shaymin Sky Form" Or pokename = "Giratina Altered Form" Or pokename = "Giratina Origin Form" Then
 
                 gender2 = rand.Next(0, 2)
@@ -374,13 +374,13 @@ Public Class PID3gen
                     pp = 24
             End Select
             If gender = "Male" Then
-                Form1.RadioButton1.Checked = True
+                Me.Invoke(Sub() Form1.RadioButton1.Checked = True)
             End If
             If gender = "Female" Then
-                Form1.RadioButton2.Checked = True
+                Me.Invoke(Sub() Form1.RadioButton2.Checked = True)
             End If
-            If gender = "Unknown" Then
-                Form1.RadioButton3.Checked = True
+            If gender = "Unknown" Or gender = "Genderless" Then
+                Me.Invoke(Sub() Form1.RadioButton3.Checked = True)
             End If
             Dim question As Boolean
             Dim gender3 As Boolean
@@ -432,19 +432,19 @@ Public Class PID3gen
                     End If
 
                     If nature1 = True And question = True And gender3 = True Then
-                        ListView1.Items.Add(pid)
+                        Me.Invoke(Sub() ListView1.Items.Add(pid))
                         Dim a As Integer 'xoring inputs
                         a = secretID Xor shinyid
                         Dim b1 As Long
                         b1 = CLng(rand2) Xor CLng(rand1)
-                        If CLng(b1 Xor a) = 0 Or CLng(b1 Xor a) = 2 Or CLng(b1 Xor a) = 4 Then
+                        If CLng(b1 Xor a) < 8 Then
                             sidall(num1) = shinyid
                         Else
                             i = 0
                             Do Until i >= 65535
                                 a = secretID Xor i
                                 b1 = CLng(rand2) Xor CLng(rand1)
-                                If CLng(b1 Xor a) = 0 Or CLng(b1 Xor a) = 2 Or CLng(b1 Xor a) = 4 Then
+                                If CLng(b1 Xor a) < 8 Then
                                     sidall(num1) = i
                                     i = 65535
                                 End If
@@ -452,7 +452,7 @@ Public Class PID3gen
                             Loop
 
                         End If
-                        ListView1.Items(num1).SubItems.Add(sidall(num1))
+                        Me.Invoke(Sub() ListView1.Items(num1).SubItems.Add(sidall(num1)))
                         num1 = num1 + 1
                     End If
 
@@ -502,7 +502,7 @@ Public Class PID3gen
                 Case Is = "87.5% Male-12.5% Female"
                     ratio = 30
                 Case Is = "75% Male-25% Female"
-                    ratio = 63
+                    ratio = 62
                 Case Is = "50% Male-50% Female"
                     ratio = 126
                 Case Is = "25% Male-75% Female"
@@ -530,7 +530,7 @@ Public Class PID3gen
             End If
             If gender2 = "DW" Then
                 gender2 = rand.Next(0, 2)
-                ComboBox2.SelectedItem = gender2
+                Me.Invoke(Sub() ComboBox2.SelectedItem = gender2)
             ElseIf pokename = "Shaymin Land Form" Or pokename = "Shaymin Sky Form" Or pokename = "Giratina Altered Form" Or pokename = "Giratina Origin Form" Then
 
                 gender2 = rand.Next(0, 2)
@@ -595,13 +595,13 @@ Public Class PID3gen
                     pp = 24
             End Select
             If gender = "Male" Then
-                Form1.RadioButton1.Checked = True
+                Me.Invoke(Sub() Form1.RadioButton1.Checked = True)
             End If
             If gender = "Female" Then
-                Form1.RadioButton2.Checked = True
+                Me.Invoke(Sub() Form1.RadioButton2.Checked = True)
             End If
-            If gender = "Unknown" Then
-                Form1.RadioButton3.Checked = True
+            If gender = "Unknown" Or gender = "Genderless" Then
+                Me.Invoke(Sub() Form1.RadioButton3.Checked = True)
             End If
             Dim question As Boolean
             Dim gender3 As Boolean
@@ -656,19 +656,19 @@ Public Class PID3gen
                     End If
 
                     If nature1 = True And question = True And gender3 = True Then
-                        ListView1.Items.Add(pid)
+                        Me.Invoke(Sub() ListView1.Items.Add(pid))
                         Dim a As Integer 'xoring inputs
                         a = secretID Xor shinyid
                         Dim b1 As Long
                         b1 = CLng(rand2) Xor CLng(rand1)
-                        If CLng(b1 Xor a) = 0 Or CLng(b1 Xor a) = 2 Or CLng(b1 Xor a) = 4 Then
+                        If CLng(b1 Xor a) < 8 Then
                             sidall(num1) = shinyid
                         Else
                             i = 0
                             Do Until i >= 65535
                                 a = secretID Xor i
                                 b1 = CLng(rand2) Xor CLng(rand1)
-                                If CLng(b1 Xor a) = 0 Or CLng(b1 Xor a) = 2 Or CLng(b1 Xor a) = 4 Then
+                                If CLng(b1 Xor a) < 8 Then
                                     sidall(num1) = i
                                     i = 65535
                                 End If
@@ -676,7 +676,7 @@ Public Class PID3gen
                             Loop
 
                         End If
-                        ListView1.Items(num1).SubItems.Add(sidall(num1))
+                        Me.Invoke(Sub() ListView1.Items(num1).SubItems.Add(sidall(num1)))
                         num1 = num1 + 1
                     End If
 
@@ -725,7 +725,7 @@ Public Class PID3gen
                 Case Is = "87.5% Male-12.5% Female"
                     ratio = 30
                 Case Is = "75% Male-25% Female"
-                    ratio = 63
+                    ratio = 62
                 Case Is = "50% Male-50% Female"
                     ratio = 126
                 Case Is = "25% Male-75% Female"
@@ -753,7 +753,7 @@ Public Class PID3gen
             End If
             If gender2 = "DW" Then
                 gender2 = rand.Next(0, 2)
-                ComboBox2.SelectedItem = gender2
+                Me.Invoke(Sub() ComboBox2.SelectedItem = gender2)
             ElseIf pokename = "Shaymin Land Form" Or pokename = "Shaymin Sky Form" Or pokename = "Giratina Altered Form" Or pokename = "Giratina Origin Form" Then
 
                 gender2 = rand.Next(0, 2)
@@ -818,13 +818,13 @@ Public Class PID3gen
                     pp = 24
             End Select
             If gender = "Male" Then
-                Form1.RadioButton1.Checked = True
+                Me.Invoke(Sub() Form1.RadioButton1.Checked = True)
             End If
             If gender = "Female" Then
-                Form1.RadioButton2.Checked = True
+                Me.Invoke(Sub() Form1.RadioButton2.Checked = True)
             End If
-            If gender = "Unknown" Then
-                Form1.RadioButton3.Checked = True
+            If gender = "Unknown" Or gender = "Genderless" Then
+                Me.Invoke(Sub() Form1.RadioButton3.Checked = True)
             End If
             Dim question As Boolean
             Dim gender3 As Boolean
@@ -876,19 +876,19 @@ Public Class PID3gen
                     End If
 
                     If nature1 = True And question = True And gender3 = True Then
-                        ListView1.Items.Add(pid)
+                        Me.Invoke(Sub() ListView1.Items.Add(pid))
                         Dim a As Integer 'xoring inputs
                         a = secretID Xor shinyid
                         Dim b1 As Long
                         b1 = CLng(rand2) Xor CLng(rand1)
-                        If CLng(b1 Xor a) = 0 Or CLng(b1 Xor a) = 2 Or CLng(b1 Xor a) = 4 Then
+                        If CLng(b1 Xor a) < 8 Then
                             sidall(num1) = shinyid
                         Else
                             i = 0
                             Do Until i >= 65535
                                 a = secretID Xor i
                                 b1 = CLng(rand2) Xor CLng(rand1)
-                                If CLng(b1 Xor a) = 0 Or CLng(b1 Xor a) = 2 Or CLng(b1 Xor a) = 4 Then
+                                If CLng(b1 Xor a) < 8 Then
                                     sidall(num1) = i
                                     i = 65535
                                 End If
@@ -896,7 +896,7 @@ Public Class PID3gen
                             Loop
 
                         End If
-                        ListView1.Items(num1).SubItems.Add(sidall(num1))
+                        Me.Invoke(Sub() ListView1.Items(num1).SubItems.Add(sidall(num1)))
                         num1 = num1 + 1
                     End If
 

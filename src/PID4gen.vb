@@ -90,7 +90,7 @@ Public Class PID4gen
             Case "87.5% Male-12.5% Female"
                 genderrand = 30
             Case "75% Male-25% Female"
-                genderrand = 63
+                genderrand = 62
             Case "50% Male-50% Female"
                 genderrand = 126
             Case "25% Male-75% Female"
@@ -116,14 +116,14 @@ Public Class PID4gen
             gndrrio = "Genderless"
         End If
         If selectedMethod = "DW" Then
-            ' Random.Next(0, 1) returns only 0, so these branches always pick method 0.
-            selectedMethod = r.Next(0, 1)
-            ComboBox2.SelectedItem = selectedMethod
+            ' Random.Next excludes its upper bound, so these branches pick method 0 or 1.
+            selectedMethod = r.Next(0, 2)
+            Me.Invoke(Sub() ComboBox2.SelectedItem = selectedMethod)
         ElseIf gndr = "Shaymin Land Form" Or _
                     gndr = "Shaymin Sky Form" Or _
                     gndr = "Giratina Altered Form" Or _
                     gndr = "Giratina Origin Form" Then
-            selectedMethod = r.Next(0, 1)
+            selectedMethod = r.Next(0, 2)
         End If
         ' Cuts the method to 0 or 1 for the ability check.
         selectedMethod = selectedMethod Mod 2
@@ -182,13 +182,13 @@ Public Class PID4gen
                 naturenum = 24
         End Select
         If gndrrio = "Male" Then
-            Form1.RadioButton1.Checked = True
+            Me.Invoke(Sub() Form1.RadioButton1.Checked = True)
         End If
         If gndrrio = "Female" Then
-            Form1.RadioButton2.Checked = True
+            Me.Invoke(Sub() Form1.RadioButton2.Checked = True)
         End If
-        If gndrrio = "Unknown" Then
-            Form1.RadioButton3.Checked = True
+        If gndrrio = "Unknown" Or gndrrio = "Genderless" Then
+            Me.Invoke(Sub() Form1.RadioButton3.Checked = True)
         End If
 
         i = 0
@@ -266,14 +266,14 @@ Public Class PID4gen
                 'Checks if PID is correct.
                 If infinity And direction And floored Then
                     ' Sets the outputs
-                    ListView1.Items.Add(pidd)
+                    Me.Invoke(Sub() ListView1.Items.Add(pidd))
 
                     ' Makes the shiny SID.
                     buffer = IVsdef Xor finalSID
                     tsv = CLng(numlow) Xor CLng(num)
-                    ' IVsdef holds TextBox3, the ID; a match is accepted only when the XOR result
-                    ' is 0, 2 or 4.
-                    If (tsv Xor buffer) = 0 Or (tsv Xor buffer) = 2 Or (tsv Xor buffer) = 4 Then
+                    ' IVsdef holds TextBox3, the ID; a match is accepted when the XOR result is
+                    ' below 8.
+                    If (tsv Xor buffer) < 8 Then
                         sidall(listIndex) = finalSID
                     Else
                         fc = 0
@@ -281,7 +281,7 @@ Public Class PID4gen
                         While fc < 65535
                             buffer = IVsdef Xor fc
                             tsv = CLng(numlow) Xor CLng(num)
-                            If (tsv Xor buffer) = 0 Or (tsv Xor buffer) = 2 Or (tsv Xor buffer) = 4 Then
+                            If (tsv Xor buffer) < 8 Then
                                 ' Makes the outputs equal the actual SID if one is found.
                                 sidall(listIndex) = fc
                                 ' Setting fc to 65535 ends the loop after the next increment.
@@ -292,7 +292,7 @@ Public Class PID4gen
                     End If
                     ' Row listIndex was just added, so its sub-item lines up with
                     ' sidall(listIndex).
-                    ListView1.Items(listIndex).SubItems.Add(sidall(listIndex))
+                    Me.Invoke(Sub() ListView1.Items(listIndex).SubItems.Add(sidall(listIndex)))
                     listIndex = listIndex + 1
                 End If
 

@@ -10,9 +10,10 @@ Public Class Pkmprivateupload
 
         If open = Windows.Forms.DialogResult.OK Then
             TextBox2.Text = OpenFileDialog1.FileName
+            desc = ""
             If OpenFileDialog1.FilterIndex = 1 Then
                 Button2.Enabled = False
-                BackgroundWorker1.RunWorkerAsync()
+                BackgroundWorker1.RunWorkerAsync(TextBox2.Text)
                 wc = ""
             Else
                 wc = "[WC]"
@@ -46,7 +47,7 @@ Public Class Pkmprivateupload
         Dim spac As String = ""
         Dim spdec As String = ""
         Dim mm As String = ""
-        Dim wpkm As New FileStream(TextBox2.Text, FileMode.Open)
+        Dim wpkm As New FileStream(e.Argument, FileMode.Open)
         Dim dr As New BinaryReader(wpkm)
         Dim checkpokemonstatus As String
         checkpokemonstatus = wpkm.Length
@@ -183,14 +184,14 @@ Public Class Pkmprivateupload
                     End If
                     If id = "Keldeo" Then
                         form = "Keldeo Usual"
-                        Form1.ComboBox14.Enabled = False
+                        Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
                     End If
                     If id = "Shaymin" Then
                         form = "Shaymin Land"
                     End If
                     If id = "Giratina" Then
                         form = "Giratina Altered"
-                        Form1.ComboBox14.Enabled = False
+                        Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
                     End If
                     If id = "Gastrodon" Or id = "Shellos" Then
                         form = "Shellos/Gastrodon West"
@@ -213,7 +214,7 @@ Public Class Pkmprivateupload
                     End If
                     If id = "Keldeo" Then
                         form = "Keldeo Resolution"
-                        Form1.ComboBox14.Enabled = False
+                        Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
                     End If
                     If id = "Tornadus" Then
                         form = "Tornadus Therian"
@@ -232,7 +233,7 @@ Public Class Pkmprivateupload
                     End If
                     If id = "Giratina" Then
                         form = "Giratina Origin"
-                        Form1.ComboBox14.Enabled = False
+                        Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
                     End If
                     If id = "Gastrodon" Or id = "Shellos" Then
                         form = "Shellos/Gastrodon East"
@@ -725,10 +726,10 @@ Public Class Pkmprivateupload
             dr.ReadByte()
 
             If checkpokemonstatus < 220 Then
-                Form1.ComboBox18.SelectedItem = "None"
+                Me.Invoke(Sub() Form1.ComboBox18.SelectedItem = "None")
             Else
                 asleep = dr.ReadByte()
-                nalpha = asleep >> 2 And &H7
+                nalpha = asleep >> 0 And &H7
                 burnedp = asleep >> 3 And 1
                 poisonp = asleep >> 4 And 1
                 frozenp = asleep >> 5 And 1
@@ -794,10 +795,10 @@ Public Class Pkmprivateupload
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
         Dim randomized As String
-        Dim descbb As String = TextBox3.Text.Replace(",", "|")
+        Dim descbb As String = TextBox3.Text.Replace(",", "|").Replace(vbTab, " ")
         descbb = descbb.Replace(Environment.NewLine, ",") & "," & desc.Replace(Environment.NewLine, ",")
         Dim generator As Security.Cryptography.RandomNumberGenerator
-        Dim shorttitle As String = TextBox5.Text
+        Dim shorttitle As String = TextBox5.Text.Replace(vbTab, " ")
         generator = Security.Cryptography.RandomNumberGenerator.Create()
 
 
@@ -812,6 +813,7 @@ Public Class Pkmprivateupload
                 webclient1.UploadFile("ftp://uploaduser@files.example/public_html/private/" & Privatepkm.user & " " & OpenFileDialog1.SafeFileName, TextBox2.Text)
             Catch ex As Exception
                 MsgBox("Unable to connect to server", MsgBoxStyle.OkOnly, "Error")
+                Exit Sub
             End Try
             Dim link As String = wc & shorttitle & ChrW(9) & "ftp://uploaduser@files.example/public_html/private/" & Privatepkm.user & " " & OpenFileDialog1.SafeFileName & ChrW(9) & "Username: " & Privatepkm.user & "," & descbb & ",Code to let other people download this private pkm " & randomized & ChrW(9) & Privatepkm.user & ChrW(9) & randomized & " \n"
             Dim info As Net.WebRequest = Net.WebRequest.Create("http://files.example/private/pupload.php?w=" & Uri.EscapeDataString(link))
@@ -857,7 +859,7 @@ Public Class Pkmprivateupload
         Privatepkm.CheckedListBox1.Items.Clear()
         announcedll = ""
         announcelink = ""
-        announceinfo = ""
+        announceinfo = Nothing
         subtract = Privatepkm.user
 
         Do While fileReader.Peek() <> -1
@@ -880,13 +882,13 @@ Public Class Pkmprivateupload
                     announcelink = announcelink & Chr(9) & announceline(1)
                 End If
                 If announceline(2) <> "" Then
-                    If announceinfo = "" Then
+                    If announceinfo Is Nothing Then
                         announceinfo = announceline(2).Replace(",", Environment.NewLine)
                     Else
                         announceinfo = announceinfo & Chr(9) & announceline(2).Replace(",", Environment.NewLine)
                     End If
                 Else
-                    announceinfo = announceinfo & Chr(9)
+                    announceinfo = If(announceinfo Is Nothing, "", announceinfo & Chr(9))
                 End If
 
 
@@ -896,7 +898,7 @@ Public Class Pkmprivateupload
         My.Computer.FileSystem.DeleteFile("ppkm.txt")
         Privatepkm.dl = announcedll.Split(Chr(9))
         Privatepkm.link = announcelink.Split(Chr(9))
-        Privatepkm.info = announceinfo.Split(Chr(9))
+        Privatepkm.info = (announceinfo & "").Split(Chr(9))
         Privatepkm.codes = (announcecodes & "").Split(Chr(9))
         max = 0
         While max < Privatepkm.dl.Length

@@ -15,10 +15,10 @@ Public Class Pkmupload
         Dim pass As String
         Dim pkmtitle3 As String
         user = TextBox1.Text
-        information = TextBox3.Text.Replace(",", "|")
+        information = TextBox3.Text.Replace(",", "|").Replace(vbTab, " ")
         information = information.Replace(Environment.NewLine, ",") + "," + desc.Replace(Environment.NewLine, ",")
-        pass = TextBox4.Text
-        pkmtitle3 = TextBox5.Text
+        pass = TextBox4.Text.Replace(vbTab, " ")
+        pkmtitle3 = TextBox5.Text.Replace(vbTab, " ")
         If user <> "" And TextBox2.Text <> "" And TextBox3.Text <> "" And TextBox4.Text <> "" And TextBox5.Text <> "" Then
             Webclient1.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
             Try
@@ -26,6 +26,7 @@ Public Class Pkmupload
 
             Catch ex As Exception
                 MsgBox("Unable to connect to server", , "Error")
+                Exit Sub
             End Try
             Dim no As String = wc + pkmtitle3 + vbTab + "ftp://ftpuser@files.example/public_html/uploads/" + user + " " + OpenFileDialog1.SafeFileName + vbTab + "Username: " + user + "," + information + vbTab + user + vbTab + pass + " \n"
 
@@ -46,9 +47,10 @@ Public Class Pkmupload
         If oi = DialogResult.OK Then
 
             TextBox2.Text = OpenFileDialog1.FileName
+            desc = ""
             If OpenFileDialog1.FilterIndex = 1 Then
                 Button2.Enabled = False
-                BackgroundWorker1.RunWorkerAsync()
+                BackgroundWorker1.RunWorkerAsync(TextBox2.Text)
                 wc = ""
             Else
                 wc = "[WC]"
@@ -86,7 +88,7 @@ Public Class Pkmupload
         Publicpkm.CheckedListBox1.Items.Clear()
         whattoputin = ""
         weput = ""
-        weput2 = ""
+        weput2 = Nothing
         While reader.Peek <> -1
             publicpkm2 = reader.ReadLine
             split = publicpkm2.Split(vbTab)
@@ -101,13 +103,13 @@ Public Class Pkmupload
                 weput = weput + vbTab + split(1)
             End If
             If split(2) <> "" Then
-                If weput2 = "" Then
+                If weput2 Is Nothing Then
                     weput2 = split(2).Replace(",", Environment.NewLine)
                 Else
                     weput2 = weput2 + vbTab + split(2).Replace(",", Environment.NewLine)
                 End If
             Else
-                weput2 = weput2 + vbTab
+                weput2 = If(weput2 Is Nothing, "", weput2 + vbTab)
             End If
         End While
 
@@ -115,7 +117,7 @@ Public Class Pkmupload
         My.Computer.FileSystem.DeleteFile("public.txt")
         Publicpkm.dl = whattoputin.Split(vbTab)
         Publicpkm.link = weput.Split(vbTab)
-        Publicpkm.info = weput2.Split(vbTab)
+        Publicpkm.info = (weput2 & "").Split(vbTab)
         publicdl = 0
         While publicdl < Publicpkm.dl.Length
             Publicpkm.CheckedListBox1.Items.Add(Publicpkm.dl(publicdl))
@@ -156,7 +158,7 @@ Public Class Pkmupload
         Dim filee As System.IO.FileStream
         Dim readpkm As System.IO.BinaryReader
         Dim filesize As String
-        filee = New System.IO.FileStream(TextBox2.Text, IO.FileMode.Open)
+        filee = New System.IO.FileStream(e.Argument, IO.FileMode.Open)
         readpkm = New System.IO.BinaryReader(filee)
 
         filesize = filee.Length
@@ -251,9 +253,9 @@ Public Class Pkmupload
                     If specieses = "Tornadus" Then corss = "Tornadus Incarnate"
                     If specieses = "Thundurus" Then corss = "Thundurus Incarnate"
                     If specieses = "Landorus" Then corss = "Landorus Incarnate"
-                    If specieses = "Keldeo" Then corss = "Keldeo Usual" : Form1.ComboBox14.Enabled = False
+                    If specieses = "Keldeo" Then corss = "Keldeo Usual" : Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
                     If specieses = "Shaymin" Then corss = "Shaymin Land"
-                    If specieses = "Giratina" Then corss = "Giratina Altered" : Form1.ComboBox14.Enabled = False
+                    If specieses = "Giratina" Then corss = "Giratina Altered" : Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
                     If specieses = "Gastrodon" Or specieses = "Shellos" Then corss = "Shellos/Gastrodon West"
                     If specieses = "Deoxys" Then corss = "Deoxys Normal"
                     If specieses = "Burmy" Or specieses = "Wormadam" Then corss = "Burmy/Wormadam Plant"
@@ -261,13 +263,13 @@ Public Class Pkmupload
                     If specieses = "Kyurem" Then corss = "Kyurem Normal"
                 Case 8
                     If specieses = "Kyurem" Then corss = "White Kyurem"
-                    If specieses = "Keldeo" Then corss = "Keldeo Resolution" : Form1.ComboBox14.Enabled = False
+                    If specieses = "Keldeo" Then corss = "Keldeo Resolution" : Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
                     If specieses = "Tornadus" Then corss = "Tornadus Therian"
                     If specieses = "Thundurus" Then corss = "Thundurus Therian"
                     If specieses = "Landorus" Then corss = "Landorus Therian"
                     If specieses = "Unown" Then corss = "Unown B"
                     If specieses = "Shaymin" Then corss = "Shaymin Sky"
-                    If specieses = "Giratina" Then corss = "Giratina Origin" : Form1.ComboBox14.Enabled = False
+                    If specieses = "Giratina" Then corss = "Giratina Origin" : Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
                     If specieses = "Gastrodon" Or specieses = "Shellos" Then corss = "Shellos/Gastrodon East"
                     If specieses = "Deoxys" Then corss = "Deoxys Attack"
                     If specieses = "Burmy" Or specieses = "Wormadam" Then corss = "Burmy/Wormadam Sandy"
@@ -670,10 +672,10 @@ Public Class Pkmupload
             readpkm.ReadByte()
 
             If filesize < 220 Then
-                Form1.ComboBox18.SelectedItem = "None"
+                Me.Invoke(Sub() Form1.ComboBox18.SelectedItem = "None")
             Else
                 status = readpkm.ReadByte()
-                sleepturns = status >> 2 And &H7
+                sleepturns = status >> 0 And &H7
                 ispoison = status >> 3 And &H1
                 isburned = status >> 4 And &H1
                 isitfrozen = status >> 5 And &H1

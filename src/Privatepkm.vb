@@ -65,7 +65,7 @@ Public Class Privatepkm
     End Sub
 
     Private Sub CheckedListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckedListBox1.SelectedIndexChanged
-        Me.TextBox1.Text = Me.info(Me.CheckedListBox1.SelectedIndex)
+        If Me.CheckedListBox1.SelectedIndex <> -1 Then Me.TextBox1.Text = Me.info(Me.CheckedListBox1.SelectedIndex)
 
     End Sub
 
@@ -123,7 +123,7 @@ Public Class Privatepkm
                             request.Method = "DELE"
 
 
-                            request.GetResponse()
+                            request.GetResponse().Close()
                             MsgBox("Deleted " & files, , "Delete Completed")
                             k += 1
                         Catch ex As Exception
@@ -156,7 +156,7 @@ Public Class Privatepkm
         Me.CheckedListBox1.Items.Clear()
         new_dl = ""
         new_link = ""
-        new_info = ""
+        new_info = Nothing
         new_user = user
         While sr.Peek <> -1
             line = sr.ReadLine.Split(vbTab)
@@ -178,13 +178,13 @@ Public Class Privatepkm
                     new_link = new_link + vbTab + line(1)
                 End If
                 If Not line(2) = "" Then
-                    If new_info = "" Then
+                    If new_info Is Nothing Then
                         new_info = line(2).Replace(",", Environment.NewLine)
                     Else
                         new_info = new_info + vbTab + line(2).Replace(",", Environment.NewLine)
                     End If
                 Else
-                    new_info = new_info + vbTab
+                    new_info = If(new_info Is Nothing, "", new_info + vbTab)
                 End If
             End If
         End While
@@ -192,7 +192,7 @@ Public Class Privatepkm
         My.Computer.FileSystem.DeleteFile("ppkm.txt")
         dl = new_dl.Split(vbTab)
         link = new_link.Split(vbTab)
-        info = new_info.Split(vbTab)
+        info = (new_info & "").Split(vbTab)
         codes = (new_codes & "").Split(vbTab)
 
         j = 0

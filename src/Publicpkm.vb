@@ -61,7 +61,7 @@ Public Class Publicpkm
     End Sub
 
     Private Sub CheckedListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckedListBox1.SelectedIndexChanged
-        Me.TextBox1.Text = Me.info(Me.CheckedListBox1.SelectedIndex)
+        If Me.CheckedListBox1.SelectedIndex <> -1 Then Me.TextBox1.Text = Me.info(Me.CheckedListBox1.SelectedIndex)
 
     End Sub
 

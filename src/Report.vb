@@ -68,6 +68,8 @@ Public Class Report
         Catch ex As Exception
             MsgBox("Unable to send", , "Error")
         End Try
+        Mensaje.Dispose()
+        Servidor.Dispose()
 
     End Sub
 

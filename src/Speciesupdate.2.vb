@@ -1997,8 +1997,9 @@ Partial Module Speciesupdate
         End If
         ' Only six group names are recognised below: Slow, Medium Slow, Medium Fast, Fast,
         ' Fluctuating and Erratic. A new table entry must use one of these exact strings. Only one
-        ' block can run, because spt holds a single value. All the arithmetic uses ^ and /, which
-        ' work in Double, so fractions are kept until the final Math.Floor.
+        ' block can run, because spt holds a single value. The arithmetic uses ^ and /, which
+        ' work in Double, so fractions are kept until the final Math.Floor, except where \ floors
+        ' a step of the Fluctuating and Erratic formulas.
         If spt = "Slow" Then
             ' Computes 5L³/4. Level 5 gives 625/4 = 156.25, floored to 156, and level 100 gives
             ' 1,250,000. A negative level gives a negative result, which the clamp at the end
@@ -2028,19 +2029,20 @@ Partial Module Speciesupdate
             ' Fluctuating uses three bands: below 15, 15 to 35, and 36 and up. Level 15 takes the
             ' middle formula and level 36 takes the last one.
             If level < 15 Then
-                ' Here (level + 1) / 3 is floating-point division, so its fraction carries into
-                ' the result. Level 10 gives 11/3 + 24 = 27.667, then /50 = 0.5533, then × 1000 =
-                ' 553.3, floored to 553. Level 1 gives 24.667/50 = 0.493, floored to 0.
-                tx = Math.Floor((level ^ 3) * ((((level + 1) / 3) + 24) / 50))
+                ' (level + 1) \ 3 is whole-number division, as the growth formula floors it. Level
+                ' 10 gives 11 \ 3 + 24 = 27, then /50 = 0.54, then × 1000 = 540. Level 1 gives
+                ' 24/50 = 0.48, floored to 0.
+                tx = Math.Floor((level ^ 3) * ((((level + 1) \ 3) + 24) / 50))
             ElseIf level < 36 Then
                 ' Level 15 gives 3375 × 29/50 = 1957.5, floored to 1957. Level 20 gives 8000 ×
                 ' 34/50 = 5440.
                 tx = Math.Floor((level ^ 3) * ((level + 14) / 50))
             Else
-                ' Level 36 gives 46,656 × 50/50 = 46,656. Level 100 gives 1,000,000 × 82/50 =
-                ' 1,640,000. Above 100 the results keep rising, and near level 1000 they reach the
-                ' Integer overflow described at the declaration of tx.
-                tx = Math.Floor((level ^ 3) * ((level / 2 + 32) / 50))
+                ' Half the level is floored, so level 37 counts as 18. Level 36 gives 46,656 × 50/50 =
+                ' 46,656. Level 100 gives 1,000,000 × 82/50 = 1,640,000. Above 100 the results keep
+                ' rising, and near level 1000 they reach the Integer overflow described at the
+                ' declaration of tx.
+                tx = Math.Floor((level ^ 3) * ((level \ 2 + 32) / 50))
             End If
         End If
         If spt = "Erratic" Then
@@ -2057,10 +2059,10 @@ Partial Module Speciesupdate
                 ' gives 300,763 × 83/100 = 249,633.29, floored to 249,633.
                 tx = Math.Floor(((level ^ 3) * (150 - level)) / 100)
             ElseIf level < 98 Then
-                ' Here (1911 − 10L)/3 is floating-point division, so its fraction carries through
-                ' to the final floor. Level 70 gives 1211/3 = 403.667, then 343,000 × 403.667 =
-                ' 138,457,666.7, then /500 = 276,915.3, floored to 276,915.
-                tx = Math.Floor(((level ^ 3) * ((1911 - (10 * level)) / 3)) / 500)
+                ' (1911 − 10L) \ 3 is whole-number division, as the growth formula floors it. Level
+                ' 70 gives 1211 \ 3 = 403, then 343,000 × 403 = 138,229,000, then /500 =
+                ' 276,458.
+                tx = Math.Floor(((level ^ 3) * ((1911 - (10 * level)) \ 3)) / 500)
             Else
                 ' Covers level 98 and up. Level 98 gives 941,192 × 62/100 = 583,539.04, floored to
                 ' 583,539. Level 100 gives 1,000,000 × 60/100 = 600,000. The factor reaches 0 at

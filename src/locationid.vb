@@ -427,10 +427,10 @@ Module locationid
         ' UShort holds every listed code; the largest is 60002, which is below the 65535 limit.
         ' The quoted values are converted from String to UShort on assignment.
         Dim loc As UShort = 0
-        ' This name maps to 2. locid gives the same name for 0 and 1 instead, so the two
-        ' directions do not line up for this entry.
+        ' locid gives this name for 0 and 1; it maps back to 1, the code that locid counts as
+        ' Valid.
         If location = "Mystery Zone" Then
-            loc = "2"
+            loc = "1"
         End If
         ' As in locid, every test runs on each call. A name listed twice would take the value of
         ' its later entry.

@@ -37,6 +37,11 @@ Module Savepkm
         ' 2-byte checksum, the 128-byte data block, then an optional 84-byte battle part.
         Dim savefst As New FileStream(Form1.SaveFileDialog1.FileName, FileMode.Create)
         Dim savedat As New BinaryWriter(savefst)
+        Dim Saveb As FileStream = Nothing
+        Dim savefst2 As FileStream = Nothing
+        ' The Finally after the battle part closes the files and removes temp.bin, also when a
+        ' field fails to convert or the block comes out short.
+        Try
 
 
         'PID
@@ -614,7 +619,7 @@ Module Savepkm
         'moving to new file
 
 
-        Dim Saveb As New FileStream("temp.bin", FileMode.Create)
+        Saveb = New FileStream("temp.bin", FileMode.Create)
         Dim savedata2 As New BinaryWriter(Saveb)
 
 
@@ -764,7 +769,7 @@ Module Savepkm
         ' The checksum is the sum of the first 64 little-endian 16-bit words of temp.bin, which is
         ' exactly the 128-byte data block. If the block is shorter, ReadUInt16 throws
         ' EndOfStreamException, and any bytes past 128 are not summed.
-        Dim savefst2 As New FileStream("temp.bin", FileMode.Open)
+        savefst2 = New FileStream("temp.bin", FileMode.Open)
         Dim savedat2 As New BinaryReader(savefst2)
 
         While temp < 64
@@ -1023,8 +1028,13 @@ Module Savepkm
             savedat.Write(pokerus2)
             temp += 1
         End While
-        savefst.Dispose()
-        savedat.Dispose()
+        Finally
+            savefst.Dispose()
+            savedat.Dispose()
+            If Saveb IsNot Nothing Then Saveb.Dispose()
+            If savefst2 IsNot Nothing Then savefst2.Dispose()
+            If File.Exists("temp.bin") Then File.Delete("temp.bin")
+        End Try
 
         Dim Version2 As String
         Dim Version3() As String

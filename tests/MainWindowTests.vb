@@ -92,6 +92,12 @@ Public Class FileTests
                    Form1.SaveFileDialog1.FilterIndex = 2
                    Savepkm.savepkm()
                    Assert.Equal(original.Take(136), File.ReadAllBytes(Form1.SaveFileDialog1.FileName))
+                   ' Saves that fail on an empty PID or a bad name code leave no file open for the next.
+                   Form1.TextBox1.Text = ""
+                   Assert.ThrowsAny(Of Exception)(Sub() Savepkm.savepkm())
+                   Form1.TextBox1.Text = CStr(&HABCD1234UI)
+                   Form1.TextBox2.Text = "PIKA\GGGG"
+                   Assert.ThrowsAny(Of Exception)(Sub() Savepkm.savepkm())
                    Form1.TextBox3.Text = "Foxy"
                    Assert.Equal("Foxy\FFFF\0000\0000\0000\0000\0000\0000", Form1.TextBox2.Text)
                    Savepkm.savepkm()
@@ -136,6 +142,12 @@ Public Class EditingTests
                    Form1.TextBox16.Text = "1000000"
                    Assert.Equal("98", Form1.TextBox4.Text)
                    Assert.Equal("1000000", Form1.TextBox16.Text)
+                   ' Fluctuating and Erratic floor their divisions, as the level tables do.
+                   For Each check In {("Shroomish", "10", "540"), ("Shroomish", "37", "50653"), ("Nincada", "70", "276458")}
+                       Form1.ComboBox12.SelectedItem = check.Item1
+                       Form1.TextBox4.Text = check.Item2
+                       Assert.Equal(check.Item3, Form1.TextBox16.Text)
+                   Next
                End Sub)
     End Sub
 

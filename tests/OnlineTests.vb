@@ -46,6 +46,14 @@ Public Class OnlineTests
                    Ui.Steps.Enqueue(Sub()
                                         Ui.WaitFor(Function() Pkmupload.Button2.Enabled)
                                         Pkmupload.Button2.PerformClick()
+                                        ' Then a file of no record size, under a title with a tab.
+                                        Pkmupload.TextBox5.Text = "Short" & vbTab & title
+                                        Ui.Files.Enqueue(Records.Save(New Byte(99) {}, "short.pkm"))
+                                        Pkmupload.Button1.PerformClick()
+                                    End Sub)
+                   Ui.Steps.Enqueue(Sub()
+                                        Ui.WaitFor(Function() Pkmupload.Button2.Enabled)
+                                        Pkmupload.Button2.PerformClick()
                                         Pkmupload.Close()
                                     End Sub)
                    Ui.Steps.Enqueue(Sub()
@@ -53,7 +61,8 @@ Public Class OnlineTests
                                         Publicpkm.Close()
                                     End Sub)
                    Form1.DownloadEventPkmToolStripMenuItem.PerformClick()
-                   Assert.Equal({"Error: Missing info, add username, password, title, file and a description", "Upload: Upload complete, updating list"}, Ui.Messages)
+                   Assert.Equal({"Error: Missing info, add username, password, title, file and a description", "Upload: Upload complete, updating list", "Upload: Upload complete, updating list"}, Ui.Messages)
+                   Assert.Contains("Short " & title & vbTab & "ftp://ftpuser@files.example/public_html/uploads/uploader short.pkm" & vbTab & "Username: uploader,From a C# test," & vbTab & "uploader", File.ReadAllText(SiteData("public_html", "public.txt")))
                    Assert.Equal(Records.Make(220, &H4), File.ReadAllBytes(SiteData("public_html", "uploads", "uploader " & title & ".pkm")))
                    Dim list = File.ReadAllText(SiteData("public_html", "public.txt"))
                    Assert.Contains(title & vbTab & "ftp://ftpuser@files.example/public_html/uploads/uploader " & title & ".pkm" & vbTab & "Username: uploader,From a C# test,Pikachu,Nickname: PIKA\\FFFF", list)
@@ -94,8 +103,8 @@ Public Class OnlineTests
                    ' A record of a user whose name holds this one's, never shown to this one.
                    File.AppendAllText(SiteData("public_html", "private", "privatepkm.txt"), "Other Pika" & vbTab & "ftp://uploaduser@files.example/public_html/private/other.pkm" & vbTab & "Username: " & name & "ley,Theirs" & vbTab & name & "ley" & vbTab & "1234 \\n")
                    Dim others = Function() Privatepkm.CheckedListBox1.Items.Contains("Other Pika")
-                   ' One of this user's own, whose file is no longer on the site.
-                   File.AppendAllText(SiteData("public_html", "private", "privatepkm.txt"), "Gone Pika" & vbTab & "ftp://uploaduser@files.example/public_html/private/" & name & " gone.pkm" & vbTab & "Username: " & name & ",Gone" & vbTab & name & vbTab & "4321 \\n")
+                   ' One of this user's own, with no description, whose file is no longer on the site.
+                   File.AppendAllText(SiteData("public_html", "private", "privatepkm.txt"), "Gone Pika" & vbTab & "ftp://uploaduser@files.example/public_html/private/" & name & " gone.pkm" & vbTab & vbTab & name & vbTab & "4321 \\n")
                    Form1.Show()
                    Ui.Steps.Enqueue(Sub()
                                         Login.TextBox1.Text = name
@@ -122,6 +131,8 @@ Public Class OnlineTests
                    Ui.Steps.Enqueue(Sub()
                                         Assert.False(others())
                                         Dim i = Privatepkm.CheckedListBox1.Items.IndexOf("Private Pika")
+                                        Privatepkm.CheckedListBox1.SelectedIndex = i
+                                        Assert.StartsWith("Username: " & name & Environment.NewLine & "Mine" & Environment.NewLine & "Pikachu", Privatepkm.TextBox1.Text)
                                         Privatepkm.CheckedListBox1.SetItemChecked(i, True)
                                         Privatepkm.Button1.PerformClick()
                                         Privatepkm.CheckedListBox1.SetItemChecked(Privatepkm.CheckedListBox1.Items.IndexOf("Gone Pika"), True)

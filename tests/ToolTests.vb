@@ -24,16 +24,54 @@ Public Class ToolTests
                    Assert.StartsWith("Shiny PID found at", PID.Label3.Text)
                    pidnum = CUInt(Form1.TextBox1.Text)
                    Assert.InRange((pidnum >> 16) Xor (pidnum And &HFFFFUI) Xor 12345UI Xor 54321UI, 0UI, 8UI)
+                   ' With an even SID, bit 31 Xor bit 0 of each PID is 1, the low bits of ID Xor SID.
+                   PID.CheckBox1.Checked = False
+                   Form1.TextBox13.Text = "54320"
+                   For i = 1 To 8
+                       PID.Button1.PerformClick()
+                       Ui.WaitFor(Function() PID.Button1.Enabled)
+                       pidnum = CUInt(Form1.TextBox1.Text)
+                       Assert.Equal(1UI, ((pidnum >> 31) Xor pidnum) And 1UI)
+                   Next
+                   ' Male with the genderless ratio takes any gender byte, shiny or not.
+                   PID.RadioButton1.Checked = True
+                   PID.ComboBox1.SelectedItem = "Genderless"
+                   For Each shiny In {False, True}
+                       PID.CheckBox1.Checked = shiny
+                       PID.Button1.PerformClick()
+                       Ui.WaitFor(Function() PID.Button1.Enabled)
+                       Assert.True(PID.Button1.Enabled)
+                   Next
                    PID.Close()
+                   ' Each PID is eight hex digits, the ability digit fourth, whatever the random values.
+                   Assert.Matches("^[0-9A-F]{3}1[0-9A-F]{2}05$", PIDgen.genpid("1", "5"))
+                   Assert.Matches("^[0-9A-F]{3}1/[0-9A-F]{2}05$", PIDgen.pids("1", "5"))
+                   ' A given SID whose shiny value is 1, below 8, is kept for the PID found: with IVs
+                   ' of 0 and any gender, the first PIDs are Modest in gen 4 and Quirky in gen 3 method 2.
+                   Dim keepsShinySid = Sub(search As Button, found As ListView, sid As TextBox)
+                                           search.PerformClick()
+                                           Ui.WaitFor(Function() search.Enabled)
+                                           Dim first = CUInt(found.Items(0).Text)
+                                           sid.Text = CStr((first >> 16) Xor (first And &HFFFFUI) Xor 12345UI Xor 1UI)
+                                           search.PerformClick()
+                                           Ui.WaitFor(Function() search.Enabled)
+                                           Assert.Equal(sid.Text, found.Items(0).SubItems(1).Text)
+                                       End Sub
                    Records.Load(Records.Save(Records.Make(220, origin:=10)))
                    Form1.Button2.PerformClick()
                    Assert.True(PID4gen.Visible)
                    Assert.Equal("12345", PID4gen.TextBox3.Text)
                    Assert.Equal("54321", PID4gen.TextBox2.Text)
+                   PID4gen.ComboBox10.SelectedItem = "Modest"
+                   PID4gen.RadioButton3.Checked = True
+                   keepsShinySid(PID4gen.Button1, PID4gen.ListView1, PID4gen.TextBox2)
                    PID4gen.Close()
                    Records.Load(Records.Save(Records.Make(220, origin:=1)))
                    Form1.Button2.PerformClick()
                    Assert.True(PID3gen.Visible)
+                   PID3gen.ComboBox10.SelectedItem = "Quirky"
+                   PID3gen.RadioButton3.Checked = True
+                   keepsShinySid(PID3gen.Button1, PID3gen.ListView1, PID3gen.TextBox2)
                    PID3gen.Close()
                End Sub)
     End Sub
@@ -49,6 +87,11 @@ Public Class ToolTests
                    Nicktrashbytes.Button1.PerformClick()
                    Nicktrashbytes.Button2.PerformClick()
                    Assert.Equal("PIKA\FFFF\68\75\75\FFFF\0000\FFFF", Form1.TextBox2.Text)
+                   ' In gen 5 a name shorter than the species name is made too.
+                   Nicktrashbytes.TextBox3.Text = "PI\FFFF\0000\0000\0000\0000\0000\0000\0000\0000\FFFF"
+                   Nicktrashbytes.TextBox1.Text = "Pika"
+                   Nicktrashbytes.Button1.PerformClick()
+                   Assert.StartsWith("PI\FFFF\61\FFFF", Nicktrashbytes.TextBox3.Text)
                    Nicktrashbytes.Close()
                    Form1.Button5.PerformClick()
                    Assert.False(Form1.TextBox2.Enabled)
