@@ -103,8 +103,10 @@ Public Class OnlineTests
                    ' A record of a user whose name holds this one's, never shown to this one.
                    File.AppendAllText(SiteData("public_html", "private", "privatepkm.txt"), "Other Pika" & vbTab & "ftp://uploaduser@files.example/public_html/private/other.pkm" & vbTab & "Username: " & name & "ley,Theirs" & vbTab & name & "ley" & vbTab & "1234 \\n")
                    Dim others = Function() Privatepkm.CheckedListBox1.Items.Contains("Other Pika")
-                   ' One of this user's own, with no description, whose file is no longer on the site.
+                   ' Two of this user's own whose files are no longer on the site, the first with no
+                   ' description; the second is deleted right after logging in.
                    File.AppendAllText(SiteData("public_html", "private", "privatepkm.txt"), "Gone Pika" & vbTab & "ftp://uploaduser@files.example/public_html/private/" & name & " gone.pkm" & vbTab & vbTab & name & vbTab & "4321 \\n")
+                   File.AppendAllText(SiteData("public_html", "private", "privatepkm.txt"), "Old Pika" & vbTab & "ftp://uploaduser@files.example/public_html/private/" & name & " old.pkm" & vbTab & "Username: " & name & ",Old" & vbTab & name & vbTab & "5678 \\n")
                    Form1.Show()
                    Ui.Steps.Enqueue(Sub()
                                         Login.TextBox1.Text = name
@@ -113,6 +115,8 @@ Public Class OnlineTests
                                     End Sub)
                    Ui.Steps.Enqueue(Sub()
                                         Assert.False(others())
+                                        Privatepkm.CheckedListBox1.SetItemChecked(Privatepkm.CheckedListBox1.Items.IndexOf("Old Pika"), True)
+                                        Privatepkm.Button4.PerformClick()
                                         Privatepkm.Button2.PerformClick()
                                     End Sub)
                    Ui.Steps.Enqueue(Sub()
