@@ -568,13 +568,13 @@ Module Loadpkm
                 ' cleared when the load starts, and only a flagged gen 4 origin sets it.
                 Select Case trainsex
                     Case 1
-                        ver = "Ruby"
+                        ver = "Sapphire"
                         Form1.gen = 3
                         If holdnick = True Then
                             Form1.dwgen4 = ""
                         End If
                     Case 2
-                        ver = "Sapphire"
+                        ver = "Ruby"
                         Form1.gen = 3
                         If holdnick = True Then
                             Form1.dwgen4 = ""

@@ -104,9 +104,9 @@ Partial Public Class MysteryGift
                     game = 11
                 Case "Platinum"
                     game = 12
-                Case "Ruby"
-                    game = 1
                 Case "Sapphire"
+                    game = 1
+                Case "Ruby"
                     game = 2
                 Case "Soul Silver"
                     game = 8

@@ -49,9 +49,9 @@ Partial Public Class MysteryGift
                 Case 0
                     cardtype0 = "Game received"
                 Case 1
-                    cardtype0 = "Ruby"
-                Case 2
                     cardtype0 = "Sapphire"
+                Case 2
+                    cardtype0 = "Ruby"
                 Case 3
                     cardtype0 = "Emerald"
                 Case 4

@@ -484,9 +484,9 @@ Public Class Pkmprivateupload
             nicklanguage = dr.ReadByte
             Select Case nicklanguage
                 Case 1
-                    mm = "Ruby"
-                Case 2
                     mm = "Sapphire"
+                Case 2
+                    mm = "Ruby"
                 Case 3
                     mm = "Emerald"
                 Case 4

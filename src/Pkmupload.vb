@@ -445,9 +445,9 @@ Public Class Pkmupload
             saveversion = readpkm.ReadByte()
             Select Case saveversion
                 Case 1
-                    region = "Ruby"
-                Case 2
                     region = "Sapphire"
+                Case 2
+                    region = "Ruby"
                 Case 3
                     region = "Emerald"
                 Case 4

@@ -387,9 +387,9 @@ Module Savepkm
 
         ' Unmatched text leaves version 0.
         Select Case savedatade
-            Case "Ruby"
-                version = 1
             Case "Sapphire"
+                version = 1
+            Case "Ruby"
                 version = 2
             Case "Emerald"
                 version = 3

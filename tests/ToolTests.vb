@@ -110,7 +110,7 @@ Public Class ToolTests
                        .TextBox3.Text = "1234"
                        .TextBox4.Text = "12345"
                        .TextBox5.Text = "54321"
-                       .ComboBox9.SelectedItem = "Black"
+                       .ComboBox9.SelectedItem = "Ruby"
                        .TextBox6.Text = "0"
                        .ComboBox14.SelectedItem = "None"
                        .ComboBox15.SelectedItem = "Cherish Ball"
@@ -138,6 +138,8 @@ Public Class ToolTests
                        Ui.Files.Enqueue(card)
                        .SaveCardToolStripMenuItem.PerformClick()
                        Assert.Equal(204L, New FileInfo(card).Length)
+                       ' Ruby is origin game 2.
+                       Assert.Equal(2, File.ReadAllBytes(card)(4))
                        .ComboBox12.SelectedItem = "Bulbasaur"
                        .ComboBox14.SelectedItem = "Country Ribbon"
                        ' As a card with random IVs leaves them.
