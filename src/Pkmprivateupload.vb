@@ -23,39 +23,39 @@ Public Class Pkmprivateupload
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        Dim pkmstatus, userdatae, sidh, iv, hpiv, atkiv, defiv, spdiv, spaiv, spdeiv, hpev, atkev, defev, spdev, spaev, spdeev, id, language, exp, ability, abilityg, iterations3, item1, unknown2, pokerus, pkrustatus, ball, form, hiddenability, hiddenabilityflag, loccurrent, loc, oo As String
-        Dim specie, itemg, sex, natureg, nalpha, asleep, burnedp, poisonp, frozenp, paralizedp, severelyp As String
-        Dim ribbon1, ribbon2, move1, move2, move3, move4, movecode1, movecode2, movecode3, movecode4 As String
+        Dim pid, otsid, otid, iv, hpiv, atkiv, defiv, spdiv, spaiv, spdeiv, hpev, atkev, defev, spdev, spaev, spdeev, species, languagecode, exp, friendship, ability, markings, itemid, unknown2, pokerus, pkrustatus, ball, form, hiddenability, hiddenabilityflag, metlocation, egglocation, language As String
+        Dim speciesid, item, sex, natureg, sleepturns, status, poisonp, burnedp, frozenp, paralizedp, severelyp As String
+        Dim ribbon1, ribbon2, move1, move2, move3, move4, movename1, movename2, movename3, movename4 As String
         Dim PP1c, PP2c, PP3c, PP4c, PPu1c, PPu2c, PPu3c, PPu4c As String
-        Dim flag50, fateful, nickname, otpkm, chinga, char2, stringvar, stringvar2 As String
-        Dim eggyear, eggmonth, eggday, eggdate, bdayearpkm, bdaymonpkm, bdaydaypkm, cortinilla, hot, stugnitsky, sexgsd, encp As String
-        Dim levelmet, egglocation As Integer
-        Dim isegg, ishiddenab, female, genderless, proof, lookingatname, lookingatot As Boolean
-        Dim max As Integer
-        Dim charvar As String = ""
-        Dim nicklanguage As String = ""
-        Dim badgech As String = ""
-        Dim chinga2 As String = ""
-        Dim levelmetsv As String = ""
+        Dim formflags, fateful, nickname, otname, nickchar, code, nickcodes, otcodes As String
+        Dim eggyear, eggmonth, eggday, eggdate, yearmet, monthmet, daymet, metdate, metlevelbyte, otgenderbit, otgender, encounter As String
+        Dim egglocationid, metlocationid As Integer
+        Dim isegg, isnicknamed, female, genderless, noegglocation, nameended, otended As Boolean
+        Dim count As Integer
+        Dim nicktext As String = ""
+        Dim gamecode As String = ""
+        Dim ottext As String = ""
+        Dim otchar As String = ""
+        Dim metlevel As String = ""
         Dim State As String = ""
-        Dim levelm As String = ""
-        Dim stat1 As String = ""
-        Dim stathp As String = ""
-        Dim stat2c As String = ""
-        Dim stat3c As String = ""
-        Dim spdc As String = ""
-        Dim spac As String = ""
-        Dim spdec As String = ""
-        Dim mm As String = ""
-        Dim wpkm As New FileStream(e.Argument, FileMode.Open)
-        Dim dr As New BinaryReader(wpkm)
-        Dim checkpokemonstatus As String
-        checkpokemonstatus = wpkm.Length
-        If checkpokemonstatus = "136" Or checkpokemonstatus = "220" Then
+        Dim level As String = ""
+        Dim currenthp As String = ""
+        Dim maxhp As String = ""
+        Dim atkstat As String = ""
+        Dim defstat As String = ""
+        Dim spdstat As String = ""
+        Dim spatkstat As String = ""
+        Dim spdefstat As String = ""
+        Dim game As String = ""
+        Dim pkmfile As New FileStream(e.Argument, FileMode.Open)
+        Dim dr As New BinaryReader(pkmfile)
+        Dim filesize As String
+        filesize = pkmfile.Length
+        If filesize = "136" Or filesize = "220" Then
             'begin by blocks/offset
             ''----------------- Block A --------------------
             '0x00 is pkm
-            pkmstatus = dr.ReadUInt32 '4 Bytes
+            pid = dr.ReadUInt32 '4 Bytes
 
             '0x04 is crc
             dr.ReadUInt16() '2 bytes
@@ -64,48 +64,46 @@ Public Class Pkmprivateupload
             unknown2 = dr.ReadUInt16 '2 bytes
 
             '0x08 species
-            specie = dr.ReadUInt16 '2 Bytes
-            id = specie
-            id = Pokemonid.pkmid(id)
+            speciesid = dr.ReadUInt16 '2 Bytes
+            species = Pokemonid.pkmid(speciesid)
 
             '0x0A item
-            item1 = dr.ReadUInt16 '2 bytes
-            itemg = item1
-            itemg = Itemsid.itemidcard(itemg)
+            itemid = dr.ReadUInt16 '2 bytes
+            item = Itemsid.itemidcard(itemid)
 
             '0x0c OT ID
-            sidh = dr.ReadUInt16 '2 bytes
-            userdatae = dr.ReadUInt16 '2 bytes
+            otid = dr.ReadUInt16 '2 bytes
+            otsid = dr.ReadUInt16 '2 bytes
 
             '0x10 exp
             exp = dr.ReadUInt32
 
-            '0X14 ability
+            '0X14 friendship, 0X15 ability
+            friendship = dr.ReadByte
             ability = dr.ReadByte
-            abilityg = dr.ReadByte
-            abilityg = abilityid.abid(abilityg)
+            ability = abilityid.abid(ability)
             '0X16 markings
-            iterations3 = dr.ReadByte
+            markings = dr.ReadByte
 
             '0X17 origninal language
-            language = dr.ReadByte
-            Select Case language
+            languagecode = dr.ReadByte
+            Select Case languagecode
                 Case 1
-                    oo = "Japan"
+                    language = "Japan"
                 Case 2
-                    oo = "English"
+                    language = "English"
                 Case 3
-                    oo = "French"
+                    language = "French"
                 Case 4
-                    oo = "Italian"
+                    language = "Italian"
                 Case 5
-                    oo = "German"
+                    language = "German"
                 Case 7
-                    oo = "Spanish"
+                    language = "Spanish"
                 Case 8
-                    oo = "Korean"
+                    language = "Korean"
                 Case Else
-                    oo = "Data problem"
+                    language = "Data problem"
             End Select
 
             'EV 
@@ -131,14 +129,10 @@ Public Class Pkmprivateupload
             move2 = dr.ReadUInt16
             move3 = dr.ReadUInt16
             move4 = dr.ReadUInt16
-            movecode1 = move1
-            movecode1 = moveid.b(movecode1)
-            movecode2 = move2
-            movecode2 = moveid.b(movecode2)
-            movecode3 = move3
-            movecode3 = moveid.b(movecode3)
-            movecode4 = move4
-            movecode4 = moveid.b(movecode4)
+            movename1 = moveid.b(move1)
+            movename2 = moveid.b(move2)
+            movename3 = moveid.b(move3)
+            movename4 = moveid.b(move4)
             PP1c = dr.ReadByte().ToString()
             PP2c = dr.ReadByte().ToString()
             PP3c = dr.ReadByte().ToString()
@@ -156,223 +150,223 @@ Public Class Pkmprivateupload
             spaiv = (iv >> 20) And &H1F
             spdeiv = (iv >> 25) And &H1F
             isegg = (iv >> 30) And 1
-            ishiddenab = (iv >> 31) And 1
+            isnicknamed = (iv >> 31) And 1
 
             dr.ReadUInt16() 'Flags
             dr.ReadUInt16() 'Flags
 
             'fateful encounter, gender and form
-            flag50 = dr.ReadByte
-            fateful = (flag50 >> 0) And 1
-            female = (flag50 >> 1) And 1
-            genderless = (flag50 >> 2) And 1
-            form = (flag50 << 0) And 255
+            formflags = dr.ReadByte
+            fateful = (formflags >> 0) And 1
+            female = (formflags >> 1) And 1
+            genderless = (formflags >> 2) And 1
+            form = (formflags << 0) And 255
             form = form - fateful + female * 2 + genderless * 4
             Select Case form
                 Case 0
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown A"
                     End If
-                    If id = "Tornadus" Then
+                    If species = "Tornadus" Then
                         form = "Tornadus Incarnate"
                     End If
-                    If id = "Thundurus" Then
+                    If species = "Thundurus" Then
                         form = "Thundurus Incarnate"
                     End If
-                    If id = "Landorus" Then
+                    If species = "Landorus" Then
                         form = "Landorus Incarnate"
                     End If
-                    If id = "Keldeo" Then
+                    If species = "Keldeo" Then
                         form = "Keldeo Usual"
                         Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
                     End If
-                    If id = "Shaymin" Then
+                    If species = "Shaymin" Then
                         form = "Shaymin Land"
                     End If
-                    If id = "Giratina" Then
+                    If species = "Giratina" Then
                         form = "Giratina Altered"
                         Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
                     End If
-                    If id = "Gastrodon" Or id = "Shellos" Then
+                    If species = "Gastrodon" Or species = "Shellos" Then
                         form = "Shellos/Gastrodon West"
                     End If
-                    If id = "Deoxys" Then
+                    If species = "Deoxys" Then
                         form = "Deoxys Normal"
                     End If
-                    If id = "Burmy" Or id = "Wormadam" Then
+                    If species = "Burmy" Or species = "Wormadam" Then
                         form = "Burmy/Wormadam Plant"
                     End If
-                    If id = "Rotom" Then
+                    If species = "Rotom" Then
                         form = "Rotom Normal"
                     End If
-                    If id = "Kyurem" Then
+                    If species = "Kyurem" Then
                         form = "Kyurem Normal"
                     End If
                 Case 8
-                    If id = "Kyurem" Then
+                    If species = "Kyurem" Then
                         form = "White Kyurem"
                     End If
-                    If id = "Keldeo" Then
+                    If species = "Keldeo" Then
                         form = "Keldeo Resolution"
                         Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
                     End If
-                    If id = "Tornadus" Then
+                    If species = "Tornadus" Then
                         form = "Tornadus Therian"
                     End If
-                    If id = "Thundurus" Then
+                    If species = "Thundurus" Then
                         form = "Thundurus Therian"
                     End If
-                    If id = "Landorus" Then
+                    If species = "Landorus" Then
                         form = "Landorus Therian"
                     End If
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown B"
                     End If
-                    If id = "Shaymin" Then
+                    If species = "Shaymin" Then
                         form = "Shaymin Sky"
                     End If
-                    If id = "Giratina" Then
+                    If species = "Giratina" Then
                         form = "Giratina Origin"
                         Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
                     End If
-                    If id = "Gastrodon" Or id = "Shellos" Then
+                    If species = "Gastrodon" Or species = "Shellos" Then
                         form = "Shellos/Gastrodon East"
                     End If
-                    If id = "Deoxys" Then
+                    If species = "Deoxys" Then
                         form = "Deoxys Attack"
                     End If
-                    If id = "Burmy" Or id = "Wormadam" Then
+                    If species = "Burmy" Or species = "Wormadam" Then
                         form = "Burmy/Wormadam Sandy"
                     End If
-                    If id = "Rotom" Then
+                    If species = "Rotom" Then
                         form = "Rotom Heat"
                     End If
                 Case 16
-                    If id = "Kyurem" Then
+                    If species = "Kyurem" Then
                         form = "Black Kyurem"
                     End If
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown C"
                     End If
-                    If id = "Deoxys" Then
+                    If species = "Deoxys" Then
                         form = "Deoxys Defense"
                     End If
-                    If id = "Burmy" Or id = "Wormadam" Then
+                    If species = "Burmy" Or species = "Wormadam" Then
                         form = "Burmy/Wormadam Thrash"
                     End If
-                    If id = "Rotom" Then
+                    If species = "Rotom" Then
                         form = "Rotom Wash"
                     End If
                 Case 24
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown D"
                     End If
-                    If id = "Deoxys" Then
+                    If species = "Deoxys" Then
                         form = "Deoxys Speed"
                     End If
-                    If id = "Rotom" Then
+                    If species = "Rotom" Then
                         form = "Rotom Frost"
                     End If
                 Case 32
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown E"
                     End If
-                    If id = "Rotom" Then
+                    If species = "Rotom" Then
                         form = "Rotom Fan"
                     End If
                 Case 40
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown F"
                     End If
-                    If id = "Rotom" Then
+                    If species = "Rotom" Then
                         form = "Rotom Mow"
                     End If
                 Case 48
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown G"
                     End If
                 Case 56
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown H"
                     End If
                 Case 64
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown I"
                     End If
                 Case 72
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown J"
                     End If
                 Case 80
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown K"
                     End If
                 Case 88
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown L"
                     End If
                 Case 96
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown M"
                     End If
                 Case 104
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown N"
                     End If
                 Case 112
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown O"
                     End If
                 Case 120
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown P"
                     End If
                 Case 128
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown Q"
                     End If
                 Case 136
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown R"
                     End If
                 Case 144
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown S"
                     End If
                 Case 152
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown T"
                     End If
                 Case 160
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown U"
                     End If
                 Case 168
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown V"
                     End If
                 Case 176
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown W"
                     End If
                 Case 184
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown X"
                     End If
                 Case 192
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown Y"
                     End If
                 Case 200
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown Z"
                     End If
                 Case 208
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown !"
                     End If
                 Case 216
-                    If id = "Unown" Then
+                    If species = "Unown" Then
                         form = "Unown ?"
                     End If
                 Case Else
@@ -450,69 +444,69 @@ Public Class Pkmprivateupload
 
             ''----------------------------------------------------------------
 
-            max = 0
-            char2 = ""
-            stringvar = ""
-            lookingatname = False
-            While max < 11
-                chinga = dr.ReadUInt16()
-                max = max + 1
-                If chinga = 65535 Then
-                    char2 = "\FFFF"
-                    chinga = ""
-                    lookingatname = True
+            count = 0
+            code = ""
+            nickcodes = ""
+            nameended = False
+            While count < 11
+                nickchar = dr.ReadUInt16()
+                count = count + 1
+                If nickchar = 65535 Then
+                    code = "\FFFF"
+                    nickchar = ""
+                    nameended = True
                 Else
-                    If chinga = 0 Then
-                        char2 = "\0000"
-                        chinga = ""
+                    If nickchar = 0 Then
+                        code = "\0000"
+                        nickchar = ""
                     Else
-                        If lookingatname = False Then
-                            char2 = ""
-                            chinga = ChrW(chinga)
+                        If nameended = False Then
+                            code = ""
+                            nickchar = ChrW(nickchar)
                         Else
-                            char2 = "\" + Hex(chinga)
-                            chinga = ""
+                            code = "\" + Hex(nickchar)
+                            nickchar = ""
                         End If
                     End If
                 End If
-                charvar = charvar & chinga
-                stringvar = stringvar & char2
+                nicktext = nicktext & nickchar
+                nickcodes = nickcodes & code
             End While
-            nickname = charvar & stringvar
+            nickname = nicktext & nickcodes
 
             dr.ReadByte()
-            nicklanguage = dr.ReadByte
-            Select Case nicklanguage
+            gamecode = dr.ReadByte
+            Select Case gamecode
                 Case 1
-                    mm = "Sapphire"
+                    game = "Sapphire"
                 Case 2
-                    mm = "Ruby"
+                    game = "Ruby"
                 Case 3
-                    mm = "Emerald"
+                    game = "Emerald"
                 Case 4
-                    mm = "Fire Red"
+                    game = "Fire Red"
                 Case 5
-                    mm = "Leaf Green"
+                    game = "Leaf Green"
                 Case 7
-                    mm = "Heart Gold"
+                    game = "Heart Gold"
                 Case 8
-                    mm = "Soul Silver"
+                    game = "Soul Silver"
                 Case 10
-                    mm = "Diamond"
+                    game = "Diamond"
                 Case 11
-                    mm = "Pearl"
+                    game = "Pearl"
                 Case 12
-                    mm = "Platinum"
+                    game = "Platinum"
                 Case 15
-                    mm = "Colosseum/XD"
+                    game = "Colosseum/XD"
                 Case 20
-                    mm = "White"
+                    game = "White"
                 Case 21
-                    mm = "Black"
+                    game = "Black"
                 Case 22
-                    mm = "White 2"
+                    game = "White 2"
                 Case 23
-                    mm = "Black 2"
+                    game = "Black 2"
             End Select
 
             dr.ReadUInt16()
@@ -524,42 +518,42 @@ Public Class Pkmprivateupload
             dr.ReadUInt32()
 
 
-            max = 0
-            stringvar2 = ""
-            lookingatot = False
-            char2 = ""
+            count = 0
+            otcodes = ""
+            otended = False
+            code = ""
 
-            While max < 8
-
-
-                max = max + 1
+            While count < 8
 
 
-                chinga2 = dr.ReadUInt16()
-                If chinga2 = 65535 Then
-                    char2 = "\FFFF"
-                    chinga2 = ""
-                    lookingatot = True
+                count = count + 1
+
+
+                otchar = dr.ReadUInt16()
+                If otchar = 65535 Then
+                    code = "\FFFF"
+                    otchar = ""
+                    otended = True
                 Else
-                    If chinga2 = 0 Then
-                        char2 = "\0000"
-                        chinga2 = ""
+                    If otchar = 0 Then
+                        code = "\0000"
+                        otchar = ""
                     Else
-                        If lookingatot = False Then
-                            char2 = ""
-                            chinga2 = ChrW(chinga2)
+                        If otended = False Then
+                            code = ""
+                            otchar = ChrW(otchar)
                         Else
-                            char2 = "\" + Hex(chinga2)
-                            chinga2 = ""
+                            code = "\" + Hex(otchar)
+                            otchar = ""
                         End If
                     End If
                 End If
-                badgech = badgech & chinga2
-                stringvar2 = stringvar2 & char2
+                ottext = ottext & otchar
+                otcodes = otcodes & code
 
             End While
 
-            otpkm = badgech & stringvar2
+            otname = ottext & otcodes
 
             'egg date
             eggyear = dr.ReadByte()
@@ -581,37 +575,37 @@ Public Class Pkmprivateupload
             End If
 
             'met date
-            bdayearpkm = dr.ReadByte()
-            bdaymonpkm = dr.ReadByte()
-            bdaydaypkm = dr.ReadByte()
-            If bdaydaypkm < 10 Then
-                bdaydaypkm = "0" & bdaydaypkm
+            yearmet = dr.ReadByte()
+            monthmet = dr.ReadByte()
+            daymet = dr.ReadByte()
+            If daymet < 10 Then
+                daymet = "0" & daymet
             End If
-            If bdaymonpkm < 10 Then
-                bdaymonpkm = "0" & bdaymonpkm
+            If monthmet < 10 Then
+                monthmet = "0" & monthmet
             End If
-            If bdayearpkm < 10 Then
-                bdayearpkm = "0" & bdayearpkm
+            If yearmet < 10 Then
+                yearmet = "0" & yearmet
             End If
-            cortinilla = bdaydaypkm & "/" & bdaymonpkm & "/" & bdayearpkm
+            metdate = daymet & "/" & monthmet & "/" & yearmet
 
-            'metlocation
-            levelmet = dr.ReadUInt16
-            loc = ""
-            If levelmet = 0 Then
-                proof = True
+            'egg location, then met location
+            egglocationid = dr.ReadUInt16
+            egglocation = ""
+            If egglocationid = 0 Then
+                noegglocation = True
             Else
-                proof = False
-                loc = locationid.locid(levelmet)
+                noegglocation = False
+                egglocation = locationid.locid(egglocationid)
 
             End If
 
-            loccurrent = ""
-            egglocation = dr.ReadUInt16
-            If proof Then
-                loccurrent = locationid.locid(egglocation)
+            metlocation = ""
+            metlocationid = dr.ReadUInt16
+            If noegglocation Then
+                metlocation = locationid.locid(metlocationid)
             Else
-                loccurrent = locationid.locid(egglocation)
+                metlocation = locationid.locid(metlocationid)
             End If
 
 
@@ -683,67 +677,67 @@ Public Class Pkmprivateupload
                     ball = "Dream Ball"
             End Select
 
-            hot = dr.ReadByte()
-            levelmetsv = hot And &H7F
-            stugnitsky = hot >> 7
-            sexgsd = ""
-            If stugnitsky = "1" Then
-                sexgsd = "Female"
+            metlevelbyte = dr.ReadByte()
+            metlevel = metlevelbyte And &H7F
+            otgenderbit = metlevelbyte >> 7
+            otgender = ""
+            If otgenderbit = "1" Then
+                otgender = "Female"
             Else
-                sexgsd = "Male"
+                otgender = "Male"
             End If
 
-            encp = dr.ReadByte 'encp
-            Select Case encp
+            encounter = dr.ReadByte
+            Select Case encounter
                 Case 0
-                    If mm = "Black" Or mm = "White" Or mm = "Black 2" Or mm = "White 2" Then
-                        encp = "Black(2)/White(2) Pokémon"
+                    If game = "Black" Or game = "White" Or game = "Black 2" Or game = "White 2" Then
+                        encounter = "Black(2)/White(2) Pokémon"
                     Else
-                        encp = "Egg/Pal Park/Event/Shaymin/Honey Tree"
+                        encounter = "Egg/Pal Park/Event/Shaymin/Honey Tree"
                     End If
                 Case 2
-                    encp = "Tall grass/Darkrai"
+                    encounter = "Tall grass/Darkrai"
                 Case 4
-                    encp = "Dialga/Palkia"
+                    encounter = "Dialga/Palkia"
                 Case 5
-                    encp = "Cave/Giratina"
+                    encounter = "Cave/Giratina"
                 Case 7
-                    encp = "Water"
+                    encounter = "Water"
                 Case 9
-                    encp = "Building"
+                    encounter = "Building"
                 Case 10
-                    encp = "Safari Zone"
+                    encounter = "Safari Zone"
                 Case 12
-                    encp = "Starter/Fossil"
+                    encounter = "Starter/Fossil"
                 Case 23
-                    encp = "Distortion World"
+                    encounter = "Distortion World"
                 Case 24
-                    encp = "Starter/Fossil/Bebe's Eevee (Platinum)"
+                    encounter = "Starter/Fossil/Bebe's Eevee (Platinum)"
             End Select
 
 
             hiddenability = dr.ReadByte() 'hidden ability
             dr.ReadByte()
 
-            If checkpokemonstatus < 220 Then
+            If filesize < 220 Then
                 Me.Invoke(Sub() Form1.ComboBox18.SelectedItem = "None")
             Else
-                asleep = dr.ReadByte()
-                nalpha = asleep >> 0 And &H7
-                burnedp = asleep >> 3 And 1
-                poisonp = asleep >> 4 And 1
-                frozenp = asleep >> 5 And 1
-                paralizedp = asleep >> 6 And 1
-                severelyp = asleep >> 7 And 1
-                If nalpha > 0 Then
-                    State = "Asleep " & nalpha & " Turn(s)"
+                status = dr.ReadByte()
+                sleepturns = status >> 0 And &H7
+                poisonp = status >> 3 And 1
+                burnedp = status >> 4 And 1
+                frozenp = status >> 5 And 1
+                paralizedp = status >> 6 And 1
+                severelyp = status >> 7 And 1
+                If sleepturns > 0 Then
+                    State = "Asleep " & sleepturns & " Turn(s)"
                 Else
                     State = "None"
                 End If
-                If burnedp = 1 Then
+                If poisonp = 1 Then
                     State = "Poisoned"
                 End If
-                If poisonp = 1 Then
+                If burnedp = 1 Then
                     State = "Burned"
                 End If
                 If frozenp = 1 Then
@@ -758,32 +752,32 @@ Public Class Pkmprivateupload
                 dr.ReadByte()
                 dr.ReadUInt16()
 
-                levelm = dr.ReadByte 'level
+                level = dr.ReadByte 'level
 
                 dr.ReadByte()
-                stat1 = dr.ReadUInt16 'Current HP
-                stathp = dr.ReadUInt16 'Max HP
-                stat2c = dr.ReadUInt16 'Atk
-                stat3c = dr.ReadUInt16 'def
-                spdc = dr.ReadUInt16 'spd
-                spac = dr.ReadUInt16 'spa
-                spdec = dr.ReadUInt16 'spd def
+                currenthp = dr.ReadUInt16 'Current HP
+                maxhp = dr.ReadUInt16 'Max HP
+                atkstat = dr.ReadUInt16 'Atk
+                defstat = dr.ReadUInt16 'def
+                spdstat = dr.ReadUInt16 'spd
+                spatkstat = dr.ReadUInt16 'spa
+                spdefstat = dr.ReadUInt16 'spd def
             End If
 
             'End of Block A
-            wpkm.Dispose()
+            pkmfile.Dispose()
             dr.Dispose()
-            desc = id & Environment.NewLine & "Nickname: " & nickname & Environment.NewLine & "OT " & _
-                otpkm & Environment.NewLine & "ID " & sidh & Environment.NewLine & "SID " & userdatae & Environment.NewLine & "Ability: " & abilityg & _
-                Environment.NewLine & "Item: " & itemg & Environment.NewLine & "Nature: " & natureg & Environment.NewLine & "Gender: " & sex & Environment.NewLine
-            If levelm <> "" Then
-                desc = desc & "Level " & levelm & Environment.NewLine
+            desc = species & Environment.NewLine & "Nickname: " & nickname & Environment.NewLine & "OT " & _
+                otname & Environment.NewLine & "ID " & otid & Environment.NewLine & "SID " & otsid & Environment.NewLine & "Ability: " & ability & _
+                Environment.NewLine & "Item: " & item & Environment.NewLine & "Nature: " & natureg & Environment.NewLine & "Gender: " & sex & Environment.NewLine
+            If level <> "" Then
+                desc = desc & "Level " & level & Environment.NewLine
             End If
 
             desc = desc & "IV " & hpiv & "/" & atkiv & "/" & defiv & "/" & spaiv & "/" & spdeiv & "/" & spdiv & Environment.NewLine & _
             "EV " & hpev & "/" & atkev & "/" & defev & "/" & spaev & "/" & spdeev & "/" & spdev & Environment.NewLine
             desc = desc & "Moveset" & Environment.NewLine & _
-            movecode1 & Environment.NewLine & movecode2 & Environment.NewLine & movecode3 & Environment.NewLine & movecode4
+            movename1 & Environment.NewLine & movename2 & Environment.NewLine & movename3 & Environment.NewLine & movename4
 
         End If
     End Sub

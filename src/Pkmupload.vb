@@ -128,11 +128,11 @@ Public Class Pkmupload
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Dim nickname As String = ""
-        Dim saveversion As String = ""
+        Dim gamecode As String = ""
         Dim otname As String = ""
-        Dim stringman As String = ""
-        Dim levelmetnum As String = ""
-        Dim sleepcounts As String = ""
+        Dim otchar As String = ""
+        Dim metlevel As String = ""
+        Dim condition As String = ""
         Dim pklevel As String = ""
         Dim currenthp As String = ""
         Dim maxhp As String = ""
@@ -141,44 +141,44 @@ Public Class Pkmupload
         Dim spdstat As String = ""
         Dim spatkstat As String = ""
         Dim spdefstat As String = ""
-        Dim region As String = ""
-        Dim pid, session, pkxid, specieses, item, otid, otsid, pkm_xyop, nextba, ability, otgender, language As String
+        Dim game As String = ""
+        Dim pid, checksum, speciesid, species, item, otid, otsid, exp, friendship, ability, markings, language, languagecode As String
         Dim hpev, atkev, defev, spdev, spatkev, spdefev As String
         Dim move1, move2, move3, move4, move1pp, move2pp, move3pp, move4pp, ppup1, ppup2, ppup3, ppup4 As String
-        Dim hpiv, totaliv, atkiv, defiv, spdiv, spatkiv, spdefiv As String
-        Dim isnickname, isbadegg As Boolean
-        Dim contest, shinyleaf, corss, gender, nextegg, formisshiny, name2, collcon, collconb As String
-        Dim friend1, friend2 As Boolean
-        Dim data As Integer
-        Dim eggyear, eggmonth, eggday, hometext, yearmet, monthmet, daymet, collconc As String
-        Dim catchregion, currentregion As Integer
-        Dim ishexmet As Boolean
-        Dim encounteredno0no13, encounteredmet, pokerus, pokerustext, levelmet, pkoras, otgendertext, rerollflag As String
+        Dim ivs, hpiv, atkiv, defiv, spdiv, spatkiv, spdefiv As String
+        Dim isegg, isnicknamed As Boolean
+        Dim formflags, fateful, encounter, form, gender, nature, hiddenabilityflag, nickchar, otcodes, fullnickname, fullotname As String
+        Dim female, genderless As Boolean
+        Dim count As Integer
+        Dim eggyear, eggmonth, eggday, eggdate, yearmet, monthmet, daymet, metdate As String
+        Dim egglocationid, metlocationid As Integer
+        Dim noegglocation As Boolean
+        Dim egglocation, metlocation, pokerus, pokerustext, ball, otgenderbit, metlevelbyte, otgendertext, rerollflag As String
         Dim status, sleepturns, ispoison, isburned, isitfrozen, isparalysed, isbadpoisoned As String
-        Dim filee As System.IO.FileStream
+        Dim pkmfile As System.IO.FileStream
         Dim readpkm As System.IO.BinaryReader
         Dim filesize As String
-        filee = New System.IO.FileStream(e.Argument, IO.FileMode.Open)
-        readpkm = New System.IO.BinaryReader(filee)
+        pkmfile = New System.IO.FileStream(e.Argument, IO.FileMode.Open)
+        readpkm = New System.IO.BinaryReader(pkmfile)
 
-        filesize = filee.Length
+        filesize = pkmfile.Length
         If filesize = "136" Or filesize = "220" Then
             pid = readpkm.ReadUInt32
             readpkm.ReadUInt16()
-            session = readpkm.ReadUInt16
-            pkxid = readpkm.ReadUInt16
-            specieses = Pokemonid.pkmid(pkxid)
+            checksum = readpkm.ReadUInt16
+            speciesid = readpkm.ReadUInt16
+            species = Pokemonid.pkmid(speciesid)
             item = readpkm.ReadUInt16
             item = Itemsid.itemidcard(item)
             otid = readpkm.ReadUInt16
             otsid = readpkm.ReadUInt16
-            pkm_xyop = readpkm.ReadUInt32
-            nextba = readpkm.ReadByte
+            exp = readpkm.ReadUInt32
+            friendship = readpkm.ReadByte
             ability = readpkm.ReadByte
             ability = abilityid.abid(ability)
-            otgender = readpkm.ReadByte
-            stringman = readpkm.ReadByte
-            Select Case stringman
+            markings = readpkm.ReadByte
+            languagecode = readpkm.ReadByte
+            Select Case languagecode
                 Case 1
                     language = "Japan"
                 Case 2
@@ -227,297 +227,297 @@ Public Class Pkmupload
             ppup2 = readpkm.ReadByte.ToString
             ppup3 = readpkm.ReadByte.ToString
             ppup4 = readpkm.ReadByte.ToString
-            hpiv = readpkm.ReadUInt32
-            totaliv = hpiv >> 0 And &H1F
-            atkiv = hpiv >> 5 And &H1F
-            defiv = hpiv >> 10 And &H1F
-            spdiv = hpiv >> 15 And &H1F
-            spatkiv = hpiv >> 20 And &H1F
-            spdefiv = hpiv >> 25 And &H1F
-            isnickname = (hpiv >> 30 And &H1) <> 0
-            isbadegg = (hpiv >> 31 And &H1) <> 0
+            ivs = readpkm.ReadUInt32
+            hpiv = ivs >> 0 And &H1F
+            atkiv = ivs >> 5 And &H1F
+            defiv = ivs >> 10 And &H1F
+            spdiv = ivs >> 15 And &H1F
+            spatkiv = ivs >> 20 And &H1F
+            spdefiv = ivs >> 25 And &H1F
+            isegg = (ivs >> 30 And &H1) <> 0
+            isnicknamed = (ivs >> 31 And &H1) <> 0
             readpkm.ReadUInt16()
             readpkm.ReadUInt16()
 
-            contest = readpkm.ReadByte()
+            formflags = readpkm.ReadByte()
 
 
-            shinyleaf = contest >> 0 And &H1
-            friend1 = (contest >> 1 And &H1) <> 0
-            friend2 = (contest >> 2 And &H1) <> 0
-            corss = contest << 0 And &HFF
-            corss = corss - shinyleaf + (friend1) * 2 + (friend2) * 4
-            Select Case corss
+            fateful = formflags >> 0 And &H1
+            female = (formflags >> 1 And &H1) <> 0
+            genderless = (formflags >> 2 And &H1) <> 0
+            form = formflags << 0 And &HFF
+            form = form - fateful + (female) * 2 + (genderless) * 4
+            Select Case form
                 Case 0
-                    If specieses = "Unown" Then corss = "Unown A"
-                    If specieses = "Tornadus" Then corss = "Tornadus Incarnate"
-                    If specieses = "Thundurus" Then corss = "Thundurus Incarnate"
-                    If specieses = "Landorus" Then corss = "Landorus Incarnate"
-                    If specieses = "Keldeo" Then corss = "Keldeo Usual" : Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
-                    If specieses = "Shaymin" Then corss = "Shaymin Land"
-                    If specieses = "Giratina" Then corss = "Giratina Altered" : Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
-                    If specieses = "Gastrodon" Or specieses = "Shellos" Then corss = "Shellos/Gastrodon West"
-                    If specieses = "Deoxys" Then corss = "Deoxys Normal"
-                    If specieses = "Burmy" Or specieses = "Wormadam" Then corss = "Burmy/Wormadam Plant"
-                    If specieses = "Rotom" Then corss = "Rotom Normal"
-                    If specieses = "Kyurem" Then corss = "Kyurem Normal"
+                    If species = "Unown" Then form = "Unown A"
+                    If species = "Tornadus" Then form = "Tornadus Incarnate"
+                    If species = "Thundurus" Then form = "Thundurus Incarnate"
+                    If species = "Landorus" Then form = "Landorus Incarnate"
+                    If species = "Keldeo" Then form = "Keldeo Usual" : Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
+                    If species = "Shaymin" Then form = "Shaymin Land"
+                    If species = "Giratina" Then form = "Giratina Altered" : Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
+                    If species = "Gastrodon" Or species = "Shellos" Then form = "Shellos/Gastrodon West"
+                    If species = "Deoxys" Then form = "Deoxys Normal"
+                    If species = "Burmy" Or species = "Wormadam" Then form = "Burmy/Wormadam Plant"
+                    If species = "Rotom" Then form = "Rotom Normal"
+                    If species = "Kyurem" Then form = "Kyurem Normal"
                 Case 8
-                    If specieses = "Kyurem" Then corss = "White Kyurem"
-                    If specieses = "Keldeo" Then corss = "Keldeo Resolution" : Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
-                    If specieses = "Tornadus" Then corss = "Tornadus Therian"
-                    If specieses = "Thundurus" Then corss = "Thundurus Therian"
-                    If specieses = "Landorus" Then corss = "Landorus Therian"
-                    If specieses = "Unown" Then corss = "Unown B"
-                    If specieses = "Shaymin" Then corss = "Shaymin Sky"
-                    If specieses = "Giratina" Then corss = "Giratina Origin" : Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
-                    If specieses = "Gastrodon" Or specieses = "Shellos" Then corss = "Shellos/Gastrodon East"
-                    If specieses = "Deoxys" Then corss = "Deoxys Attack"
-                    If specieses = "Burmy" Or specieses = "Wormadam" Then corss = "Burmy/Wormadam Sandy"
-                    If specieses = "Rotom" Then corss = "Rotom Heat"
+                    If species = "Kyurem" Then form = "White Kyurem"
+                    If species = "Keldeo" Then form = "Keldeo Resolution" : Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
+                    If species = "Tornadus" Then form = "Tornadus Therian"
+                    If species = "Thundurus" Then form = "Thundurus Therian"
+                    If species = "Landorus" Then form = "Landorus Therian"
+                    If species = "Unown" Then form = "Unown B"
+                    If species = "Shaymin" Then form = "Shaymin Sky"
+                    If species = "Giratina" Then form = "Giratina Origin" : Me.Invoke(Sub() Form1.ComboBox14.Enabled = False)
+                    If species = "Gastrodon" Or species = "Shellos" Then form = "Shellos/Gastrodon East"
+                    If species = "Deoxys" Then form = "Deoxys Attack"
+                    If species = "Burmy" Or species = "Wormadam" Then form = "Burmy/Wormadam Sandy"
+                    If species = "Rotom" Then form = "Rotom Heat"
                 Case 16
-                    If specieses = "Kyurem" Then corss = "Black Kyurem"
-                    If specieses = "Unown" Then corss = "Unown C"
-                    If specieses = "Deoxys" Then corss = "Deoxys Defense"
-                    If specieses = "Burmy" Or specieses = "Wormadam" Then corss = "Burmy/Wormadam Thrash"
-                    If specieses = "Rotom" Then corss = "Rotom Wash"
+                    If species = "Kyurem" Then form = "Black Kyurem"
+                    If species = "Unown" Then form = "Unown C"
+                    If species = "Deoxys" Then form = "Deoxys Defense"
+                    If species = "Burmy" Or species = "Wormadam" Then form = "Burmy/Wormadam Thrash"
+                    If species = "Rotom" Then form = "Rotom Wash"
                 Case 24
-                    If specieses = "Unown" Then corss = "Unown D"
-                    If specieses = "Deoxys" Then corss = "Deoxys Speed"
-                    If specieses = "Rotom" Then corss = "Rotom Frost"
+                    If species = "Unown" Then form = "Unown D"
+                    If species = "Deoxys" Then form = "Deoxys Speed"
+                    If species = "Rotom" Then form = "Rotom Frost"
                 Case 32
-                    If specieses = "Unown" Then corss = "Unown E"
-                    If specieses = "Rotom" Then corss = "Rotom Fan"
+                    If species = "Unown" Then form = "Unown E"
+                    If species = "Rotom" Then form = "Rotom Fan"
                 Case 40
-                    If specieses = "Unown" Then corss = "Unown F"
-                    If specieses = "Rotom" Then corss = "Rotom Mow"
+                    If species = "Unown" Then form = "Unown F"
+                    If species = "Rotom" Then form = "Rotom Mow"
                 Case 48
-                    If specieses = "Unown" Then corss = "Unown G"
+                    If species = "Unown" Then form = "Unown G"
                 Case 56
-                    If specieses = "Unown" Then corss = "Unown H"
+                    If species = "Unown" Then form = "Unown H"
                 Case 64
-                    If specieses = "Unown" Then corss = "Unown I"
+                    If species = "Unown" Then form = "Unown I"
                 Case 72
-                    If specieses = "Unown" Then corss = "Unown J"
+                    If species = "Unown" Then form = "Unown J"
                 Case 80
-                    If specieses = "Unown" Then corss = "Unown K"
+                    If species = "Unown" Then form = "Unown K"
                 Case 88
-                    If specieses = "Unown" Then corss = "Unown L"
+                    If species = "Unown" Then form = "Unown L"
                 Case 96
-                    If specieses = "Unown" Then corss = "Unown M"
+                    If species = "Unown" Then form = "Unown M"
                 Case 104
-                    If specieses = "Unown" Then corss = "Unown N"
+                    If species = "Unown" Then form = "Unown N"
                 Case 112
-                    If specieses = "Unown" Then corss = "Unown O"
+                    If species = "Unown" Then form = "Unown O"
                 Case 120
-                    If specieses = "Unown" Then corss = "Unown P"
+                    If species = "Unown" Then form = "Unown P"
                 Case 128
-                    If specieses = "Unown" Then corss = "Unown Q"
+                    If species = "Unown" Then form = "Unown Q"
                 Case 136
-                    If specieses = "Unown" Then corss = "Unown R"
+                    If species = "Unown" Then form = "Unown R"
                 Case 144
-                    If specieses = "Unown" Then corss = "Unown S"
+                    If species = "Unown" Then form = "Unown S"
                 Case 152
-                    If specieses = "Unown" Then corss = "Unown T"
+                    If species = "Unown" Then form = "Unown T"
                 Case 160
-                    If specieses = "Unown" Then corss = "Unown U"
+                    If species = "Unown" Then form = "Unown U"
                 Case 168
-                    If specieses = "Unown" Then corss = "Unown V"
+                    If species = "Unown" Then form = "Unown V"
                 Case 176
-                    If specieses = "Unown" Then corss = "Unown W"
+                    If species = "Unown" Then form = "Unown W"
                 Case 184
-                    If specieses = "Unown" Then corss = "Unown X"
+                    If species = "Unown" Then form = "Unown X"
                 Case 192
-                    If specieses = "Unown" Then corss = "Unown Y"
+                    If species = "Unown" Then form = "Unown Y"
                 Case 200
-                    If specieses = "Unown" Then corss = "Unown Z"
+                    If species = "Unown" Then form = "Unown Z"
                 Case 208
-                    If specieses = "Unown" Then corss = "Unown !"
+                    If species = "Unown" Then form = "Unown !"
                 Case 216
-                    If specieses = "Unown" Then corss = "Unown ?"
+                    If species = "Unown" Then form = "Unown ?"
                 Case Else
-                    corss = "None"
+                    form = "None"
             End Select
             gender = ""
 
 
-            If friend1 = False And friend2 = False Then
+            If female = False And genderless = False Then
                 'male
                 gender = "Male"
-            ElseIf friend2 = True Then
+            ElseIf genderless = True Then
                 gender = "Genderless"
             Else
                 gender = "Female"
             End If
-            nextegg = readpkm.ReadByte
+            nature = readpkm.ReadByte
 
 
-            Select Case nextegg
+            Select Case nature
                 Case 0
-                    nextegg = "Hardy"
+                    nature = "Hardy"
                 Case 1
-                    nextegg = "Lonely"
+                    nature = "Lonely"
                 Case 2
-                    nextegg = "Brave"
+                    nature = "Brave"
                 Case 3
-                    nextegg = "Adamant"
+                    nature = "Adamant"
                 Case 4
-                    nextegg = "Naughty"
+                    nature = "Naughty"
                 Case 5
-                    nextegg = "Bold"
+                    nature = "Bold"
                 Case 6
-                    nextegg = "Docile"
+                    nature = "Docile"
                 Case 7
-                    nextegg = "Relaxed"
+                    nature = "Relaxed"
                 Case 8
-                    nextegg = "Impish"
+                    nature = "Impish"
                 Case 9
-                    nextegg = "Lax"
+                    nature = "Lax"
                 Case 10
-                    nextegg = "Timid"
+                    nature = "Timid"
                 Case 11
-                    nextegg = "Hasty"
+                    nature = "Hasty"
                 Case 12
-                    nextegg = "Serious"
+                    nature = "Serious"
                 Case 13
-                    nextegg = "Jolly"
+                    nature = "Jolly"
                 Case 14
-                    nextegg = "Naive"
+                    nature = "Naive"
                 Case 15
-                    nextegg = "Modest"
+                    nature = "Modest"
                 Case 16
-                    nextegg = "Mild"
+                    nature = "Mild"
                 Case 17
-                    nextegg = "Quiet"
+                    nature = "Quiet"
                 Case 18
-                    nextegg = "Bashful"
+                    nature = "Bashful"
                 Case 19
-                    nextegg = "Rash"
+                    nature = "Rash"
                 Case 20
-                    nextegg = "Calm"
+                    nature = "Calm"
                 Case 21
-                    nextegg = "Gentle"
+                    nature = "Gentle"
                 Case 22
-                    nextegg = "Sassy"
+                    nature = "Sassy"
                 Case 23
-                    nextegg = "Careful"
+                    nature = "Careful"
                 Case 24
-                    nextegg = "Quirky"
+                    nature = "Quirky"
             End Select
-            formisshiny = readpkm.ReadByte()
+            hiddenabilityflag = readpkm.ReadByte()
             readpkm.ReadByte()
             readpkm.ReadUInt16()
             readpkm.ReadUInt16()
 
             'Nickname text
-            data = 0
-            Dim whataboutit As String = ""
-            Dim whataboutthat As String = ""
+            count = 0
+            Dim code As String = ""
+            Dim nickcodes As String = ""
             Dim found As Boolean = False
-            While data < 11
-                name2 = readpkm.ReadUInt16
-                data += 1
+            While count < 11
+                nickchar = readpkm.ReadUInt16
+                count += 1
 
-                If name2 = 65535 Then
-                    whataboutit = "\FFFF"
-                    name2 = ""
+                If nickchar = 65535 Then
+                    code = "\FFFF"
+                    nickchar = ""
                     found = True
-                ElseIf name2 = 0 Then
-                    whataboutit = "\0000"
-                    name2 = ""
+                ElseIf nickchar = 0 Then
+                    code = "\0000"
+                    nickchar = ""
                 Else
                     If found = False Then
-                        whataboutit = ""
+                        code = ""
 
-                        name2 = ChrW(name2)
+                        nickchar = ChrW(nickchar)
                     Else
-                        whataboutit = "\" & Hex(name2)
-                        name2 = ""
+                        code = "\" & Hex(nickchar)
+                        nickchar = ""
 
                     End If
 
                 End If
 
-                nickname = nickname & name2
-                whataboutthat = whataboutthat & whataboutit
+                nickname = nickname & nickchar
+                nickcodes = nickcodes & code
             End While
-            collcon = nickname & whataboutthat
+            fullnickname = nickname & nickcodes
             readpkm.ReadByte()
-            saveversion = readpkm.ReadByte()
-            Select Case saveversion
+            gamecode = readpkm.ReadByte()
+            Select Case gamecode
                 Case 1
-                    region = "Sapphire"
+                    game = "Sapphire"
                 Case 2
-                    region = "Ruby"
+                    game = "Ruby"
                 Case 3
-                    region = "Emerald"
+                    game = "Emerald"
                 Case 4
-                    region = "Fire Red"
+                    game = "Fire Red"
                 Case 5
-                    region = "Leaf Green"
+                    game = "Leaf Green"
                 Case 7
-                    region = "Heart Gold"
+                    game = "Heart Gold"
                 Case 8
-                    region = "Soul Silver"
+                    game = "Soul Silver"
                 Case 10
-                    region = "Diamond"
+                    game = "Diamond"
                 Case 11
-                    region = "Pearl"
+                    game = "Pearl"
                 Case 12
-                    region = "Platinum"
+                    game = "Platinum"
                 Case 15
-                    region = "Colosseum/XD"
+                    game = "Colosseum/XD"
                 Case 20
-                    region = "White"
+                    game = "White"
                 Case 21
-                    region = "Black"
+                    game = "Black"
                 Case 22
-                    region = "White 2"
+                    game = "White 2"
                 Case 23
-                    region = "Black 2"
+                    game = "Black 2"
             End Select
 
 
             readpkm.ReadUInt16()
             readpkm.ReadUInt16()
             readpkm.ReadUInt32()
-            data = 0
-            name2 = ""
+            count = 0
+            otcodes = ""
             found = False
-            whataboutit = ""
+            code = ""
 
-            While data < 8
+            While count < 8
 
 
-                data += 1
-                stringman = readpkm.ReadUInt16
-                If stringman = 65535 Then
-                    whataboutit = "\FFFF"
-                    stringman = ""
+                count += 1
+                otchar = readpkm.ReadUInt16
+                If otchar = 65535 Then
+                    code = "\FFFF"
+                    otchar = ""
                     found = True
-                ElseIf stringman = 0 Then
-                    whataboutit = "\0000"
-                    stringman = ""
+                ElseIf otchar = 0 Then
+                    code = "\0000"
+                    otchar = ""
                 Else
                     If found = False Then
-                        whataboutit = ""
-                        stringman = ChrW(stringman)
+                        code = ""
+                        otchar = ChrW(otchar)
                     Else
 
-                        whataboutit = "\" & Hex(stringman)
-                        stringman = ""
+                        code = "\" & Hex(otchar)
+                        otchar = ""
 
                     End If
 
                 End If
 
-                otname = otname & stringman
-                name2 = name2 & whataboutit
+                otname = otname & otchar
+                otcodes = otcodes & code
             End While
-            collconb = otname & name2
+            fullotname = otname & otcodes
             eggyear = readpkm.ReadByte
             eggmonth = readpkm.ReadByte
             eggday = readpkm.ReadByte
-            hometext = ""
+            eggdate = ""
             If (eggday = 0 And eggmonth = 0 And eggyear = 0) Then
             Else
                 If eggday < 10 Then
@@ -529,7 +529,7 @@ Public Class Pkmupload
                 If eggyear < 10 Then
                     eggyear = "0" & eggyear
                 End If
-                hometext = eggday + "/" + eggmonth + "/" + eggyear
+                eggdate = eggday + "/" + eggmonth + "/" + eggyear
             End If
             yearmet = readpkm.ReadByte()
             monthmet = readpkm.ReadByte()
@@ -544,22 +544,22 @@ Public Class Pkmupload
             If yearmet < 10 Then
                 yearmet = "0" & yearmet
             End If
-            collconc = daymet + "/" + monthmet + "/" + yearmet
+            metdate = daymet + "/" + monthmet + "/" + yearmet
 
-            catchregion = readpkm.ReadUInt16
-            encounteredno0no13 = ""
-            If catchregion = 0 Then
-                ishexmet = True
+            egglocationid = readpkm.ReadUInt16
+            egglocation = ""
+            If egglocationid = 0 Then
+                noegglocation = True
             Else
-                ishexmet = False
-                encounteredno0no13 = locationid.locid(catchregion)
+                noegglocation = False
+                egglocation = locationid.locid(egglocationid)
             End If
-            encounteredmet = ""
-            currentregion = readpkm.ReadUInt16
-            If ishexmet = True Then
-                encounteredmet = locationid.locid(currentregion)
+            metlocation = ""
+            metlocationid = readpkm.ReadUInt16
+            If noegglocation = True Then
+                metlocation = locationid.locid(metlocationid)
             Else
-                encounteredmet = locationid.locid(currentregion)
+                metlocation = locationid.locid(metlocationid)
             End If
             pokerus = readpkm.ReadByte.ToString
             pokerustext = ""
@@ -574,98 +574,98 @@ Public Class Pkmupload
                     pokerustext = "Infected"
             End Select
 
-            levelmet = readpkm.ReadByte()
-            Select Case levelmet
+            ball = readpkm.ReadByte()
+            Select Case ball
                 Case 0
-                    levelmet = "Poké Ball"
+                    ball = "Poké Ball"
                 Case 1
-                    levelmet = "Master Ball"
+                    ball = "Master Ball"
                 Case 2
-                    levelmet = "Ultra Ball"
+                    ball = "Ultra Ball"
                 Case 3
-                    levelmet = "Great Ball"
+                    ball = "Great Ball"
                 Case 4
-                    levelmet = "Poké Ball"
+                    ball = "Poké Ball"
                 Case 5
-                    levelmet = "Safari Ball"
+                    ball = "Safari Ball"
                 Case 6
-                    levelmet = "Net Ball"
+                    ball = "Net Ball"
                 Case 7
-                    levelmet = "Dive Ball"
+                    ball = "Dive Ball"
                 Case 8
-                    levelmet = "Nest Ball"
+                    ball = "Nest Ball"
                 Case 9
-                    levelmet = "Repeat Ball"
+                    ball = "Repeat Ball"
                 Case 10
-                    levelmet = "Timer Ball"
+                    ball = "Timer Ball"
                 Case 11
-                    levelmet = "Luxury Ball"
+                    ball = "Luxury Ball"
                 Case 12
-                    levelmet = "Premier Ball"
+                    ball = "Premier Ball"
                 Case 13
-                    levelmet = "Dusk Ball"
+                    ball = "Dusk Ball"
                 Case 14
-                    levelmet = "Heal Ball"
+                    ball = "Heal Ball"
                 Case 15
-                    levelmet = "Quick Ball"
+                    ball = "Quick Ball"
                 Case 16
-                    levelmet = "Cherish Ball"
+                    ball = "Cherish Ball"
                 Case 17
-                    levelmet = "Fast Ball"
+                    ball = "Fast Ball"
                 Case 18
-                    levelmet = "Level Ball"
+                    ball = "Level Ball"
                 Case 19
-                    levelmet = "Lure Ball"
+                    ball = "Lure Ball"
                 Case 20
-                    levelmet = "Heavy Ball"
+                    ball = "Heavy Ball"
                 Case 21
-                    levelmet = "Love Ball"
+                    ball = "Love Ball"
                 Case 22
-                    levelmet = "Friend Ball"
+                    ball = "Friend Ball"
                 Case 23
-                    levelmet = "Moon Ball"
+                    ball = "Moon Ball"
                 Case 24
-                    levelmet = "Sport Ball"
+                    ball = "Sport Ball"
                 Case 25
-                    levelmet = "Dream Ball"
+                    ball = "Dream Ball"
             End Select
-            pkoras = readpkm.ReadByte
+            metlevelbyte = readpkm.ReadByte
 
-            levelmetnum = pkoras And 127
-            levelmet = pkoras >> 7
+            metlevel = metlevelbyte And 127
+            otgenderbit = metlevelbyte >> 7
 
             otgendertext = ""
-            If levelmet = "1" Then
+            If otgenderbit = "1" Then
                 otgendertext = "Female"
             Else
                 otgendertext = "Male"
             End If
-            shinyleaf = readpkm.ReadByte
-            Select Case shinyleaf
+            encounter = readpkm.ReadByte
+            Select Case encounter
                 Case 0
-                    If region = "Black" Or region = "White" Or region = "Black 2" Or region = "White 2" Then
-                        shinyleaf = "Black(2)/White(2) Pokémon"
+                    If game = "Black" Or game = "White" Or game = "Black 2" Or game = "White 2" Then
+                        encounter = "Black(2)/White(2) Pokémon"
                     Else
-                        shinyleaf = "Egg/Pal Park/Event/Shaymin/Honey Tree"
+                        encounter = "Egg/Pal Park/Event/Shaymin/Honey Tree"
                     End If
                 Case 2
-                    shinyleaf = "Tall grass/Darkrai"
+                    encounter = "Tall grass/Darkrai"
                 Case 4
-                    shinyleaf = "Dialga/Palkia"
+                    encounter = "Dialga/Palkia"
                 Case 5
-                    shinyleaf = "Cave/Giratina"
+                    encounter = "Cave/Giratina"
                 Case 7
-                    shinyleaf = "Water"
+                    encounter = "Water"
                 Case 9
-                    shinyleaf = "Building"
+                    encounter = "Building"
                 Case 10
-                    shinyleaf = "Safari Zone"
+                    encounter = "Safari Zone"
                 Case 12
-                    shinyleaf = "Starter/Fossil"
+                    encounter = "Starter/Fossil"
                 Case 23
-                    shinyleaf = "Distortion World"
+                    encounter = "Distortion World"
                 Case 24
-                    shinyleaf = "Starter/Fossil/Bebe's Eevee (Platinum)"
+                    encounter = "Starter/Fossil/Bebe's Eevee (Platinum)"
             End Select
 
             rerollflag = readpkm.ReadByte
@@ -682,15 +682,15 @@ Public Class Pkmupload
                 isparalysed = status >> 6 And &H1
                 isbadpoisoned = status >> 7 And &H1
                 If sleepturns > 0 Then
-                    sleepcounts = "Asleep " + sleepturns + " Turn(s)"
+                    condition = "Asleep " + sleepturns + " Turn(s)"
                 Else
-                    sleepcounts = "None"
+                    condition = "None"
                 End If
-                If ispoison = 1 Then sleepcounts = "Poisoned"
-                If isburned = 1 Then sleepcounts = "Burned"
-                If isitfrozen = 1 Then sleepcounts = "Frozen"
-                If isparalysed = 1 Then sleepcounts = "Paralyzed"
-                If isbadpoisoned = 1 Then sleepcounts = "Badly Poisoned"
+                If ispoison = 1 Then condition = "Poisoned"
+                If isburned = 1 Then condition = "Burned"
+                If isitfrozen = 1 Then condition = "Frozen"
+                If isparalysed = 1 Then condition = "Paralyzed"
+                If isbadpoisoned = 1 Then condition = "Badly Poisoned"
                 readpkm.ReadByte()
                 readpkm.ReadUInt16()
                 pklevel = readpkm.ReadByte()
@@ -703,18 +703,18 @@ Public Class Pkmupload
                 spatkstat = readpkm.ReadUInt16()
                 spdefstat = readpkm.ReadUInt16()
             End If
-            filee.Dispose()
+            pkmfile.Dispose()
             readpkm.Dispose()
 
-            desc = specieses + Environment.NewLine + "Nickname: " + collcon + Environment.NewLine + "OT " + collconb + Environment.NewLine + "ID " + otid + Environment.NewLine + "SID " + otsid + Environment.NewLine + "Ability: " + ability + Environment.NewLine + "Item: " + item + Environment.NewLine + "Nature: " + nextegg + Environment.NewLine + "Gender: " + gender + Environment.NewLine
+            desc = species + Environment.NewLine + "Nickname: " + fullnickname + Environment.NewLine + "OT " + fullotname + Environment.NewLine + "ID " + otid + Environment.NewLine + "SID " + otsid + Environment.NewLine + "Ability: " + ability + Environment.NewLine + "Item: " + item + Environment.NewLine + "Nature: " + nature + Environment.NewLine + "Gender: " + gender + Environment.NewLine
 
             If pklevel <> "" Then
                 desc = desc + "Level " + pklevel + Environment.NewLine
             End If
-            desc = desc + "IV " + totaliv + "/" + atkiv + "/" + defiv + "/" + spatkiv + "/" + spdefiv + "/" + spdiv + Environment.NewLine + "EV " + hpev + "/" + atkev + "/" + defev + "/" + spatkev + "/" + spdefev + "/" + spdev + Environment.NewLine
+            desc = desc + "IV " + hpiv + "/" + atkiv + "/" + defiv + "/" + spatkiv + "/" + spdefiv + "/" + spdiv + Environment.NewLine + "EV " + hpev + "/" + atkev + "/" + defev + "/" + spatkev + "/" + spdefev + "/" + spdev + Environment.NewLine
             desc = desc + "Moveset" + Environment.NewLine + move1 + Environment.NewLine + move2 + Environment.NewLine + move3 + Environment.NewLine + move4
         Else
-            filee.Dispose()
+            pkmfile.Dispose()
             readpkm.Dispose()
         End If
 
