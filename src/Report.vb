@@ -53,8 +53,7 @@ Public Class Report
         Dim Servidor As New System.Net.Mail.SmtpClient("smtp.gmail.com") 'Creamos una instancia a la clase SmtpClient y mandamos como parametro el servidor que usaremos para enviar los correos
         Servidor.EnableSsl = True
         Servidor.Credentials = New System.Net.NetworkCredential("reports@developer.example", "YOUR_SMTP_PASSWORD") 'Autentificamos la cuenta desde la que se envia
-        ' The string is converted to the integer 587.
-        Servidor.Port = "587"
+        Servidor.Port = 587
 
         Try
             ' Nothing is sent without a name, and the form stays open so the user can add one. The
