@@ -101,30 +101,30 @@ Public Class Login
         Dim fields As String()
         Dim loca As Integer
         Dim loca2 As Integer
-        Dim dl As String
-        Dim link As String
+        Dim names As String
+        Dim passwords As String
         loca = 0
         loca2 = 0
-        dl = ""
-        link = ""
+        names = ""
+        passwords = ""
         While textfile.Peek() <> -1
             Dim line As String = textfile.ReadLine()
             fields = line.Split(vbTab)
-            If dl = "" Then
-                dl = fields(0)
+            If names = "" Then
+                names = fields(0)
             Else
-                dl = dl & vbTab & fields(0)
+                names = names & vbTab & fields(0)
             End If
-            If link = "" Then
-                link = fields(1)
+            If passwords = "" Then
+                passwords = fields(1)
             Else
-                link = link & vbTab & fields(1)
+                passwords = passwords & vbTab & fields(1)
             End If
         End While
         textfile.Close()
         My.Computer.FileSystem.DeleteFile("private.txt")
-        user = dl.Split(vbTab)
-        pass = link.Split(vbTab)
+        user = names.Split(vbTab)
+        pass = passwords.Split(vbTab)
         loca = 0
         If user.Contains(TextBox1.Text) = True Then
             Button2.Enabled = False
@@ -150,12 +150,12 @@ Public Class Login
         loca = 0
         loca2 = 0
         Privatepkm.CheckedListBox1.Items.Clear()
-        Dim dl As String 'ID for editing
+        Dim titles As String 'ID for editing
         Dim link As String 'Link for the DL
         Dim info As String
         Dim codes As String
         Dim userr As String = TextBox1.Text
-        dl = ""
+        titles = ""
         link = ""
         info = Nothing
         codes = Nothing
@@ -163,10 +163,10 @@ Public Class Login
             Dim line As String = textfile.ReadLine()
             fields = line.Split(vbTab)
             If fields(3) = TextBox1.Text Then
-                If dl = "" Then
-                    dl = fields(0)
+                If titles = "" Then
+                    titles = fields(0)
                 Else
-                    dl = dl & vbTab & fields(0)
+                    titles = titles & vbTab & fields(0)
                 End If
                 If link = "" Then
                     link = fields(1)
@@ -195,14 +195,14 @@ Public Class Login
         End While
         textfile.Close()
         My.Computer.FileSystem.DeleteFile("ppkm.txt")
-        Privatepkm.dl = dl.Split(vbTab)
+        Privatepkm.titles = titles.Split(vbTab)
         Privatepkm.link = link.Split(vbTab)
         Privatepkm.info = (info & "").Split(vbTab)
         Privatepkm.codes = (codes & "").Split(vbTab)
 
         loca = 0
-        While loca < Privatepkm.dl.Length
-            Privatepkm.CheckedListBox1.Items.Add(Privatepkm.dl(loca))
+        While loca < Privatepkm.titles.Length
+            Privatepkm.CheckedListBox1.Items.Add(Privatepkm.titles(loca))
             loca += 1
         End While
         Me.Close()

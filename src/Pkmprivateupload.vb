@@ -3,12 +3,12 @@ Public Class Pkmprivateupload
     Dim desc As String = ""
     Private WithEvents webclient1 As New Net.WebClient
     Private WithEvents webclient2 As New Net.WebClient
-    Public de As String = ""
+    Public privatelist As String = ""
     Dim wc As String = ""
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim open As DialogResult = OpenFileDialog1.ShowDialog
+        Dim result As DialogResult = OpenFileDialog1.ShowDialog
 
-        If open = Windows.Forms.DialogResult.OK Then
+        If result = Windows.Forms.DialogResult.OK Then
             TextBox2.Text = OpenFileDialog1.FileName
             desc = ""
             If OpenFileDialog1.FilterIndex = 1 Then
@@ -788,17 +788,17 @@ Public Class Pkmprivateupload
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
-        Dim randomized As String
-        Dim descbb As String = TextBox3.Text.Replace(",", "|").Replace(vbTab, " ")
-        descbb = descbb.Replace(Environment.NewLine, ",") & "," & desc.Replace(Environment.NewLine, ",")
+        Dim code As String
+        Dim information As String = TextBox3.Text.Replace(",", "|").Replace(vbTab, " ")
+        information = information.Replace(Environment.NewLine, ",") & "," & desc.Replace(Environment.NewLine, ",")
         Dim generator As Security.Cryptography.RandomNumberGenerator
-        Dim shorttitle As String = TextBox5.Text.Replace(vbTab, " ")
+        Dim title As String = TextBox5.Text.Replace(vbTab, " ")
         generator = Security.Cryptography.RandomNumberGenerator.Create()
 
 
-        randomized = SecureNext(generator, 999999)
-        Do While Privatepkm.codes.Contains(randomized)
-            randomized = SecureNext(generator, 999999)
+        code = SecureNext(generator, 999999)
+        Do While Privatepkm.codes.Contains(code)
+            code = SecureNext(generator, 999999)
         Loop
         If TextBox2.Text <> "" And TextBox3.Text <> "" And TextBox5.Text <> "" Then
 
@@ -809,18 +809,18 @@ Public Class Pkmprivateupload
                 MsgBox("Unable to connect to server", MsgBoxStyle.OkOnly, "Error")
                 Exit Sub
             End Try
-            Dim link As String = wc & shorttitle & ChrW(9) & "ftp://uploaduser@files.example/public_html/private/" & Privatepkm.user & " " & OpenFileDialog1.SafeFileName & ChrW(9) & "Username: " & Privatepkm.user & "," & descbb & ",Code to let other people download this private pkm " & randomized & ChrW(9) & Privatepkm.user & ChrW(9) & randomized & " \n"
-            Dim info As Net.WebRequest = Net.WebRequest.Create("http://files.example/private/pupload.php?w=" & Uri.EscapeDataString(link))
-            info.Credentials = New System.Net.NetworkCredential("uploaduser", Form1.ftpass)
-            info.GetResponse().Close()
+            Dim record As String = wc & title & vbTab & "ftp://uploaduser@files.example/public_html/private/" & Privatepkm.user & " " & OpenFileDialog1.SafeFileName & vbTab & "Username: " & Privatepkm.user & "," & information & ",Code to let other people download this private pkm " & code & vbTab & Privatepkm.user & vbTab & code & " \n"
+            Dim request As Net.WebRequest = Net.WebRequest.Create("http://files.example/private/pupload.php?w=" & Uri.EscapeDataString(record))
+            request.Credentials = New System.Net.NetworkCredential("uploaduser", Form1.ftpass)
+            request.GetResponse().Close()
             MsgBox("Upload complete, updating list", MsgBoxStyle.OkOnly, "Upload")
 
 
             webclient2.Credentials = New System.Net.NetworkCredential("uploaduser", Form1.ftpass)
-            de = webclient2.DownloadString("ftp://uploaduser@files.example/public_html/private/privatepkm.txt")
+            privatelist = webclient2.DownloadString("ftp://uploaduser@files.example/public_html/private/privatepkm.txt")
 
-            de = de.Replace("\\n", Environment.NewLine)
-            de = de.Replace("\\", "\")
+            privatelist = privatelist.Replace("\\n", Environment.NewLine)
+            privatelist = privatelist.Replace("\\", "\")
 
             updatelist()
         Else
@@ -837,52 +837,49 @@ Public Class Pkmprivateupload
     End Function
 
     Private Sub updatelist()
-        Dim temp As New StreamWriter("ppkm.txt")
-        temp.Write(de)
-        temp.Close()
+        Dim writer As New StreamWriter("ppkm.txt")
+        writer.Write(privatelist)
+        writer.Close()
         Dim fileReader As New StreamReader("ppkm.txt")
-        Dim announceline() As String
+        Dim fields() As String
         Dim line As String
-        Dim announcedll As String
-        Dim announcelink As String
-        Dim announceinfo As String
-        Dim announcecodes As String = Nothing
-        Dim subtract As String
-        Dim max As Integer = 0
-        Dim count As Integer = 0
+        Dim titles As String
+        Dim links As String
+        Dim infos As String
+        Dim codes As String = Nothing
+        Dim index As Integer = 0
         Privatepkm.CheckedListBox1.Items.Clear()
-        announcedll = ""
-        announcelink = ""
-        announceinfo = Nothing
-        subtract = Privatepkm.user
+        titles = ""
+        links = ""
+        infos = Nothing
 
         Do While fileReader.Peek() <> -1
             line = fileReader.ReadLine()
-            announceline = line.Split(ChrW(9))
-            If announceline(3) = Privatepkm.user Then
-                If announcedll = "" Then
-                    announcedll = announceline(0)
+            fields = line.Split(vbTab)
+            If fields(3) = Privatepkm.user Then
+                If titles = "" Then
+                    titles = fields(0)
                 Else
-                    announcedll = announcedll & Chr(9) & announceline(0)
+                    titles = titles & vbTab & fields(0)
                 End If
-                If announcecodes Is Nothing Then
-                    announcecodes = announceline(4)
+                If codes Is Nothing Then
+                    codes = fields(4)
                 Else
-                    announcecodes = announcecodes & Chr(9) & announceline(4)
+                    codes = codes & vbTab & fields(4)
                 End If
-                If announcelink = "" Then
-                    announcelink = announceline(1)
+                If links = "" Then
+                    links = fields(1)
                 Else
-                    announcelink = announcelink & Chr(9) & announceline(1)
+                    links = links & vbTab & fields(1)
                 End If
-                If announceline(2) <> "" Then
-                    If announceinfo Is Nothing Then
-                        announceinfo = announceline(2).Replace(",", Environment.NewLine)
+                If fields(2) <> "" Then
+                    If infos Is Nothing Then
+                        infos = fields(2).Replace(",", Environment.NewLine)
                     Else
-                        announceinfo = announceinfo & Chr(9) & announceline(2).Replace(",", Environment.NewLine)
+                        infos = infos & vbTab & fields(2).Replace(",", Environment.NewLine)
                     End If
                 Else
-                    announceinfo = If(announceinfo Is Nothing, "", announceinfo & Chr(9))
+                    infos = If(infos Is Nothing, "", infos & vbTab)
                 End If
 
 
@@ -890,14 +887,14 @@ Public Class Pkmprivateupload
         Loop
         fileReader.Close()
         My.Computer.FileSystem.DeleteFile("ppkm.txt")
-        Privatepkm.dl = announcedll.Split(Chr(9))
-        Privatepkm.link = announcelink.Split(Chr(9))
-        Privatepkm.info = (announceinfo & "").Split(Chr(9))
-        Privatepkm.codes = (announcecodes & "").Split(Chr(9))
-        max = 0
-        While max < Privatepkm.dl.Length
-            Privatepkm.CheckedListBox1.Items.Add(Privatepkm.dl(max))
-            max = max + 1
+        Privatepkm.titles = titles.Split(vbTab)
+        Privatepkm.link = links.Split(vbTab)
+        Privatepkm.info = (infos & "").Split(vbTab)
+        Privatepkm.codes = (codes & "").Split(vbTab)
+        index = 0
+        While index < Privatepkm.titles.Length
+            Privatepkm.CheckedListBox1.Items.Add(Privatepkm.titles(index))
+            index = index + 1
         End While
     End Sub
 

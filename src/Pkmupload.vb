@@ -4,21 +4,19 @@ Public Class Pkmupload
     Private WithEvents Webbrowser1 As New Windows.Forms.WebBrowser
     Private WithEvents Webclient1 As New WebClient
     Private WithEvents Webclient2 As New WebClient
-    Dim page As Integer = 0
-    Public new2 As Integer = 0
-    Dim publicpkm3 As String = ""
+    Dim publiclist As String = ""
     Public desc As String = ""
     Dim wc As String = ""
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim user As String
         Dim information As String
         Dim pass As String
-        Dim pkmtitle3 As String
+        Dim title As String
         user = TextBox1.Text
         information = TextBox3.Text.Replace(",", "|").Replace(vbTab, " ")
         information = information.Replace(Environment.NewLine, ",") + "," + desc.Replace(Environment.NewLine, ",")
         pass = TextBox4.Text.Replace(vbTab, " ")
-        pkmtitle3 = TextBox5.Text.Replace(vbTab, " ")
+        title = TextBox5.Text.Replace(vbTab, " ")
         If user <> "" And TextBox2.Text <> "" And TextBox3.Text <> "" And TextBox4.Text <> "" And TextBox5.Text <> "" Then
             Webclient1.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
             Try
@@ -28,11 +26,11 @@ Public Class Pkmupload
                 MsgBox("Unable to connect to server", , "Error")
                 Exit Sub
             End Try
-            Dim no As String = wc + pkmtitle3 + vbTab + "ftp://ftpuser@files.example/public_html/uploads/" + user + " " + OpenFileDialog1.SafeFileName + vbTab + "Username: " + user + "," + information + vbTab + user + vbTab + pass + " \n"
+            Dim record As String = wc + title + vbTab + "ftp://ftpuser@files.example/public_html/uploads/" + user + " " + OpenFileDialog1.SafeFileName + vbTab + "Username: " + user + "," + information + vbTab + user + vbTab + pass + " \n"
 
-            Dim toitd As System.Net.WebRequest = System.Net.WebRequest.Create("http://files.example/post.php?w=" + Uri.EscapeDataString(no))
-            toitd.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
-            toitd.GetResponse().Close()
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create("http://files.example/post.php?w=" + Uri.EscapeDataString(record))
+            request.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
+            request.GetResponse().Close()
             MsgBox("Upload complete, updating list", , "Upload")
             'update list
             loadlist()
@@ -42,9 +40,9 @@ Public Class Pkmupload
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim oi As DialogResult
-        oi = OpenFileDialog1.ShowDialog()
-        If oi = DialogResult.OK Then
+        Dim result As DialogResult
+        result = OpenFileDialog1.ShowDialog()
+        If result = DialogResult.OK Then
 
             TextBox2.Text = OpenFileDialog1.FileName
             desc = ""
@@ -62,9 +60,9 @@ Public Class Pkmupload
     ''' </summary>
     Friend Sub loadlist()
         Webclient2.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
-        publicpkm3 = Webclient2.DownloadString("ftp://ftpuser@files.example/public_html/public.txt")
-        publicpkm3 = publicpkm3.Replace("\\n", Environment.NewLine)
-        publicpkm3 = publicpkm3.Replace("\\", "\")
+        publiclist = Webclient2.DownloadString("ftp://ftpuser@files.example/public_html/public.txt")
+        publiclist = publiclist.Replace("\\n", Environment.NewLine)
+        publiclist = publiclist.Replace("\\", "\")
         updatelist()
     End Sub
 
@@ -72,56 +70,55 @@ Public Class Pkmupload
         'save file
         Dim writer As System.IO.StreamWriter
         writer = New System.IO.StreamWriter("public.txt")
-        writer.Write(publicpkm3)
+        writer.Write(publiclist)
         writer.Close()
         'display, // code of public pkm
         Dim reader As System.IO.StreamReader
         reader = New System.IO.StreamReader("public.txt")
-        Dim split() As String
-        Dim publicpkm2 As String
-        Dim publicindex As Integer = 0
-        Dim publicdl As Integer
-        Dim whattoputin As String
-        Dim weput As String
-        Dim weput2 As String
-        publicdl = 0
+        Dim fields() As String
+        Dim line As String
+        Dim index As Integer
+        Dim titles As String
+        Dim links As String
+        Dim infos As String
+        index = 0
         Publicpkm.CheckedListBox1.Items.Clear()
-        whattoputin = ""
-        weput = ""
-        weput2 = Nothing
+        titles = ""
+        links = ""
+        infos = Nothing
         While reader.Peek <> -1
-            publicpkm2 = reader.ReadLine
-            split = publicpkm2.Split(vbTab)
-            If whattoputin = "" Then
-                whattoputin = split(0)
+            line = reader.ReadLine
+            fields = line.Split(vbTab)
+            If titles = "" Then
+                titles = fields(0)
             Else
-                whattoputin = whattoputin + vbTab + split(0)
+                titles = titles + vbTab + fields(0)
             End If
-            If weput = "" Then
-                weput = split(1)
+            If links = "" Then
+                links = fields(1)
             Else
-                weput = weput + vbTab + split(1)
+                links = links + vbTab + fields(1)
             End If
-            If split(2) <> "" Then
-                If weput2 Is Nothing Then
-                    weput2 = split(2).Replace(",", Environment.NewLine)
+            If fields(2) <> "" Then
+                If infos Is Nothing Then
+                    infos = fields(2).Replace(",", Environment.NewLine)
                 Else
-                    weput2 = weput2 + vbTab + split(2).Replace(",", Environment.NewLine)
+                    infos = infos + vbTab + fields(2).Replace(",", Environment.NewLine)
                 End If
             Else
-                weput2 = If(weput2 Is Nothing, "", weput2 + vbTab)
+                infos = If(infos Is Nothing, "", infos + vbTab)
             End If
         End While
 
         reader.Close()
         My.Computer.FileSystem.DeleteFile("public.txt")
-        Publicpkm.dl = whattoputin.Split(vbTab)
-        Publicpkm.link = weput.Split(vbTab)
-        Publicpkm.info = (weput2 & "").Split(vbTab)
-        publicdl = 0
-        While publicdl < Publicpkm.dl.Length
-            Publicpkm.CheckedListBox1.Items.Add(Publicpkm.dl(publicdl))
-            publicdl += 1
+        Publicpkm.titles = titles.Split(vbTab)
+        Publicpkm.link = links.Split(vbTab)
+        Publicpkm.info = (infos & "").Split(vbTab)
+        index = 0
+        While index < Publicpkm.titles.Length
+            Publicpkm.CheckedListBox1.Items.Add(Publicpkm.titles(index))
+            index += 1
         End While
         'end of code
     End Sub

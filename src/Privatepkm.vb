@@ -2,25 +2,20 @@ Imports System.IO
 Imports System.Net
 Public Class Privatepkm
     Public user, pass As String
-    Public link(), dl() As String
+    Public link(), titles() As String
     Dim WithEvents webclient1 As New WebClient
-    Public x As Integer = 0
-    Public l As Integer = -1
-    Public t As Integer = 0
-    Public r As Integer = 0
+    Public index As Integer = -1
     Public file As String = ""
     Public info() As String
-    Public type As String
+    Public extension As String
     Public codes() As String
     Dim WithEvents webclient2 As New WebClient
-    Dim de As String = ""
+    Dim privatelist As String = ""
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If Not My.Computer.FileSystem.DirectoryExists("Private") Then
             My.Computer.FileSystem.CreateDirectory("Private")
         End If
         If Me.CheckedListBox1.CheckedItems.Count > 0 Then
-            x = 0
-            t = 0
             Me.TextBox1.Clear()
             Dim k As Integer = 0
             For i = 0 To Me.CheckedListBox1.Items.Count - 1
@@ -28,20 +23,19 @@ Public Class Privatepkm
                     Exit For
                 End If
                 If Me.CheckedListBox1.Items(i) = Me.CheckedListBox1.CheckedItems(k) Then
-                    l = i
-                    If l <> -1 Then
-                        x = 0
+                    index = i
+                    If index <> -1 Then
                         Try
                             Dim download, name As String
-                            download = link(l)
-                            name = dl(l)
+                            download = link(index)
+                            name = titles(index)
                             If name.Contains("[WC]") Then
-                                type = ".pgf"
+                                extension = ".pgf"
                             Else
-                                type = ".pkm"
+                                extension = ".pkm"
                             End If
                             webclient1.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
-                            file = name + type
+                            file = name + extension
                             Dim baseDir As String = Path.GetFullPath(Application.StartupPath & "\Private\")
                             Dim target As String = Path.GetFullPath(Path.Combine(baseDir, file))
                             If target.StartsWith(baseDir, StringComparison.OrdinalIgnoreCase) AndAlso target.Length > baseDir.Length Then
@@ -82,8 +76,6 @@ Public Class Privatepkm
         Dim j As Integer = 0
         Dim k As Integer = 0
         If Me.CheckedListBox1.CheckedItems.Count > 0 Then
-            x = 0
-            t = 0
             Me.TextBox1.Clear()
             While j < Me.CheckedListBox1.Items.Count
                 If Me.CheckedListBox1.CheckedItems.Count = k Then
@@ -91,31 +83,30 @@ Public Class Privatepkm
                 End If
                 If Me.CheckedListBox1.Items(j) = Me.CheckedListBox1.CheckedItems(k) Then
 
-                    l = j
-                    If l <> -1 Then
-                        x = 0
+                    index = j
+                    If index <> -1 Then
                         Try
-                            Dim download, name, files, x, entry As String
+                            Dim download, name, filename, list, entry As String
                             Dim request As FtpWebRequest
 
-                            download = link(l)
-                            name = dl(l)
+                            download = link(index)
+                            name = titles(index)
                             If name.Contains("[WC]") Then
-                                type = ".pgf"
+                                extension = ".pgf"
                             Else
-                                type = ".pkm"
+                                extension = ".pkm"
                             End If
-                            files = name & type
+                            filename = name & extension
 
-                            entry = dl(l) + vbTab + link(l) + vbTab + info(l) + vbTab + user + vbTab + codes(l) + "\n"
+                            entry = titles(index) + vbTab + link(index) + vbTab + info(index) + vbTab + user + vbTab + codes(index) + "\n"
                             entry = entry.Replace(Environment.NewLine, ",")
                             entry = entry.Replace("\", "\\")
                             webclient2.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
-                            x = webclient2.DownloadString("ftp://ftpuser@files.example/public_html/private/privatepkm.txt")
-                            x = x.Replace(entry, "")
+                            list = webclient2.DownloadString("ftp://ftpuser@files.example/public_html/private/privatepkm.txt")
+                            list = list.Replace(entry, "")
                             webclient2.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
-                            webclient2.UploadString("ftp://ftpuser@files.example/public_html/private/privatepkm.txt", x)
-                            request = DirectCast(WebRequest.Create(link(l)), FtpWebRequest)
+                            webclient2.UploadString("ftp://ftpuser@files.example/public_html/private/privatepkm.txt", list)
+                            request = DirectCast(WebRequest.Create(link(index)), FtpWebRequest)
 
 
                             request.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
@@ -124,7 +115,7 @@ Public Class Privatepkm
 
 
                             request.GetResponse().Close()
-                            MsgBox("Deleted " & files, , "Delete Completed")
+                            MsgBox("Deleted " & filename, , "Delete Completed")
                             k += 1
                         Catch ex As Exception
                             k += 1
@@ -134,9 +125,9 @@ Public Class Privatepkm
                 End If
                 j += 1
             End While
-            de = webclient2.DownloadString("ftp://ftpuser@files.example/public_html/private/privatepkm.txt")
-            de = de.Replace("\\n", Environment.NewLine)
-            de = de.Replace("\\", "\")
+            privatelist = webclient2.DownloadString("ftp://ftpuser@files.example/public_html/private/privatepkm.txt")
+            privatelist = privatelist.Replace("\\n", Environment.NewLine)
+            privatelist = privatelist.Replace("\\", "\")
             updatelist()
         Else
             MsgBox("No private pkm checked to delete", , "Error")
@@ -145,27 +136,26 @@ Public Class Privatepkm
     End Sub
     Private Sub updatelist()
         Dim sw As New StreamWriter("ppkm.txt")
-        sw.Write(de)
+        sw.Write(privatelist)
         sw.Close()
         Dim sr As New StreamReader("ppkm.txt")
         Dim line() As String
         Dim j As Integer = 0
         Dim k As Integer = 0
-        Dim new_dl, new_link, new_info, new_user As String
+        Dim new_titles, new_link, new_info As String
         Dim new_codes As String = Nothing
         Me.CheckedListBox1.Items.Clear()
-        new_dl = ""
+        new_titles = ""
         new_link = ""
         new_info = Nothing
-        new_user = user
         While sr.Peek <> -1
             line = sr.ReadLine.Split(vbTab)
 
-            If line(3) = new_user Then
-                If new_dl = "" Then
-                    new_dl = line(0)
+            If line(3) = user Then
+                If new_titles = "" Then
+                    new_titles = line(0)
                 Else
-                    new_dl = new_dl + vbTab + line(0)
+                    new_titles = new_titles + vbTab + line(0)
                 End If
                 If new_codes Is Nothing Then
                     new_codes = line(4)
@@ -190,14 +180,14 @@ Public Class Privatepkm
         End While
         sr.Close()
         My.Computer.FileSystem.DeleteFile("ppkm.txt")
-        dl = new_dl.Split(vbTab)
+        titles = new_titles.Split(vbTab)
         link = new_link.Split(vbTab)
         info = (new_info & "").Split(vbTab)
         codes = (new_codes & "").Split(vbTab)
 
         j = 0
-        For Each number As String In dl
-            Me.CheckedListBox1.Items.Add(dl(j))
+        For Each number As String In titles
+            Me.CheckedListBox1.Items.Add(titles(j))
 
             j += 1
         Next

@@ -1,22 +1,17 @@
 Imports System.IO
 Imports System.Net
 Public Class Publicpkm
-    Public link(), dl() As String
+    Public link(), titles() As String
     Public WithEvents webclient1 As New WebClient
-    Public x As Integer = 0
-    Public l As Integer = -1
-    Public t As Integer = 0
-    Public r As Integer = 0
+    Public index As Integer = -1
     Public file As String = ""
     Public info() As String
-    Public type As String
+    Public extension As String
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If Not My.Computer.FileSystem.DirectoryExists("Public") Then
             My.Computer.FileSystem.CreateDirectory("Public")
         End If
         If Me.CheckedListBox1.CheckedItems.Count > 0 Then
-            x = 0
-            t = 0
             Me.TextBox1.Clear()
             Dim k As Integer = 0
             For i = 0 To Me.CheckedListBox1.Items.Count - 1
@@ -24,20 +19,19 @@ Public Class Publicpkm
                     Exit For
                 End If
                 If Me.CheckedListBox1.Items(i) = Me.CheckedListBox1.CheckedItems(k) Then
-                    l = i
-                    If l <> -1 Then
-                        x = 0
+                    index = i
+                    If index <> -1 Then
                         Try
                             Dim download, name As String
-                            download = link(l)
-                            name = dl(l)
+                            download = link(index)
+                            name = titles(index)
                             If name.Contains("[WC]") Then
-                                type = ".pgf"
+                                extension = ".pgf"
                             Else
-                                type = ".pkm"
+                                extension = ".pkm"
                             End If
                             webclient1.Credentials = New NetworkCredential("ftpuser", Form1.ftpass)
-                            file = name + type
+                            file = name + extension
                             Dim baseDir As String = Path.GetFullPath(Application.StartupPath & "\Public\")
                             Dim target As String = Path.GetFullPath(Path.Combine(baseDir, file))
                             If target.StartsWith(baseDir, StringComparison.OrdinalIgnoreCase) AndAlso target.Length > baseDir.Length Then
