@@ -6,22 +6,21 @@ Public Class Login
     Public user() As String
     Public pass() As String
     Private WithEvents webclient1 As New System.Net.WebClient
-    Private privatepkm3 As String = ""
-    Private wr As String = ""
-    Private code As String = ""
+    Private userlist As String = ""
+    Private privatelist As String = ""
 
     Private Sub Button1_Click(ByVal sender As System.Object, _
         ByVal e As System.EventArgs) _
         Handles Button1.Click
 
-        Dim loca As Integer = 0, logged As Boolean = False
-        While loca < UBound(user) + 1
-            If user(loca) = TextBox1.Text Then
-                If pass(loca) = TextBox2.Text Then
+        Dim index As Integer = 0, logged As Boolean = False
+        While index < UBound(user) + 1
+            If user(index) = TextBox1.Text Then
+                If pass(index) = TextBox2.Text Then
                     logged = True
                 End If
             End If
-            loca += 1
+            index += 1
         End While
 
         If logged = True Then
@@ -29,9 +28,9 @@ Public Class Login
             Privatepkm.user = TextBox1.Text
             Privatepkm.pass = TextBox2.Text
             webclient1.Credentials = New NetworkCredential("siteuser", Form1.ftpass)
-            wr = webclient1.DownloadString("ftp://siteuser@pkmhost.example/public_html/private/privatepkm.txt")
-            wr = wr.Replace("\\n", Environment.NewLine)
-            wr = wr.Replace("\\", "\")
+            privatelist = webclient1.DownloadString("ftp://siteuser@pkmhost.example/public_html/private/privatepkm.txt")
+            privatelist = privatelist.Replace("\\n", Environment.NewLine)
+            privatelist = privatelist.Replace("\\", "\")
             privatedown()
 
         Else
@@ -45,13 +44,12 @@ Public Class Login
         Handles Button2.Click
 
         If TextBox1.Text <> "" And TextBox2.Text <> "" Then
-            Dim loca As Integer = 0
             If user.Contains(TextBox1.Text) = True Then
                 MsgBox("Username alredy exists", , "Register")
 
             Else
-                Dim ua As String = TextBox1.Text.Replace(vbTab, " ") & vbTab & TextBox2.Text.Replace(vbTab, " ") & "\n"
-                Dim request As WebRequest = WebRequest.Create("http://pkmhost.example/register.php?w=" & Uri.EscapeDataString(ua))
+                Dim record As String = TextBox1.Text.Replace(vbTab, " ") & vbTab & TextBox2.Text.Replace(vbTab, " ") & "\n"
+                Dim request As WebRequest = WebRequest.Create("http://pkmhost.example/register.php?w=" & Uri.EscapeDataString(record))
                 request.Credentials = New NetworkCredential("siteuser", Form1.ftpass)
                 Dim response As WebResponse = request.GetResponse()
                 response.Close()
@@ -87,24 +85,20 @@ Public Class Login
     ''' </summary>
     Friend Sub loadusers()
         webclient1.Credentials = New NetworkCredential("siteuser", Form1.ftpass)
-        privatepkm3 = webclient1.DownloadString("ftp://siteuser@pkmhost.example/public_html/users.txt")
-        privatepkm3 = privatepkm3.Replace("\\n", Environment.NewLine)
-        privatepkm3 = privatepkm3.Replace("\\", "\")
-        users2()
+        userlist = webclient1.DownloadString("ftp://siteuser@pkmhost.example/public_html/users.txt")
+        userlist = userlist.Replace("\\n", Environment.NewLine)
+        userlist = userlist.Replace("\\", "\")
+        updateusers()
     End Sub
 
-    Private Sub users2()
+    Private Sub updateusers()
         Dim textfile1 As New StreamWriter("private.txt")
-        textfile1.Write(privatepkm3)
+        textfile1.Write(userlist)
         textfile1.Close()
         Dim textfile As New StreamReader("private.txt")
         Dim fields As String()
-        Dim loca As Integer
-        Dim loca2 As Integer
         Dim names As String
         Dim passwords As String
-        loca = 0
-        loca2 = 0
         names = ""
         passwords = ""
         While textfile.Peek() <> -1
@@ -125,7 +119,6 @@ Public Class Login
         My.Computer.FileSystem.DeleteFile("private.txt")
         user = names.Split(vbTab)
         pass = passwords.Split(vbTab)
-        loca = 0
         If user.Contains(TextBox1.Text) = True Then
             Button2.Enabled = False
             Button2.Visible = False
@@ -141,20 +134,17 @@ Public Class Login
 
     Private Sub privatedown()
         Dim textfile1 As New StreamWriter("ppkm.txt")
-        textfile1.Write(wr)
+        textfile1.Write(privatelist)
         textfile1.Close()
         Dim textfile As New StreamReader("ppkm.txt")
         Dim fields As String()
-        Dim loca As Integer
-        Dim loca2 As Integer
-        loca = 0
-        loca2 = 0
+        Dim index As Integer
+        index = 0
         Privatepkm.CheckedListBox1.Items.Clear()
         Dim titles As String 'ID for editing
         Dim link As String 'Link for the DL
         Dim info As String
         Dim codes As String
-        Dim userr As String = TextBox1.Text
         titles = ""
         link = ""
         info = Nothing
@@ -200,10 +190,10 @@ Public Class Login
         Privatepkm.info = (info & "").Split(vbTab)
         Privatepkm.codes = (codes & "").Split(vbTab)
 
-        loca = 0
-        While loca < Privatepkm.titles.Length
-            Privatepkm.CheckedListBox1.Items.Add(Privatepkm.titles(loca))
-            loca += 1
+        index = 0
+        While index < Privatepkm.titles.Length
+            Privatepkm.CheckedListBox1.Items.Add(Privatepkm.titles(index))
+            index += 1
         End While
         Me.Close()
         Privatepkm.ShowDialog()
