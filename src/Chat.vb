@@ -8,8 +8,8 @@ Public Class Chat
 
     Private Sub uploadchat()
 
-        Dim reserve As String
-        reserve = TextBox1.Text.Replace(Environment.NewLine, "")
+        Dim typed As String
+        typed = TextBox1.Text.Replace(Environment.NewLine, "")
 
         Dim request As WebRequest
         request = WebRequest.Create("http://chat.example/chat/chatsend.php?w=" + Uri.EscapeDataString(user + ": " + TextBox1.Text.Replace(Environment.NewLine, "") + "\n"))
@@ -22,7 +22,7 @@ Public Class Chat
             TextBox1.Text = ""
         Catch ex As Exception
             request.Abort()
-            TextBox1.Text = reserve
+            TextBox1.Text = typed
         End Try
 
     End Sub
@@ -57,11 +57,11 @@ Public Class Chat
             request.Abort()
         End Try
 
-        Dim date11 As String
+        Dim remaining As String
         webclient1.Credentials = New NetworkCredential("chatuser", Form1.ftpass)
-        Dim updateread = "ftp://chatuser@chat.example/public_html/chat/chatusers.txt"
-        date11 = String.Join("\\n", webclient1.DownloadString(updateread).Split({"\\n"}, StringSplitOptions.None).Where(Function(entry) entry <> user))
-        webclient1.UploadString("ftp://chatuser@chat.example/public_html/chat/chatusers.txt", date11)
+        Dim address = "ftp://chatuser@chat.example/public_html/chat/chatusers.txt"
+        remaining = String.Join("\\n", webclient1.DownloadString(address).Split({"\\n"}, StringSplitOptions.None).Where(Function(entry) entry <> user))
+        webclient1.UploadString("ftp://chatuser@chat.example/public_html/chat/chatusers.txt", remaining)
 
     End Sub
 
@@ -72,10 +72,10 @@ Public Class Chat
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
 
         webclient1.Credentials = New NetworkCredential("chatuser", Form1.ftpass)
-        Dim updateread = "ftp://chatuser@chat.example/public_html/chat/chat.txt"
+        Dim address = "ftp://chatuser@chat.example/public_html/chat/chat.txt"
         ' A failed read leaves the chat as it was until the next tick.
         Try
-            RichTextBox1.Text = webclient1.DownloadString(updateread).Replace("\\n", Environment.NewLine)
+            RichTextBox1.Text = webclient1.DownloadString(address).Replace("\\n", Environment.NewLine)
         Catch ex As Exception
             Exit Sub
         End Try
@@ -86,7 +86,7 @@ Public Class Chat
 
     Private Sub TextBox1_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyDown
 
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             uploadchat()
         End If
 
@@ -114,24 +114,24 @@ Public Class Chat
     Private Sub Timer2_Tick(sender As System.Object, e As System.EventArgs) Handles Timer2.Tick
 
         webclient1.Credentials = New NetworkCredential("chatuser", Form1.ftpass)
-        Dim updateread = "ftp://chatuser@chat.example/public_html/chat/chatusers.txt"
-        Dim date12 As String
+        Dim address = "ftp://chatuser@chat.example/public_html/chat/chatusers.txt"
+        Dim userlist As String
         Try
-            date12 = webclient1.DownloadString(updateread).Replace("\\n", Environment.NewLine)
+            userlist = webclient1.DownloadString(address).Replace("\\n", Environment.NewLine)
         Catch ex As Exception
             Exit Sub
         End Try
 
-        Dim toks As [String]() = date12.Split({Environment.NewLine}, StringSplitOptions.None)
-        Dim yuu As Integer
-        yuu = 0
+        Dim names As String() = userlist.Split({Environment.NewLine}, StringSplitOptions.None)
+        Dim index As Integer
+        index = 0
 
         ListBox1.Items.Clear()
 
-        While yuu < toks.Length
+        While index < names.Length
 
-            ListBox1.Items.Add(toks(yuu))
-            yuu = (yuu + 1)
+            ListBox1.Items.Add(names(index))
+            index = index + 1
         End While
 
     End Sub

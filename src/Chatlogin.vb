@@ -9,18 +9,18 @@ Public Class Chatlogin
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
 
         Dim i As Integer = 0
-        Dim yay As Boolean = False
+        Dim logged As Boolean = False
 
         While i < user.Length
 
             If user(i) = TextBox1.Text AndAlso pass(i) = TextBox2.Text Then
-                yay = True
+                logged = True
             End If
 
-            i = (i + 1)
+            i = i + 1
         End While
 
-        If yay = True Then
+        If logged = True Then
             Chat.user = TextBox1.Text
             Me.Close()
             Chat.Show()
