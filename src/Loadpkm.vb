@@ -1,8 +1,7 @@
 ''' <summary>
 ''' Loadpkm reads one saved record from the file chosen in Form1.OpenFileDialog1 and writes each
 ''' decoded field straight into Form1's controls. Fields are located only by read order, never
-''' by seeking. The variable names (hexbyte3C, hexbyteD2 and so on) do not match the offsets
-''' they are read from, and adding or dropping a single read shifts every later field.
+''' by seeking, so adding or dropping a single read shifts every later field.
 ''' </summary>
 Module Loadpkm
     ''' <summary>
@@ -14,30 +13,30 @@ Module Loadpkm
     Sub loadpkm()
 
         Dim filelength As String
-        Dim hexbyte0, hexbyte6, hexbyte8, hexbyteA, hexbyteC, hexbyteE, hexbyte10, hexbyte14, hexbyte15, hexbyte16, hexbyte17 As String
+        Dim pid, checksum, speciesid, itemid, otid, otsid, exp, friendship, ability, markings, languagecode As String
         Dim language As String
-        Dim hexbyte18, hexbyte19, hexbyte1A, hexbyteD2, hexbyteD3, hexbyteD4 As String
+        Dim hpev, atkev, defev, spdev, spatkev, spdefev As String
         Dim hexbyte24, hexbyte26, hexbyte28, hexbyte2A, hexbyte2C, hexbyte2E As String
         Dim hexbyte30up, hexbyte31up, hexbyte32up, hexbyte33up, hexbyte34up, hexbyte35up, hexbyte36up, hexbyte37up As String
-        Dim hexbyte3C, eggbydata, eggcycledata, evoactive, hiddenpower, gn1, gn0 As String
-        Dim gn0bit, gn1bit As Boolean
-        Dim hexbyte44, shadowed, hexbyte44up As String
-        Dim heartgauge, shadowlocked As Boolean
-        Dim hexbyte45, hexbyte46 As String
+        Dim ivs, hpiv, atkiv, defiv, spdiv, spatkiv, spdefiv As String
+        Dim isegg, isnicknamed As Boolean
+        Dim formflags, fateful, form As String
+        Dim female, genderless As Boolean
+        Dim nature, dwability As String
         Dim counter As Integer
-        Dim jpcnt, jpcount, hexbyte48up As String
-        Dim finishedb, finished As Boolean
-        Dim egglocstr As String
-        Dim hexbyte90, hexbyte91, hexbyte92, hexbyte93, hexbyte94, hexbyte95 As String
-        Dim hexbyte96, hexbyte98 As Integer
-        Dim [nothing] As Boolean
-        Dim virus, ball, hextempbyte9d, bit8, hexbyte9E, hexbytea2 As String
-        Dim hextempbyte223, bit2, bit4, bit5 As String
-        Dim level, hp2, hpmax, hexbyte34, hexbyte30, hexbyte38, hexbyte3A, hexbyte36 As String
-        Dim kana As String = ""
-        Dim trainsex As String = ""
-        Dim pokestr As String = ""
-        Dim namechar As String = ""
+        Dim nickcodes, code, nickchar As String
+        Dim nameended, otended As Boolean
+        Dim otcodes As String
+        Dim eggyear, eggmonth, eggday, yearmet, monthmet, daymet As String
+        Dim egglocationid, metlocationid As Integer
+        Dim noegglocation As Boolean
+        Dim pokerus, ball, metlevelbyte, metlevel, otgenderbit, encounter, hexbytea2 As String
+        Dim status, sleepturns, bit4, bit5 As String
+        Dim level, hp2, hpmax, atkstat, defstat, spdstat, spatkstat, spdefstat As String
+        Dim nickname As String = ""
+        Dim gamecode As String = ""
+        Dim otname As String = ""
+        Dim otchar As String = ""
         Dim bit7 As String = ""
         Dim ver As String = ""
         ' Requires OpenFileDialog1.FileName to name an existing file, because FileMode.Open
@@ -62,35 +61,35 @@ Module Loadpkm
                 Form1.ComboBox14.Enabled = False
                 Form1.ComboBox14.Text = "None"
                 ' 136 byte
-                hexbyte0 = br.ReadUInt32
+                pid = br.ReadUInt32
                 br.ReadUInt16()
-                hexbyte6 = br.ReadUInt16
-                Form1.TextBox8.Text = hexbyte6
-                hexbyte8 = br.ReadUInt16
+                checksum = br.ReadUInt16
+                Form1.TextBox8.Text = checksum
+                speciesid = br.ReadUInt16
                 ' The species must be selected here, before the byte at 0x40 is decoded,
                 ' because the form names below are chosen by comparing ComboBox12.SelectedItem
                 ' with species names.
-                Form1.ComboBox12.SelectedItem = pkmid(CInt(hexbyte8))
-                hexbyteA = br.ReadUInt16
-                itmid(CInt(hexbyteA))
-                hexbyteC = br.ReadUInt16
-                Form1.TextBox14.Text = hexbyteC
-                hexbyteE = br.ReadUInt16
-                Form1.TextBox13.Text = hexbyteE
-                hexbyte10 = br.ReadUInt32
-                Form1.TextBox16.Text = hexbyte10
-                hexbyte14 = br.ReadByte
-                Form1.TextBox18.Text = hexbyte14
-                hexbyte15 = br.ReadByte
+                Form1.ComboBox12.SelectedItem = pkmid(CInt(speciesid))
+                itemid = br.ReadUInt16
+                itmid(CInt(itemid))
+                otid = br.ReadUInt16
+                Form1.TextBox14.Text = otid
+                otsid = br.ReadUInt16
+                Form1.TextBox13.Text = otsid
+                exp = br.ReadUInt32
+                Form1.TextBox16.Text = exp
+                friendship = br.ReadByte
+                Form1.TextBox18.Text = friendship
+                ability = br.ReadByte
                 ' Offset 0x15. The ability number becomes text here, but whether that text is
                 ' one of ComboBox4's items is checked only near the end of the load.
-                hexbyte15 = abid(hexbyte15)
+                ability = abid(ability)
                 specabchange()
-                hexbyte16 = br.ReadByte
-                hexbyte17 = br.ReadByte
+                markings = br.ReadByte
+                languagecode = br.ReadByte
                 ' Offset 0x17. 6 has no entry, so 6 and anything outside 1–8 show "Data
                 ' problem".
-                Select Case hexbyte17
+                Select Case languagecode
                     Case 1
                         language = "Japan"
                     Case 2
@@ -109,20 +108,20 @@ Module Loadpkm
                         language = "Data problem"
                 End Select
                 Form1.ComboBox13.Text = language
-                hexbyte18 = br.ReadByte
-                Form1.TextBox21.Text = hexbyte18
-                hexbyte19 = br.ReadByte
-                Form1.TextBox22.Text = hexbyte19
-                hexbyte1A = br.ReadByte
-                Form1.TextBox23.Text = hexbyte1A
+                hpev = br.ReadByte
+                Form1.TextBox21.Text = hpev
+                atkev = br.ReadByte
+                Form1.TextBox22.Text = atkev
+                defev = br.ReadByte
+                Form1.TextBox23.Text = defev
                 ' These three bytes come from offsets 0x1B–0x1D, directly after 0x1A. The six
                 ' reads below skip 0x1E–0x23.
-                hexbyteD2 = br.ReadByte
-                Form1.TextBox26.Text = hexbyteD2
-                hexbyteD3 = br.ReadByte
-                Form1.TextBox24.Text = hexbyteD3
-                hexbyteD4 = br.ReadByte
-                Form1.TextBox25.Text = hexbyteD4
+                spdev = br.ReadByte
+                Form1.TextBox26.Text = spdev
+                spatkev = br.ReadByte
+                Form1.TextBox24.Text = spatkev
+                spdefev = br.ReadByte
+                Form1.TextBox25.Text = spdefev
                 br.ReadByte()
                 br.ReadByte()
                 br.ReadByte()
@@ -146,8 +145,6 @@ Module Loadpkm
                 Form1.ComboBox7.SelectedItem = moveid.b(CInt(hexbyte2C))
                 Form1.ComboBox8.SelectedItem = moveid.b(CInt(hexbyte2E))
                 ' Eight single bytes at 0x30–0x37 go to TextBox34 through TextBox35.
-                ' hexbyte35up is filled from 0x34 and hexbyte34up from 0x35, so swapping these
-                ' lines changes which box shows which byte.
                 hexbyte30up = br.ReadByte.ToString
                 Form1.TextBox34.Text = hexbyte30up
                 hexbyte31up = br.ReadByte.ToString
@@ -156,361 +153,361 @@ Module Loadpkm
                 Form1.TextBox32.Text = hexbyte32up
                 hexbyte33up = br.ReadByte.ToString
                 Form1.TextBox31.Text = hexbyte33up
-                hexbyte35up = br.ReadByte.ToString
-                Form1.TextBox38.Text = hexbyte35up
                 hexbyte34up = br.ReadByte.ToString
-                Form1.TextBox37.Text = hexbyte34up
+                Form1.TextBox38.Text = hexbyte34up
+                hexbyte35up = br.ReadByte.ToString
+                Form1.TextBox37.Text = hexbyte35up
                 hexbyte36up = br.ReadByte.ToString
                 Form1.TextBox36.Text = hexbyte36up
                 hexbyte37up = br.ReadByte.ToString
                 Form1.TextBox35.Text = hexbyte37up
                 ' Offset 0x38 is one 32-bit word packing six 5-bit fields and two flag bits.
                 ' In VB the shift binds tighter than And, so each line is (value >> n) And
-                ' mask, with the decimal text in hexbyte3C converted back to a number for each
+                ' mask, with the decimal text in ivs converted back to a number for each
                 ' shift. Example: &H40000021 gives 1 at shift 0, 1 at shift 5, zero in the
-                ' other four fields, gn0bit True and gn1bit False.
-                hexbyte3C = br.ReadUInt32
-                eggbydata = hexbyte3C >> &H0 And &H1F
-                eggcycledata = hexbyte3C >> &H5 And &H1F
-                evoactive = hexbyte3C >> &HA And &H1F
-                hiddenpower = hexbyte3C >> &HF And &H1F
-                gn1 = hexbyte3C >> &H14 And &H1F
-                gn0 = hexbyte3C >> &H19 And &H1F
-                gn0bit = hexbyte3C >> &H1E And &H1
-                gn1bit = hexbyte3C >> &H1F And &H1
+                ' other four fields, isegg True and isnicknamed False.
+                ivs = br.ReadUInt32
+                hpiv = ivs >> &H0 And &H1F
+                atkiv = ivs >> &H5 And &H1F
+                defiv = ivs >> &HA And &H1F
+                spdiv = ivs >> &HF And &H1F
+                spatkiv = ivs >> &H14 And &H1F
+                spdefiv = ivs >> &H19 And &H1F
+                isegg = ivs >> &H1E And &H1
+                isnicknamed = ivs >> &H1F And &H1
                 ' The field at shift 15 goes to TextBox39, after the fields at shifts 20 and
                 ' 25, so the boxes are not filled in bit order.
-                Form1.TextBox44.Text = eggbydata
-                Form1.TextBox43.Text = eggcycledata
-                Form1.TextBox42.Text = evoactive
-                Form1.TextBox41.Text = gn1
-                Form1.TextBox40.Text = gn0
-                Form1.TextBox39.Text = hiddenpower
-                Form1.CheckBox1.Checked = gn0bit
-                Form1.CheckBox2.Checked = gn1bit
+                Form1.TextBox44.Text = hpiv
+                Form1.TextBox43.Text = atkiv
+                Form1.TextBox42.Text = defiv
+                Form1.TextBox41.Text = spatkiv
+                Form1.TextBox40.Text = spdefiv
+                Form1.TextBox39.Text = spdiv
+                Form1.CheckBox1.Checked = isegg
+                Form1.CheckBox2.Checked = isnicknamed
                 ' Skips 0x3C–0x3F.
                 br.ReadUInt16()
                 br.ReadUInt16()
-                ' Offset 0x40. Bits 0–2 are the shadow flags. The rest of the byte selects the
-                ' form below in steps of 8.
-                hexbyte44 = br.ReadByte
-                shadowed = hexbyte44 >> 0 And &H1
-                heartgauge = hexbyte44 >> 1 And &H1
-                shadowlocked = hexbyte44 >> 2 And &H1
-                hexbyte44up = hexbyte44 << 0 And &HFF
+                ' Offset 0x40. Bits 0–2 are the fateful, female and genderless flags. The rest of
+                ' the byte selects the form below in steps of 8.
+                formflags = br.ReadByte
+                fateful = formflags >> 0 And &H1
+                female = formflags >> 1 And &H1
+                genderless = formflags >> 2 And &H1
+                form = formflags << 0 And &HFF
                 ' The three flag bits are taken off, as savepkm writes form index × 8 plus the
                 ' flags: &H00 gives 0, the base form, and &H12 gives 16, the third entry
-                ' ("Unown C", "Black Kyurem"). heartgauge and shadowlocked are Boolean, and
+                ' ("Unown C", "Black Kyurem"). female and genderless are Boolean, and
                 ' True is -1, so they are added.
-                hexbyte44up = hexbyte44up - shadowed + (heartgauge * 2) + (shadowlocked * 4)
+                form = form - fateful + (female * 2) + (genderless * 4)
                 ' A value that matches a case but whose species is not listed under it keeps
                 ' its numeric text, and that text is what ComboBox14.SelectedItem receives.
-                Select Case hexbyte44up
+                Select Case form
                     Case 0
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown A"
+                            form = "Unown A"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Tornadus" Then
-                            hexbyte44up = "Tornadus Incarnate"
+                            form = "Tornadus Incarnate"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Thundurus" Then
-                            hexbyte44up = "Thundurus Incarnate"
+                            form = "Thundurus Incarnate"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Landorus" Then
-                            hexbyte44up = "Landorus Incarnate"
+                            form = "Landorus Incarnate"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Keldeo" Then
-                            hexbyte44up = "Keldeo Usual"
+                            form = "Keldeo Usual"
                             Form1.ComboBox14.Enabled = False
                         End If
                         If Form1.ComboBox12.SelectedItem = "Shaymin" Then
-                            hexbyte44up = "Shaymin Land"
+                            form = "Shaymin Land"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Giratina" Then
-                            hexbyte44up = "Giratina Altered"
+                            form = "Giratina Altered"
                             Form1.ComboBox14.Enabled = False
                         End If
                         If Form1.ComboBox12.SelectedItem = "Gastrodon" Or Form1.ComboBox12.SelectedItem = "Shellos" Then
-                            hexbyte44up = "Shellos/Gastrodon West"
+                            form = "Shellos/Gastrodon West"
 
                         End If
                         If Form1.ComboBox12.SelectedItem = "Deoxys" Then
-                            hexbyte44up = "Deoxys Normal"
+                            form = "Deoxys Normal"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Burmy" Or Form1.ComboBox12.SelectedItem = "Wormadam" Then
-                            hexbyte44up = "Burmy/Wormadam Plant"
+                            form = "Burmy/Wormadam Plant"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Rotom" Then
-                            hexbyte44up = "Rotom Normal"
+                            form = "Rotom Normal"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Kyurem" Then
-                            hexbyte44up = "Kyurem Normal"
+                            form = "Kyurem Normal"
                         End If
 
                     Case 8
                         If Form1.ComboBox12.SelectedItem = "Kyurem" Then
-                            hexbyte44up = "White Kyurem"
+                            form = "White Kyurem"
 
                         End If
                         If Form1.ComboBox12.SelectedItem = "Keldeo" Then
-                            hexbyte44up = "Keldeo Resolution"
+                            form = "Keldeo Resolution"
                             Form1.ComboBox14.Enabled = False
                         End If
                         If Form1.ComboBox12.SelectedItem = "Tornadus" Then
-                            hexbyte44up = "Tornadus Therian"
+                            form = "Tornadus Therian"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Thundurus" Then
-                            hexbyte44up = "Thundurus Therian"
+                            form = "Thundurus Therian"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Landorus" Then
-                            hexbyte44up = "Landorus Therian"
+                            form = "Landorus Therian"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown B"
+                            form = "Unown B"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Shaymin" Then
-                            hexbyte44up = "Shaymin Sky"
+                            form = "Shaymin Sky"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Giratina" Then
-                            hexbyte44up = "Giratina Origin"
+                            form = "Giratina Origin"
                             Form1.ComboBox14.Enabled = False
                         End If
                         If Form1.ComboBox12.SelectedItem = "Gastrodon" Or Form1.ComboBox12.SelectedItem = "Shellos" Then
-                            hexbyte44up = "Shellos/Gastrodon East"
+                            form = "Shellos/Gastrodon East"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Deoxys" Then
-                            hexbyte44up = "Deoxys Attack"
+                            form = "Deoxys Attack"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Burmy" Or Form1.ComboBox12.SelectedItem = "Wormadam" Then
-                            hexbyte44up = "Burmy/Wormadam Sandy"
+                            form = "Burmy/Wormadam Sandy"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Rotom" Then
-                            hexbyte44up = "Rotom Heat"
+                            form = "Rotom Heat"
                         End If
                     Case 16
                         If Form1.ComboBox12.SelectedItem = "Kyurem" Then
-                            hexbyte44up = "Black Kyurem"
+                            form = "Black Kyurem"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown C"
+                            form = "Unown C"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Deoxys" Then
-                            hexbyte44up = "Deoxys Defense"
+                            form = "Deoxys Defense"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Burmy" Or Form1.ComboBox12.SelectedItem = "Wormadam" Then
-                            hexbyte44up = "Burmy/Wormadam Thrash"
+                            form = "Burmy/Wormadam Thrash"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Rotom" Then
-                            hexbyte44up = "Rotom Wash"
+                            form = "Rotom Wash"
                         End If
                     Case 24
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown D"
+                            form = "Unown D"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Deoxys" Then
-                            hexbyte44up = "Deoxys Speed"
+                            form = "Deoxys Speed"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Rotom" Then
-                            hexbyte44up = "Rotom Frost"
+                            form = "Rotom Frost"
                         End If
                     Case 32
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown E"
+                            form = "Unown E"
                         End If
 
                         If Form1.ComboBox12.SelectedItem = "Rotom" Then
-                            hexbyte44up = "Rotom Fan"
+                            form = "Rotom Fan"
                         End If
                     Case 40
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown F"
+                            form = "Unown F"
                         End If
                         If Form1.ComboBox12.SelectedItem = "Rotom" Then
-                            hexbyte44up = "Rotom Mow"
+                            form = "Rotom Mow"
                         End If
                     Case 48
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown G"
+                            form = "Unown G"
                         End If
                     Case 56
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown H"
+                            form = "Unown H"
                         End If
                     Case 64
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown I"
+                            form = "Unown I"
                         End If
 
                     Case 72
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown J"
+                            form = "Unown J"
                         End If
                     Case 80
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown K"
+                            form = "Unown K"
                         End If
 
                     Case 88
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown L"
+                            form = "Unown L"
                         End If
 
                     Case 96
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown M"
+                            form = "Unown M"
                         End If
 
                     Case 104
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown N"
+                            form = "Unown N"
                         End If
 
                     Case 112
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown O"
+                            form = "Unown O"
                         End If
 
                     Case 120
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown P"
+                            form = "Unown P"
                         End If
 
                     Case 128
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown Q"
+                            form = "Unown Q"
                         End If
 
                     Case 136
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown R"
+                            form = "Unown R"
                         End If
 
                     Case 144
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown S"
+                            form = "Unown S"
                         End If
 
                     Case 152
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown T"
+                            form = "Unown T"
                         End If
 
                     Case 160
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown U"
+                            form = "Unown U"
                         End If
 
                     Case 168
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown V"
+                            form = "Unown V"
                         End If
 
                     Case 176
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown W"
+                            form = "Unown W"
                         End If
 
                     Case 184
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown X"
+                            form = "Unown X"
                         End If
 
                     Case 192
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown Y"
+                            form = "Unown Y"
                         End If
 
                     Case 200
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown Z"
+                            form = "Unown Z"
                         End If
 
                     Case 208
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown !"
+                            form = "Unown !"
                         End If
 
                     Case 216
                         If Form1.ComboBox12.SelectedItem = "Unown" Then
-                            hexbyte44up = "Unown ?"
+                            form = "Unown ?"
                         End If
 
                     Case Else
-                        hexbyte44up = "None"
+                        form = "None"
                         Form1.ComboBox14.Enabled = False
                 End Select
-                Form1.ComboBox14.SelectedItem = hexbyte44up
-                Form1.CheckBox3.Checked = shadowed
-                If heartgauge = 0 Then
+                Form1.ComboBox14.SelectedItem = form
+                Form1.CheckBox3.Checked = fateful
+                If female = 0 Then
                     Form1.RadioButton1.Checked = True
                 End If
-                Form1.RadioButton2.Checked = heartgauge
-                Form1.RadioButton3.Checked = shadowlocked
+                Form1.RadioButton2.Checked = female
+                Form1.RadioButton3.Checked = genderless
                 ' Offset 0x41. Natures run 0–24, and a larger value keeps its numeric text in
                 ' ComboBox10.
-                hexbyte45 = br.ReadByte
-                Select Case hexbyte45
+                nature = br.ReadByte
+                Select Case nature
                     Case 0
-                        hexbyte45 = "Hardy"
+                        nature = "Hardy"
                     Case 1
-                        hexbyte45 = "Lonely"
+                        nature = "Lonely"
                     Case 2
-                        hexbyte45 = "Brave"
+                        nature = "Brave"
                     Case 3
-                        hexbyte45 = "Adamant"
+                        nature = "Adamant"
                     Case 4
-                        hexbyte45 = "Naughty"
+                        nature = "Naughty"
                     Case 5
-                        hexbyte45 = "Bold"
+                        nature = "Bold"
                     Case 6
-                        hexbyte45 = "Docile"
+                        nature = "Docile"
                     Case 7
-                        hexbyte45 = "Relaxed"
+                        nature = "Relaxed"
                     Case 8
-                        hexbyte45 = "Impish"
+                        nature = "Impish"
                     Case 9
-                        hexbyte45 = "Lax"
+                        nature = "Lax"
                     Case 10
-                        hexbyte45 = "Timid"
+                        nature = "Timid"
                     Case 11
-                        hexbyte45 = "Hasty"
+                        nature = "Hasty"
                     Case 12
-                        hexbyte45 = "Serious"
+                        nature = "Serious"
                     Case 13
-                        hexbyte45 = "Jolly"
+                        nature = "Jolly"
                     Case 14
-                        hexbyte45 = "Naive"
+                        nature = "Naive"
                     Case 15
-                        hexbyte45 = "Modest"
+                        nature = "Modest"
                     Case 16
-                        hexbyte45 = "Mild"
+                        nature = "Mild"
                     Case 17
-                        hexbyte45 = "Quiet"
+                        nature = "Quiet"
                     Case 18
-                        hexbyte45 = "Bashful"
+                        nature = "Bashful"
                     Case 19
-                        hexbyte45 = "Rash"
+                        nature = "Rash"
                     Case 20
-                        hexbyte45 = "Calm"
+                        nature = "Calm"
                     Case 21
-                        hexbyte45 = "Gentle"
+                        nature = "Gentle"
                     Case 22
-                        hexbyte45 = "Sassy"
+                        nature = "Sassy"
                     Case 23
-                        hexbyte45 = "Careful"
+                        nature = "Careful"
                     Case 24
-                        hexbyte45 = "Quirky"
+                        nature = "Quirky"
                 End Select
-                Form1.ComboBox10.Text = hexbyte45
-                ' Offset 0x42. Any nonzero byte checks CheckBox5, and holdnick copies that
-                ' state. holdnick later decides dwgen4 for gen 3 and gen 4 origins.
-                hexbyte46 = br.ReadByte
-                Form1.CheckBox5.Checked = hexbyte46
-                Dim holdnick As Boolean
+                Form1.ComboBox10.Text = nature
+                ' Offset 0x42. Any nonzero byte checks CheckBox5, and hasdwability copies that
+                ' state. hasdwability later decides dwgen4 for gen 3 and gen 4 origins.
+                dwability = br.ReadByte
+                Form1.CheckBox5.Checked = dwability
+                Dim hasdwability As Boolean
                 If Form1.CheckBox5.Checked = True Then
-                    holdnick = True
+                    hasdwability = True
                 Else
-                    holdnick = False
+                    hasdwability = False
                 End If
                 ' Only when ready2 is True, Form1.ready stays 0 from here until the origin
                 ' game has been decoded.
@@ -522,43 +519,43 @@ Module Loadpkm
                 br.ReadUInt16()
                 br.ReadUInt16()
                 counter = 0
-                jpcount = ""
-                jpcnt = ""
-                finishedb = False
+                code = ""
+                nickcodes = ""
+                nameended = False
 
-                ' Eleven UTF-16 units at 0x48–0x5D. Visible characters go to kana and markers
-                ' go to jpcnt. 0x0000 adds "\0000" but does not end the name. The first 0xFFFF
+                ' Eleven UTF-16 units at 0x48–0x5D. Visible characters go to nickname and markers
+                ' go to nickcodes. 0x0000 adds "\0000" but does not end the name. The first 0xFFFF
                 ' does end it: every later nonzero unit is written as "\" plus Hex without
                 ' leading zeros instead of as a character. Example: 0042, 0045, FFFF, 0041,
                 ' then 0000s gives TextBox3 "BE" and TextBox2 "BE\FFFF\41\0000…".
                 While counter < 11
-                    hexbyte48up = br.ReadUInt16
+                    nickchar = br.ReadUInt16
                     counter = counter + 1
-                    If hexbyte48up = 65535 Then 'hex FFFF then end, this is for bw2 pokemon that has empty nickname slot FFFF FFFF FFFF FFFF FFFF FFFF FFFF FFFF FFFF FFFF FFFF FFFF FFFF FFFF 
-                        jpcount = "\FFFF"
-                        hexbyte48up = ""
-                        finishedb = True
-                    ElseIf hexbyte48up = 0 Then
-                        jpcount = "\0000"
-                        hexbyte48up = ""
+                    If nickchar = 65535 Then 'hex FFFF then end, this is for bw2 pokemon that has empty nickname slot FFFF FFFF FFFF FFFF FFFF FFFF FFFF FFFF FFFF FFFF FFFF FFFF FFFF FFFF 
+                        code = "\FFFF"
+                        nickchar = ""
+                        nameended = True
+                    ElseIf nickchar = 0 Then
+                        code = "\0000"
+                        nickchar = ""
 
                     Else
-                        If finishedb = False Then
-                            jpcount = ""
-                            hexbyte48up = ChrW(hexbyte48up)
+                        If nameended = False Then
+                            code = ""
+                            nickchar = ChrW(nickchar)
                         Else
-                            jpcount = "\" & Hex(hexbyte48up)
-                            hexbyte48up = ""
+                            code = "\" & Hex(nickchar)
+                            nickchar = ""
                         End If
                     End If
-                    kana = kana & hexbyte48up
-                    jpcnt = jpcnt & jpcount
+                    nickname = nickname & nickchar
+                    nickcodes = nickcodes & code
                 End While
-                Form1.TextBox2.Text = kana & jpcnt
-                Form1.TextBox3.Text = kana
+                Form1.TextBox2.Text = nickname & nickcodes
+                Form1.TextBox3.Text = nickname
                 ' Skips 0x5E. The origin-game byte is 0x5F.
                 br.ReadByte()
-                trainsex = br.ReadByte
+                gamecode = br.ReadByte
                 If ready2 = True Then
                     Form1.ready = 1
                 End If
@@ -566,71 +563,71 @@ Module Loadpkm
                 ' Values without a case leave ver empty and leave Form1.gen as the previous load
                 ' set it. That gen then decides between trashbyte54 and palpark. dwgen4 is
                 ' cleared when the load starts, and only a flagged gen 4 origin sets it.
-                Select Case trainsex
+                Select Case gamecode
                     Case 1
                         ver = "Sapphire"
                         Form1.gen = 3
-                        If holdnick = True Then
+                        If hasdwability = True Then
                             Form1.dwgen4 = ""
                         End If
                     Case 2
                         ver = "Ruby"
                         Form1.gen = 3
-                        If holdnick = True Then
+                        If hasdwability = True Then
                             Form1.dwgen4 = ""
                         End If
                     Case 3
                         ver = "Emerald"
                         Form1.gen = 3
-                        If holdnick = True Then
+                        If hasdwability = True Then
                             Form1.dwgen4 = ""
                         End If
                     Case 4
                         ver = "Fire Red"
                         Form1.gen = 3
-                        If holdnick = True Then
+                        If hasdwability = True Then
                             Form1.dwgen4 = ""
                         End If
                     Case 5
                         ver = "Leaf Green"
                         Form1.gen = 3
-                        If holdnick = True Then
+                        If hasdwability = True Then
                             Form1.dwgen4 = ""
                         End If
                     Case 7
                         ver = "Heart Gold"
                         Form1.gen = 4
-                        If holdnick = True Then
+                        If hasdwability = True Then
                             Form1.dwgen4 = "DW"
                         End If
                     Case 8
                         ver = "Soul Silver"
                         Form1.gen = 4
-                        If holdnick = True Then
+                        If hasdwability = True Then
                             Form1.dwgen4 = "DW"
                         End If
                     Case 10
                         ver = "Diamond"
                         Form1.gen = 4
-                        If holdnick = True Then
+                        If hasdwability = True Then
                             Form1.dwgen4 = "DW"
                         End If
                     Case 11
                         ver = "Pearl"
                         Form1.gen = 4
-                        If holdnick = True Then
+                        If hasdwability = True Then
                             Form1.dwgen4 = "DW"
                         End If
                     Case 12
                         ver = "Platinum"
                         Form1.gen = 4
-                        If holdnick = True Then
+                        If hasdwability = True Then
                             Form1.dwgen4 = "DW"
                         End If
                     Case 15
                         ver = "Colosseum/XD"
                         Form1.gen = 3
-                        If holdnick = True Then
+                        If hasdwability = True Then
                             Form1.dwgen4 = ""
                         End If
                         'gen 5
@@ -662,123 +659,123 @@ Module Loadpkm
                     Form1.ready = 0
                 End If
 
-                egglocstr = ""
-                finished = False
+                otcodes = ""
+                otended = False
 
 
-                jpcount = ""
+                code = ""
                 ' Eight UTF-16 units at 0x68–0x77, decoded with the same rules as the
                 ' nickname. TextBox46 gets the text and TextBox17 gets the text plus markers.
                 While counter < 8
                     counter = counter + 1
-                    namechar = br.ReadUInt16
+                    otchar = br.ReadUInt16
 
-                    If namechar = 65535 Then
+                    If otchar = 65535 Then
 
-                        jpcount = "\FFFF"
-                        namechar = ""
-                        finished = True
-                    ElseIf namechar = 0 Then
-                        jpcount = "\0000"
-                        namechar = ""
+                        code = "\FFFF"
+                        otchar = ""
+                        otended = True
+                    ElseIf otchar = 0 Then
+                        code = "\0000"
+                        otchar = ""
 
                     Else
 
-                        If finished = False Then
-                            jpcount = ""
-                            namechar = ChrW(namechar)
+                        If otended = False Then
+                            code = ""
+                            otchar = ChrW(otchar)
                         Else
-                            jpcount = "\" & Hex(namechar)
-                            namechar = ""
+                            code = "\" & Hex(otchar)
+                            otchar = ""
                         End If
 
 
                     End If
-                    pokestr = pokestr & namechar
-                    egglocstr = egglocstr & jpcount
+                    otname = otname & otchar
+                    otcodes = otcodes & code
 
                 End While
-                Form1.TextBox17.Text = pokestr & egglocstr
-                Form1.TextBox46.Text = pokestr
+                Form1.TextBox17.Text = otname & otcodes
+                Form1.TextBox46.Text = otname
 
                 ' Offsets 0x78–0x7A are stored as year, month, day but shown as
                 ' day/month/year, each padded to two digits. Year 12, month 3, day 7 shows
                 ' "07/03/12".
-                hexbyte90 = br.ReadByte 'year
+                eggyear = br.ReadByte 'year
 
-                hexbyte91 = br.ReadByte 'month
+                eggmonth = br.ReadByte 'month
 
 
-                hexbyte92 = br.ReadByte 'date
+                eggday = br.ReadByte 'date
 
-                If hexbyte92 = 0 And hexbyte91 = 0 And hexbyte90 = 0 Then
+                If eggday = 0 And eggmonth = 0 And eggyear = 0 Then
                     'no egg date set
                     Form1.TextBox47.Text = ""
                 Else
-                    If hexbyte92 < 10 Then
-                        hexbyte92 = "0" & hexbyte92
+                    If eggday < 10 Then
+                        eggday = "0" & eggday
                     End If
-                    If hexbyte91 < 10 Then
-                        hexbyte91 = "0" & hexbyte91
+                    If eggmonth < 10 Then
+                        eggmonth = "0" & eggmonth
                     End If
 
-                    If hexbyte90 < 10 Then
-                        hexbyte90 = "0" & hexbyte90
+                    If eggyear < 10 Then
+                        eggyear = "0" & eggyear
                     End If
-                    Form1.TextBox47.Text = hexbyte92 & "/" & hexbyte91 & "/" & hexbyte90
+                    Form1.TextBox47.Text = eggday & "/" & eggmonth & "/" & eggyear
 
 
                 End If
 
                 ' Offsets 0x7B–0x7D use the same layout but have no all-zero check, so an
                 ' empty date shows as "00/00/00".
-                hexbyte93 = br.ReadByte
+                yearmet = br.ReadByte
 
 
-                hexbyte94 = br.ReadByte
+                monthmet = br.ReadByte
 
 
-                hexbyte95 = br.ReadByte
+                daymet = br.ReadByte
 
-                If hexbyte95 < 10 Then
-                    hexbyte95 = "0" & hexbyte95
+                If daymet < 10 Then
+                    daymet = "0" & daymet
                 End If
 
-                If hexbyte94 < 10 Then
-                    hexbyte94 = "0" & hexbyte94
+                If monthmet < 10 Then
+                    monthmet = "0" & monthmet
                 End If
 
-                If hexbyte93 < 10 Then
-                    hexbyte93 = "0" & hexbyte93
+                If yearmet < 10 Then
+                    yearmet = "0" & yearmet
                 End If
-                Form1.TextBox48.Text = hexbyte95 & "/" & hexbyte94 & "/" & hexbyte93
+                Form1.TextBox48.Text = daymet & "/" & monthmet & "/" & yearmet
 
                 ' Offset 0x7E. When it is zero, the location at 0x80 goes into ComboBox1 and
                 ' ComboBox2 stays blank. Otherwise 0x7E fills ComboBox1 and 0x80 fills
-                ' ComboBox2, and [nothing] carries that choice to the next read.
-                hexbyte96 = br.ReadUInt16
-                If hexbyte96 = 0 Then
-                    [nothing] = True
+                ' ComboBox2, and noegglocation carries that choice to the next read.
+                egglocationid = br.ReadUInt16
+                If egglocationid = 0 Then
+                    noegglocation = True
 
                     Form1.ComboBox2.Text = ""
                     Form1.ComboBox1.Text = ""
 
                 Else
-                    [nothing] = False
-                    Form1.ComboBox1.Text = locid(hexbyte96)
+                    noegglocation = False
+                    Form1.ComboBox1.Text = locid(egglocationid)
                 End If
-                hexbyte98 = br.ReadUInt16 'met location
+                metlocationid = br.ReadUInt16 'met location
 
-                If [nothing] = True Then
-                    Form1.ComboBox1.Text = locid(hexbyte98)
+                If noegglocation = True Then
+                    Form1.ComboBox1.Text = locid(metlocationid)
                 Else
-                    Form1.ComboBox2.Text = locid(hexbyte98)
+                    Form1.ComboBox2.Text = locid(metlocationid)
                 End If
 
                 ' Offset 0x82. Only exactly 96 shows "Cured", and any other nonzero value
                 ' shows "Infected".
-                virus = br.ReadByte.ToString 'virus status
-                Select Case virus
+                pokerus = br.ReadByte.ToString 'virus status
+                Select Case pokerus
                     Case 0
                         Form1.ComboBox19.SelectedItem = "None"
                     Case 96
@@ -847,14 +844,13 @@ Module Loadpkm
                 Form1.ComboBox15.SelectedItem = ball
                 ' Offset 0x84. The low seven bits go to TextBox50 and the top bit picks
                 ' RadioButton5 when set or RadioButton4 otherwise. Example: &H85 shows 5 with
-                ' RadioButton5. bit7 is reused for the status byte below, after TextBox50
-                ' already holds this value.
-                hextempbyte9d = br.ReadByte
+                ' RadioButton5.
+                metlevelbyte = br.ReadByte
 
-                bit7 = hextempbyte9d And 127
-                bit8 = hextempbyte9d >> 7
-                Form1.TextBox50.Text = bit7
-                If bit8 = 1 Then
+                metlevel = metlevelbyte And 127
+                otgenderbit = metlevelbyte >> 7
+                Form1.TextBox50.Text = metlevel
+                If otgenderbit = 1 Then
                     Form1.RadioButton5.Checked = True
                 Else
                     Form1.RadioButton4.Checked = True
@@ -862,36 +858,36 @@ Module Loadpkm
 
                 ' Offset 0x85. Case 0 depends on ver, so the origin game at 0x5F must be
                 ' decoded before this. Unlisted values keep their numeric text.
-                hexbyte9E = br.ReadByte
-                Select Case hexbyte9E
+                encounter = br.ReadByte
+                Select Case encounter
                     Case 0
                         If ver = "Black" Or ver = "White" Or ver = "Black 2" Or ver = "White 2" Then
-                            hexbyte9E = "Black(2)/White(2) Pokémon"
+                            encounter = "Black(2)/White(2) Pokémon"
                         Else
-                            hexbyte9E = "Egg/Pal Park/Event/Shaymin/Honey Tree"
+                            encounter = "Egg/Pal Park/Event/Shaymin/Honey Tree"
                         End If
 
 
                     Case 2
-                        hexbyte9E = "Tall grass/Darkrai"
+                        encounter = "Tall grass/Darkrai"
                     Case 4
-                        hexbyte9E = "Dialga/Palkia"
+                        encounter = "Dialga/Palkia"
                     Case 5
-                        hexbyte9E = "Cave/Giratina"
+                        encounter = "Cave/Giratina"
                     Case 7
-                        hexbyte9E = "Water"
+                        encounter = "Water"
                     Case 9
-                        hexbyte9E = "Building"
+                        encounter = "Building"
                     Case 10
-                        hexbyte9E = "Safari Zone"
+                        encounter = "Safari Zone"
                     Case 12
-                        hexbyte9E = "Starter/Fossil"
+                        encounter = "Starter/Fossil"
                     Case 23
-                        hexbyte9E = "Distortion World"
+                        encounter = "Distortion World"
                     Case 24
-                        hexbyte9E = "Starter/Fossil/Bebe's Eevee (Platinum)"
+                        encounter = "Starter/Fossil/Bebe's Eevee (Platinum)"
                 End Select
-                Form1.ComboBox11.SelectedItem = hexbyte9E
+                Form1.ComboBox11.SelectedItem = encounter
 
                 ' Offset 0x86. Skipping 0x87 ends the 136-byte record.
                 hexbytea2 = br.ReadByte
@@ -911,17 +907,17 @@ Module Loadpkm
                     ' abnormal, so when several bits are set the last test wins, giving bit 7
                     ' the highest priority. Example: &H01 shows "Asleep 1 Turn(s)" and &H41
                     ' shows "Paralyzed".
-                    hextempbyte223 = br.ReadByte
+                    status = br.ReadByte
 
-                    bit2 = hextempbyte223 >> 0 And 7
-                    bit3 = hextempbyte223 >> 3 And 1
-                    bit4 = hextempbyte223 >> 4 And 1
-                    bit5 = hextempbyte223 >> 5 And 1
-                    bit6 = hextempbyte223 >> 6 And 1
+                    sleepturns = status >> 0 And 7
+                    bit3 = status >> 3 And 1
+                    bit4 = status >> 4 And 1
+                    bit5 = status >> 5 And 1
+                    bit6 = status >> 6 And 1
 
-                    bit7 = hextempbyte223 >> 7 And 1
-                    If bit2 > 0 Then
-                        abnormal = "Asleep " & (bit2) & " Turn(s)"
+                    bit7 = status >> 7 And 1
+                    If sleepturns > 0 Then
+                        abnormal = "Asleep " & (sleepturns) & " Turn(s)"
                     Else
                         abnormal = "None"
                     End If
@@ -967,16 +963,16 @@ Module Loadpkm
 
                     ' Five stats at 0x92–0x9B are read into TextBox12, 10, 5, 7 and 6 in that
                     ' order. The names do not follow the offsets.
-                    hexbyte34 = br.ReadUInt16
-                    Form1.TextBox12.Text = hexbyte34
-                    hexbyte30 = br.ReadUInt16
-                    Form1.TextBox10.Text = hexbyte30
-                    hexbyte38 = br.ReadUInt16
-                    Form1.TextBox5.Text = hexbyte38
-                    hexbyte3A = br.ReadUInt16
-                    Form1.TextBox7.Text = hexbyte3A
-                    hexbyte36 = br.ReadUInt16
-                    Form1.TextBox6.Text = hexbyte36
+                    atkstat = br.ReadUInt16
+                    Form1.TextBox12.Text = atkstat
+                    defstat = br.ReadUInt16
+                    Form1.TextBox10.Text = defstat
+                    spdstat = br.ReadUInt16
+                    Form1.TextBox5.Text = spdstat
+                    spatkstat = br.ReadUInt16
+                    Form1.TextBox7.Text = spatkstat
+                    spdefstat = br.ReadUInt16
+                    Form1.TextBox6.Text = spdefstat
                 End If
 
                 ' Reading ends here, and every later step works only on values already held
@@ -1006,7 +1002,7 @@ Module Loadpkm
                 ' Depends on Form1.gen from the origin-game byte. Gen 4 and 5 call
                 ' trashbyte54, and every other value calls palpark.
                 If ready2 = True Then
-                    Form1.TextBox2.Text = kana & jpcnt
+                    Form1.TextBox2.Text = nickname & nickcodes
 
                 Else
                     If Form1.gen = 5 Or Form1.gen = 4 Then
@@ -1024,42 +1020,42 @@ Module Loadpkm
                 End If
                 If Form1.CheckBox5.Checked = False Then
 
-                    Form1.TextBox1.Text = hexbyte0
+                    Form1.TextBox1.Text = pid
                 End If
 
                 ' abilitychanged records whether the decoded ability text is among ComboBox4's
                 ' current items, before the selection is attempted.
-                If Form1.ComboBox4.Items.Contains(hexbyte15) Then
+                If Form1.ComboBox4.Items.Contains(ability) Then
                     Form1.abilitychanged = "Valid"
                 Else
                     Form1.abilitychanged = "Invalid"
                 End If
-                Form1.ComboBox4.SelectedItem = hexbyte15
+                Form1.ComboBox4.SelectedItem = ability
                 abload()
 
 
-                Form1.TextBox1.Text = hexbyte0
+                Form1.TextBox1.Text = pid
 
                 Form1.pidupdate()
 
 
 
                 ' Everything from here runs with Form1.loaded False, after it was set True when
-                ' the file's size was accepted. The nature and shadow controls are assigned a
+                ' the file's size was accepted. The nature and gender controls are assigned a
                 ' second time below, after this change.
                 Form1.loaded = False
-                Form1.ComboBox10.SelectedItem = hexbyte45
-                If heartgauge = 0 Then
+                Form1.ComboBox10.SelectedItem = nature
+                If female = 0 Then
                     Form1.RadioButton1.Checked = True
                 End If
 
-                Form1.RadioButton2.Checked = heartgauge
-                Form1.RadioButton3.Checked = shadowlocked
+                Form1.RadioButton2.Checked = female
+                Form1.RadioButton3.Checked = genderless
                 ' Only when ready2 is True and ComboBox16 is not "DW" are the ability
                 ' selection and abload repeated.
                 If Form1.ComboBox16.SelectedItem <> "DW" Then
                     If ready2 = True Then
-                        Form1.ComboBox4.SelectedItem = hexbyte15
+                        Form1.ComboBox4.SelectedItem = ability
 
                         abload()
                     End If
