@@ -7,31 +7,31 @@ Module Savepkm
     ''' throw OverflowException.
     ''' </summary>
     Sub savepkm()
-        Dim ss As Integer
-        Dim ss3 As Integer
+        Dim atkiv As Integer
+        Dim hpiv, length, metlevel As Integer
         Dim temp As Integer = 0
-        Dim exp As Byte
-        Dim ivhex As Integer
-        Dim eggid As Integer
-        Dim ivhex2 As Integer
-        Dim ivhex3 As Integer
-        Dim evio As Byte
-        Dim formid As Integer
-        Dim savech As UInt16
-        Dim savech2 As Integer
-        Dim pokeid1 As UInt16
-        Dim server3 As Integer
+        Dim friendship As Byte
+        Dim spdefiv As Integer
+        Dim spdiv As Integer
+        Dim spatkiv As Integer
+        Dim defiv As Integer
+        Dim atkev As Byte
+        Dim eggbit As Integer
+        Dim checksum As UInt16
+        Dim sum As Integer
+        Dim speciesid As UInt16
+        Dim word As Integer
 
         Dim savedata As String
         Dim savedatade As String = ""
 
         'Unused pokerus
         Dim pokerus2 As Byte = 0
-        Dim evio1 As Byte
+        Dim defev As Byte
         Dim servers As String
-        Dim servers2 As String
-        Dim servers3 As String
-        Dim datchs As UInt32
+        Dim formname As String
+        Dim languagename As String
+        Dim pid As UInt32
 
         ' FileMode.Create overwrites an existing file. Output layout: 4-byte PID, 2 zero bytes,
         ' 2-byte checksum, the 128-byte data block, then an optional 84-byte battle part.
@@ -45,15 +45,15 @@ Module Savepkm
 
 
         'PID
-        datchs = CType(Form1.TextBox1.Text, UInt32)
-        savedat.Write(datchs)
+        pid = CType(Form1.TextBox1.Text, UInt32)
+        savedat.Write(pid)
 
         'Unused bytes
         savedat.Write(pokerus2)
         savedat.Write(pokerus2)
 
         'Pokemon ID
-        pokeid1 = idpkm()
+        speciesid = idpkm()
 
         'Item ID
         Dim itemid1 As UInt16
@@ -68,11 +68,11 @@ Module Savepkm
         otsid1 = CType(Form1.TextBox13.Text, UInt16)
 
         'EXP
-        Dim otpid1 As UInt32
-        otpid1 = CType(Form1.TextBox16.Text, UInt32)
+        Dim exp As UInt32
+        exp = CType(Form1.TextBox16.Text, UInt32)
 
         'Friendship
-        exp = CType(Form1.TextBox18.Text, Byte)
+        friendship = CType(Form1.TextBox18.Text, Byte)
 
         'Ability ID
         Dim ability1 As Byte
@@ -83,9 +83,9 @@ Module Savepkm
 
         'Language
         Dim language1 As Byte
-        servers3 = Form1.ComboBox13.SelectedItem
+        languagename = Form1.ComboBox13.SelectedItem
         ' An unlisted or missing language selection stores 2.
-        Select Case servers3
+        Select Case languagename
             Case "Japan"
                 language1 = 1
             Case "English"
@@ -104,21 +104,21 @@ Module Savepkm
                 language1 = 2
         End Select
 
-        Dim contest As Byte
-        contest = CType(Form1.TextBox21.Text, Byte)
+        Dim hpev As Byte
+        hpev = CType(Form1.TextBox21.Text, Byte)
 
-        evio = CType(Form1.TextBox22.Text, Byte)
+        atkev = CType(Form1.TextBox22.Text, Byte)
 
-        evio1 = CType(Form1.TextBox23.Text, Byte)
+        defev = CType(Form1.TextBox23.Text, Byte)
 
-        Dim cnd3 As Byte
-        cnd3 = CType(Form1.TextBox26.Text, Byte)
+        Dim spdev As Byte
+        spdev = CType(Form1.TextBox26.Text, Byte)
 
-        Dim cnd4 As Byte
-        cnd4 = CType(Form1.TextBox24.Text, Byte)
+        Dim spatkev As Byte
+        spatkev = CType(Form1.TextBox24.Text, Byte)
 
-        Dim cnd5 As Byte
-        cnd5 = CType(Form1.TextBox25.Text, Byte)
+        Dim spdefev As Byte
+        spdefev = CType(Form1.TextBox25.Text, Byte)
 
         'Ribbons
         Dim ribbons1 As UInt16
@@ -157,93 +157,90 @@ Module Savepkm
         ppups4 = CType(Form1.TextBox35.Text, Byte)
 
         'iv hp
-        ss3 = CType(Form1.TextBox44.Text, Integer)
-
-        'iv hp
-        ss3 = CType(Form1.TextBox44.Text, Integer)
+        hpiv = CType(Form1.TextBox44.Text, Integer)
 
         'iv attack
-        ss = CType(Form1.TextBox43.Text, Integer)
-        ss = ss * &H20
+        atkiv = CType(Form1.TextBox43.Text, Integer)
+        atkiv = atkiv * &H20
 
         'iv defense
-        ivhex3 = CType(Form1.TextBox42.Text, Integer)
-        ivhex3 = ivhex3 * &H400
+        defiv = CType(Form1.TextBox42.Text, Integer)
+        defiv = defiv * &H400
 
         'iv sp. attack
-        ivhex2 = CType(Form1.TextBox41.Text, Integer)
-        ivhex2 = ivhex2 * &H100000
+        spatkiv = CType(Form1.TextBox41.Text, Integer)
+        spatkiv = spatkiv * &H100000
 
         'iv sp. defense
-        ivhex = CType(Form1.TextBox40.Text, Integer)
-        ivhex = ivhex * &H2000000
+        spdefiv = CType(Form1.TextBox40.Text, Integer)
+        spdefiv = spdefiv * &H2000000
 
         'iv speed
-        eggid = CType(Form1.TextBox39.Text, Integer)
-        eggid = eggid * &H8000
+        spdiv = CType(Form1.TextBox39.Text, Integer)
+        spdiv = spdiv * &H8000
 
         'flag bit 30
-        Dim dve As Byte
+        Dim eggbyte As Byte
         ' A checked Boolean converts to Byte 255, not 1, which is why 255 is mapped to 1 below.
-        dve = CType(Form1.CheckBox1.Checked, Byte)
-        formid = CType(dve.ToString, Integer)
-        If formid = &HFF Then
-            formid = 1
+        eggbyte = CType(Form1.CheckBox1.Checked, Byte)
+        eggbit = CType(eggbyte.ToString, Integer)
+        If eggbit = &HFF Then
+            eggbit = 1
         End If
 
         'flag bit 31
-        Dim isegg1 As Byte
-        isegg1 = CType(Form1.CheckBox2.Checked, Byte)
-        Dim isegg11 As Long
-        isegg11 = CType(isegg1.ToString, Long)
-        If isegg11 = &HFF Then
-            isegg11 = 1
+        Dim nicknamedbyte As Byte
+        nicknamedbyte = CType(Form1.CheckBox2.Checked, Byte)
+        Dim nicknamedbit As Long
+        nicknamedbit = CType(nicknamedbyte.ToString, Long)
+        If nicknamedbit = &HFF Then
+            nicknamedbit = 1
         End If
         'Shift values 
-        formid = formid * &H40000000
+        eggbit = eggbit * &H40000000
         ' The L suffix keeps &H80000000 a positive Long, where an Integer literal would be
         ' negative. The Long sum is at most &HFFFFFFFF, so it fits the UInt32.
-        isegg11 = isegg11 * &H80000000L
+        nicknamedbit = nicknamedbit * &H80000000L
         'Package 1
-        Dim savep1 As UInt32
+        Dim ivword As UInt32
         ' Bit layout: HP in bits 0-4, Attack 5-9, Defense 10-14, Speed 15-19, Sp. Attack 20-24,
         ' Sp. Defense 25-29, CheckBox1 in bit 30 and CheckBox2 in bit 31. Each IV must be 0-31 or
         ' it spills into the next field. All IVs at 31 with both flags clear gives &H3FFFFFFF.
-        savep1 = isegg11 + formid + ivhex + ivhex2 + eggid + ivhex3 + ss + ss3
+        ivword = nicknamedbit + eggbit + spdefiv + spatkiv + spdiv + defiv + atkiv + hpiv
 
-        'Casting hacked
-        Dim hacked As Byte
-        hacked = CType(Form1.CheckBox3.Checked, Byte)
-        Dim casting As Integer
-        casting = hacked.ToString
-        If casting > 1 Then
-            casting = 1
+        'fateful encounter, female and genderless flags
+        Dim fatefulbyte As Byte
+        fatefulbyte = CType(Form1.CheckBox3.Checked, Byte)
+        Dim fateful As Integer
+        fateful = fatefulbyte.ToString
+        If fateful > 1 Then
+            fateful = 1
         End If
 
-        Dim casting3 As Byte
-        casting3 = CType(Form1.RadioButton2.Checked, Byte)
-        Dim casting31 As Integer
-        casting31 = casting3.ToString
-        If casting31 = &HFF Then
-            casting31 = 1
+        Dim femalebyte As Byte
+        femalebyte = CType(Form1.RadioButton2.Checked, Byte)
+        Dim female As Integer
+        female = femalebyte.ToString
+        If female = &HFF Then
+            female = 1
         End If
 
-        Dim nsfdvs As Byte
-        nsfdvs = CType(Form1.RadioButton3.Checked, Byte)
-        Dim nsfdvs1 As Integer
-        nsfdvs1 = nsfdvs.ToString
-        If nsfdvs1 = &HFF Then
-            nsfdvs1 = 1
+        Dim genderlessbyte As Byte
+        genderlessbyte = CType(Form1.RadioButton3.Checked, Byte)
+        Dim genderless As Integer
+        genderless = genderlessbyte.ToString
+        If genderless = &HFF Then
+            genderless = 1
         End If
 
         'Shift values 
-        casting31 = casting31 * &H2
-        nsfdvs1 = nsfdvs1 * &H4
+        female = female * &H2
+        genderless = genderless * &H4
 
         'amount of bytes added
         Dim bytestobeadded As Integer
-        servers2 = Form1.ComboBox14.SelectedItem
-        Select Case servers2
+        formname = Form1.ComboBox14.SelectedItem
+        Select Case formname
             ' Each step of 8 is the next form index, so Unown "?" at &HD8 is index 27. Unlisted
             ' entries use index 0.
             Case "None", "Unown A", "Kyurem Normal", "Shaymin Land", "Giratina Altered", "Shellos/Gastrodon West", "Deoxys Normal", "Burmy/Wormadam Plant", "Rotom Normal"
@@ -311,7 +308,7 @@ Module Savepkm
         ' Bit 0 is CheckBox3, bit 1 is RadioButton2, bit 2 is RadioButton3, and bits 3-7 hold the
         ' form index times 8. Rotom Wash (&H10) with only CheckBox3 set gives &H11. The largest
         ' value, &HD8 + 7, still fits a byte.
-        flagsbyte = CType(nsfdvs1 + casting31 + casting + bytestobeadded, Byte)
+        flagsbyte = CType(genderless + female + fateful + bytestobeadded, Byte)
 
         Dim nature As Byte
         Dim nature1 As String = Form1.ComboBox10.Text
@@ -375,10 +372,10 @@ Module Savepkm
         End Select
 
         'flag byte after nature
-        Dim dufy As Byte
-        dufy = CType(Form1.CheckBox5.Checked, Byte)
-        If dufy = &HFF Then
-            dufy = 1
+        Dim dwability As Byte
+        dwability = CType(Form1.CheckBox5.Checked, Byte)
+        If dwability = &HFF Then
+            dwability = 1
         End If
 
         'Version
@@ -495,17 +492,17 @@ Module Savepkm
         Dim locationmet2 As UInt16
         locationmet2 = CType(idloc(Form1.ComboBox1.Text), UInt16)
 
-        'boxstats
-        Dim boxstats As Byte
-        Dim boxstats2 As String = Form1.ComboBox19.SelectedItem
-        Select Case boxstats2
+        'pokerus
+        Dim pokerus As Byte
+        Dim pokerustext As String = Form1.ComboBox19.SelectedItem
+        Select Case pokerustext
             Case "None"
                 ' False converts to Byte 0.
-                boxstats = False
+                pokerus = False
             Case "Cured"
-                boxstats = &H60
+                pokerus = &H60
             Case Else
-                boxstats = &H3F
+                pokerus = &H3F
         End Select
 
         'Ball caught in
@@ -567,25 +564,25 @@ Module Savepkm
                 ballcaughtin = 4
         End Select
 
-        'date caught
+        'level met
         savedatade = Form1.TextBox50.Text
-        temp = CType(savedatade, Integer)
+        metlevel = CType(savedatade, Integer)
 
-        'gender from box
-        Dim gender1 As Byte
-        gender1 = CType(Form1.RadioButton5.Checked, Byte)
-        If gender1 = &HFF Then
-            gender1 = 1
+        'OT gender
+        Dim otgenderbyte As Byte
+        otgenderbyte = CType(Form1.RadioButton5.Checked, Byte)
+        If otgenderbyte = &HFF Then
+            otgenderbyte = 1
         End If
-        Dim gender11 As Integer
-        gender11 = gender1
-        gender11 = gender11 * &H80
+        Dim otgender As Integer
+        otgender = otgenderbyte
+        otgender = otgender * &H80
 
-        Dim gender12 As Byte
+        Dim metlevelbyte As Byte
         ' Gender goes in bit 7 and TextBox50 in the low bits. To keep bit 7 for gender, TextBox50
         ' must be 0-127: checked with 30 gives 128 + 30 = &H9E. Any total above 255 makes the Byte
         ' conversion throw OverflowException.
-        gender12 = CType(gender11 + temp, Byte)
+        metlevelbyte = CType(otgender + metlevel, Byte)
 
         'encounter type 
         Dim encountertype As Byte
@@ -624,21 +621,21 @@ Module Savepkm
 
 
         'data block
-        savedata2.Write(pokeid1)
+        savedata2.Write(speciesid)
         savedata2.Write(itemid1)
         savedata2.Write(otid1)
         savedata2.Write(otsid1)
-        savedata2.Write(otpid1)
         savedata2.Write(exp)
+        savedata2.Write(friendship)
         savedata2.Write(ability1)
         savedata2.Write(pokerus3)
         savedata2.Write(language1)
-        savedata2.Write(contest)
-        savedata2.Write(evio)
-        savedata2.Write(evio1)
-        savedata2.Write(cnd3)
-        savedata2.Write(cnd4)
-        savedata2.Write(cnd5)
+        savedata2.Write(hpev)
+        savedata2.Write(atkev)
+        savedata2.Write(defev)
+        savedata2.Write(spdev)
+        savedata2.Write(spatkev)
+        savedata2.Write(spdefev)
         savedata2.Write(pokerus2)
         savedata2.Write(pokerus2)
         savedata2.Write(pokerus2)
@@ -662,14 +659,14 @@ Module Savepkm
         savedata2.Write(ppups3)
         savedata2.Write(ppups4)
 
-        savedata2.Write(savep1)
+        savedata2.Write(ivword)
         savedata2.Write(pokerus2)
         savedata2.Write(pokerus2)
         savedata2.Write(pokerus2)
         savedata2.Write(pokerus2)
         savedata2.Write(flagsbyte)
         savedata2.Write(nature)
-        savedata2.Write(dufy)
+        savedata2.Write(dwability)
         savedata2.Write(pokerus2)
         savedata2.Write(pokerus2)
         savedata2.Write(pokerus2)
@@ -682,12 +679,12 @@ Module Savepkm
         savedatade = Form1.TextBox2.Text
 
         temp = 0
-        ss3 = savedatade.Length
+        length = savedatade.Length
         savedata = ""
         Dim savedatade2 As String = ""
         Dim nickchar As UInt16
 
-        While temp < ss3
+        While temp < length
             ' A backslash starts a hexadecimal code unit that runs to the next backslash, and
             ' values above FFFF make Convert.ToUInt16 throw OverflowException. Any other character
             ' is written as its UTF-16 code unit. temp counts input characters consumed, not units
@@ -725,8 +722,8 @@ Module Savepkm
         temp = 0
         Dim savechar1 As UInt16
 
-        ss3 = savedatade.Length
-        While temp < ss3
+        length = savedatade.Length
+        While temp < length
             If savedatade.First = "\" Then
                 savedatade2 = savedatade.Split("\")(1)
                 savechar1 = Convert.ToUInt16(CDec("&H" + savedatade2))
@@ -752,9 +749,9 @@ Module Savepkm
 
         savedata2.Write(locationcaught)
         savedata2.Write(locationmet2)
-        savedata2.Write(boxstats)
+        savedata2.Write(pokerus)
         savedata2.Write(ballcaughtin)
-        savedata2.Write(gender12)
+        savedata2.Write(metlevelbyte)
         savedata2.Write(encountertype)
         savedata2.Write(pokerus2)
         savedata2.Write(pokerus2)
@@ -765,7 +762,7 @@ Module Savepkm
         savedata2.Dispose()
         temp = 0
         'checksum calculation
-        savech2 = 0
+        sum = 0
         ' The checksum is the sum of the first 64 little-endian 16-bit words of temp.bin, which is
         ' exactly the 128-byte data block. If the block is shorter, ReadUInt16 throws
         ' EndOfStreamException, and any bytes past 128 are not summed.
@@ -773,8 +770,8 @@ Module Savepkm
         Dim savedat2 As New BinaryReader(savefst2)
 
         While temp < 64
-            server3 = savedat2.ReadUInt16
-            savech2 = server3 + savech2
+            word = savedat2.ReadUInt16
+            sum = word + sum
             temp += 1
         End While
 
@@ -788,27 +785,27 @@ Module Savepkm
 
         ' The sum is at most 64 * 65535 = 4,194,240, so it fits an Integer. Only the low 16 bits
         ' are kept: a sum of &H12345 is stored as &H2345.
-        savech = CType(savech2 And &HFFFF, UInt16)
-        Form1.TextBox8.Text = CType(savech, UInt32)
+        checksum = CType(sum And &HFFFF, UInt16)
+        Form1.TextBox8.Text = CType(checksum, UInt32)
         ' The block written below must repeat the temp.bin block field for field, or the stored
         ' checksum no longer matches it. Moving a whole word-aligned 16-bit field is the one
         ' change that keeps the sum, because a word sum ignores order.
-        savedat.Write(savech) 'checksum
-        savedat.Write(pokeid1)
+        savedat.Write(checksum) 'checksum
+        savedat.Write(speciesid)
         savedat.Write(itemid1)
         savedat.Write(otid1)
         savedat.Write(otsid1)
-        savedat.Write(otpid1)
         savedat.Write(exp)
+        savedat.Write(friendship)
         savedat.Write(ability1)
         savedat.Write(pokerus3)
         savedat.Write(language1)
-        savedat.Write(contest)
-        savedat.Write(evio)
-        savedat.Write(evio1)
-        savedat.Write(cnd3)
-        savedat.Write(cnd4)
-        savedat.Write(cnd5)
+        savedat.Write(hpev)
+        savedat.Write(atkev)
+        savedat.Write(defev)
+        savedat.Write(spdev)
+        savedat.Write(spatkev)
+        savedat.Write(spdefev)
         savedat.Write(pokerus2)
         savedat.Write(pokerus2)
         savedat.Write(pokerus2)
@@ -832,14 +829,14 @@ Module Savepkm
         savedat.Write(ppups3)
         savedat.Write(ppups4)
 
-        savedat.Write(savep1)
+        savedat.Write(ivword)
         savedat.Write(pokerus2)
         savedat.Write(pokerus2)
         savedat.Write(pokerus2)
         savedat.Write(pokerus2)
         savedat.Write(flagsbyte)
         savedat.Write(nature)
-        savedat.Write(dufy)
+        savedat.Write(dwability)
         savedat.Write(pokerus2)
         savedat.Write(pokerus2)
         savedat.Write(pokerus2)
@@ -854,8 +851,8 @@ Module Savepkm
         savedata = Form1.TextBox17.Text
 
 
-        ss3 = savedatade.Length
-        While temp < ss3
+        length = savedatade.Length
+        While temp < length
             If savedatade.First = "\" Then
                 savedatade2 = savedatade.Split("\")(1)
                 nickchar = Convert.ToUInt16(CDec("&H" + savedatade2))
@@ -884,8 +881,8 @@ Module Savepkm
         temp = 0
         savedatade2 = ""
         savedatade = ""
-        ss3 = savedata.Length
-        While temp < ss3
+        length = savedata.Length
+        While temp < length
             If savedata.First = "\" Then
                 savedatade2 = savedata.Split("\")(1)
                 savechar1 = Convert.ToUInt16(CDec("&H" + savedatade2))
@@ -918,9 +915,9 @@ Module Savepkm
             savedat.Write(locationmet2)
             savedat.Write(locationcaught)
         End If
-        savedat.Write(boxstats)
+        savedat.Write(pokerus)
         savedat.Write(ballcaughtin)
-        savedat.Write(gender12)
+        savedat.Write(metlevelbyte)
         savedat.Write(encountertype)
         savedat.Write(pokerus2)
         savedat.Write(pokerus2)
@@ -991,35 +988,35 @@ Module Savepkm
         savedat.Write(pokerus2)
         savedat.Write(pokerus2)
 
-        'level met
-        Dim levelmet As Byte
-        levelmet = CType(Form1.TextBox4.Text, Byte)
-        savedat.Write(levelmet)
+        'level
+        Dim level As Byte
+        level = CType(Form1.TextBox4.Text, Byte)
+        savedat.Write(level)
         savedat.Write(pokerus2)
         temp = 0
 
         'main stats
-        Dim mainstats1 As UInt16
-        Dim mainstats2 As UInt16
-        mainstats1 = CType(Form1.TextBox15.Text, UInt16)
-        mainstats2 = CType(Form1.TextBox11.Text, UInt16)
+        Dim currenthp As UInt16
+        Dim maxhp As UInt16
+        currenthp = CType(Form1.TextBox15.Text, UInt16)
+        maxhp = CType(Form1.TextBox11.Text, UInt16)
 
-        savedat.Write(mainstats1)
-        savedat.Write(mainstats2)
-        Dim mainstats31 = CType(Form1.TextBox12.Text, UInt16)
-        savedat.Write(mainstats31)
-        Dim mainstats41 As UInt16
-        mainstats41 = CType(Form1.TextBox10.Text, UInt16)
-        savedat.Write(mainstats41)
-        Dim mainstats5 As UInt16
-        mainstats5 = CType(Form1.TextBox5.Text, UInt16)
-        savedat.Write(mainstats5)
-        Dim mainstats6 As UInt16
-        mainstats6 = CType(Form1.TextBox7.Text, UInt16)
-        savedat.Write(mainstats6)
-        Dim mainstats7 As UInt16
-        mainstats7 = CType(Form1.TextBox6.Text, UInt16)
-        savedat.Write(mainstats7)
+        savedat.Write(currenthp)
+        savedat.Write(maxhp)
+        Dim atkstat = CType(Form1.TextBox12.Text, UInt16)
+        savedat.Write(atkstat)
+        Dim defstat As UInt16
+        defstat = CType(Form1.TextBox10.Text, UInt16)
+        savedat.Write(defstat)
+        Dim spdstat As UInt16
+        spdstat = CType(Form1.TextBox5.Text, UInt16)
+        savedat.Write(spdstat)
+        Dim spatkstat As UInt16
+        spatkstat = CType(Form1.TextBox7.Text, UInt16)
+        savedat.Write(spatkstat)
+        Dim spdefstat As UInt16
+        spdefstat = CType(Form1.TextBox6.Text, UInt16)
+        savedat.Write(spdefstat)
         temp = 0
 
         ' The battle part is 4 status bytes + 2 level bytes + 14 stat bytes + these 64 zero bytes
