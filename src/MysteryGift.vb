@@ -17,20 +17,20 @@ Partial Public Class MysteryGift
     ''' read fails.
     ''' </summary>
     Private Sub LoadCardToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LoadCardToolStripMenuItem.Click
-        Dim x As DialogResult = OpenFileDialog1.ShowDialog()
-        If (x = DialogResult.OK) Then
+        Dim result As DialogResult = OpenFileDialog1.ShowDialog()
+        If (result = DialogResult.OK) Then
 
             Dim filepath As String = OpenFileDialog1.FileName
             Dim archive As New IO.FileStream(filepath, IO.FileMode.Open)
             Dim infoRd As New IO.BinaryReader(archive)
 
             ' For both
-            Dim slotship As String = infoRd.ReadUInt16()
-            Dim itemno As String
-            Dim pokeID As String
+            Dim otid As String = infoRd.ReadUInt16()
+            Dim item As String
+            Dim speciesid As String
             Dim gender As String
-            Dim specialform As String
-            Dim version As String
+            Dim abilitytype As String
+            Dim language As String
             Dim messagestr As String
 
             Dim ribboncheck As UInt16
@@ -39,55 +39,55 @@ Partial Public Class MysteryGift
             '---------------------------
             ' Read Item Card Info
             '---------------------------
-            Dim cardtype As String = infoRd.ReadUInt16()
+            Dim otsid As String = infoRd.ReadUInt16()
             ' Bytes read into String variables hold decimal text, such as "20". Select Case
             ' converts that text back to a number for the Integer cases. Values with no case (6,
             ' 9, 13, 14, 16–19, above 23) stay as digit text, which the combo box may not contain.
-            Dim cardtype0 As String = infoRd.ReadByte()
+            Dim game As String = infoRd.ReadByte()
 
-            Select Case cardtype0
+            Select Case game
                 Case 0
-                    cardtype0 = "Game received"
+                    game = "Game received"
                 Case 1
-                    cardtype0 = "Sapphire"
+                    game = "Sapphire"
                 Case 2
-                    cardtype0 = "Ruby"
+                    game = "Ruby"
                 Case 3
-                    cardtype0 = "Emerald"
+                    game = "Emerald"
                 Case 4
-                    cardtype0 = "Fire Red"
+                    game = "Fire Red"
                 Case 5
-                    cardtype0 = "Leaf Green"
+                    game = "Leaf Green"
                 Case 7
-                    cardtype0 = "Heart Gold"
+                    game = "Heart Gold"
                 Case 8
-                    cardtype0 = "Soul Silver"
+                    game = "Soul Silver"
                 Case 10
-                    cardtype0 = "Diamond"
+                    game = "Diamond"
                 Case 11
-                    cardtype0 = "Pearl"
+                    game = "Pearl"
                 Case 12
-                    cardtype0 = "Platinum"
+                    game = "Platinum"
                 Case 15
-                    cardtype0 = "Colosseum/XD"
+                    game = "Colosseum/XD"
                 Case 20
-                    cardtype0 = "White"
+                    game = "White"
                 Case 21
-                    cardtype0 = "Black"
+                    game = "Black"
                 Case 22
-                    cardtype0 = "White 2"
+                    game = "White 2"
                 Case 23
-                    cardtype0 = "Black 2"
+                    game = "Black 2"
             End Select
 
             ' These three skipped bytes put the card ID at offset 0x08. The layout so far is 0x00
-            ' slotship, 0x02 card type, 0x04 game, then padding.
+            ' otid, 0x02 otsid, 0x04 game, then padding.
             infoRd.ReadByte()
             infoRd.ReadByte()
             infoRd.ReadByte()
 
-            Dim cardID As UInt32 = infoRd.ReadUInt32()
-            If (cardID = 0) Then
+            Dim pid As UInt32 = infoRd.ReadUInt32()
+            If (pid = 0) Then
                 RadioButton1.Checked = True
                 RadioButton2.Checked = False
             Else
@@ -205,17 +205,17 @@ Partial Public Class MysteryGift
             ' The item ID is at 0x10, followed by four move IDs at 0x12–0x19 and the species at
             ' 0x1A.
             Dim itemid As Integer = infoRd.ReadUInt16()
-            itemno = Itemsid.itemidcard(itemid)
+            item = Itemsid.itemidcard(itemid)
 
-            Dim movespp0_1 As String = infoRd.ReadUInt16()
-            Dim movespp2_3 As String = infoRd.ReadUInt16()
-            Dim movespp4_5 As String = infoRd.ReadUInt16()
-            Dim movespp6_7 As String = infoRd.ReadUInt16()
+            Dim move1 As String = infoRd.ReadUInt16()
+            Dim move2 As String = infoRd.ReadUInt16()
+            Dim move3 As String = infoRd.ReadUInt16()
+            Dim move4 As String = infoRd.ReadUInt16()
 
-            ComboBox11.SelectedItem = moveid.b(movespp0_1)
-            ComboBox6.SelectedItem = moveid.b(movespp2_3)
-            ComboBox7.SelectedItem = moveid.b(movespp4_5)
-            ComboBox8.SelectedItem = moveid.b(movespp6_7)
+            ComboBox11.SelectedItem = moveid.b(move1)
+            ComboBox6.SelectedItem = moveid.b(move2)
+            ComboBox7.SelectedItem = moveid.b(move3)
+            ComboBox8.SelectedItem = moveid.b(move4)
             ' The checkbox is checked only when all four move IDs resolve to "None".
             If (ComboBox11.SelectedItem = "None" And ComboBox6.SelectedItem = "None" And ComboBox7.SelectedItem = "None" And ComboBox8.SelectedItem = "None") Then
                 CheckBox12.Checked = True
@@ -223,28 +223,28 @@ Partial Public Class MysteryGift
                 CheckBox12.Checked = False
             End If
 
-            pokeID = infoRd.ReadUInt16()
-            ComboBox12.Text = Pokemonid.pkmid(pokeID)
+            speciesid = infoRd.ReadUInt16()
+            ComboBox12.Text = Pokemonid.pkmid(speciesid)
             infoRd.ReadByte()
             ' The language byte is at 0x1D, after one skipped byte at 0x1C.
-            version = infoRd.ReadByte()
-            Select Case version
+            language = infoRd.ReadByte()
+            Select Case language
                 Case 0
-                    version = "Game received"
+                    language = "Game received"
                 Case 1
-                    version = "Japan"
+                    language = "Japan"
                 Case 2
-                    version = "English"
+                    language = "English"
                 Case 3
-                    version = "French"
+                    language = "French"
                 Case 4
-                    version = "Italian"
+                    language = "Italian"
                 Case 5
-                    version = "German"
+                    language = "German"
                 Case 7
-                    version = "Spanish"
+                    language = "Spanish"
                 Case 8
-                    version = "Korean"
+                    language = "Korean"
             End Select
 
             '------------------------
@@ -371,28 +371,28 @@ Partial Public Class MysteryGift
             End Select
 
 
-            specialform = infoRd.ReadByte()
-            Select Case specialform
+            abilitytype = infoRd.ReadByte()
+            Select Case abilitytype
                 Case "0"
-                    specialform = "0"
+                    abilitytype = "0"
                 Case "1"
-                    specialform = "1"
+                    abilitytype = "1"
                 Case "2"
-                    specialform = "DW"
+                    abilitytype = "DW"
                 Case "3"
-                    specialform = "Random"
+                    abilitytype = "Random"
                 Case "4"
-                    specialform = "Random (Includes DW)"
+                    abilitytype = "Random (Includes DW)"
             End Select
-            Dim caughtball As String = infoRd.ReadByte() 'Caughtball
+            Dim pidtype As String = infoRd.ReadByte()
 
             '''''''''''''''''
             ' Read Location
             '''''''''''''''''
             archive.Seek(&H38, IO.SeekOrigin.Begin)
-            Dim locatedisguise As UInt16 = infoRd.ReadUInt16()
+            Dim egglocation As UInt16 = infoRd.ReadUInt16()
 
-            If (locatedisguise = 0) Then
+            If (egglocation = 0) Then
                 CheckBox11.Checked = False
             Else
                 CheckBox11.Checked = True
@@ -400,7 +400,7 @@ Partial Public Class MysteryGift
 
             Dim location As Integer = infoRd.ReadUInt16()
 
-            Dim eggreceived As String = infoRd.ReadByte()
+            Dim metlevel As String = infoRd.ReadByte()
             infoRd.ReadByte()
             infoRd.ReadByte()
             infoRd.ReadByte()
@@ -408,16 +408,16 @@ Partial Public Class MysteryGift
             infoRd.ReadByte()
             infoRd.ReadByte()
 
-            'Trainer Info
+            'IVs
             archive.Seek(&H43, IO.SeekOrigin.Begin)
-            ' Six trainer ID digits are at 0x43–0x48. They are read in the order c, g, p, o, n, m,
-            ' which is not the order of the text boxes they fill further down.
-            Dim tsvc As String = infoRd.ReadByte()
-            Dim tsvg As String = infoRd.ReadByte()
-            Dim tsvp As String = infoRd.ReadByte()
-            Dim tsvo As String = infoRd.ReadByte()
-            Dim tsvn As String = infoRd.ReadByte()
-            Dim tsvm As String = infoRd.ReadByte()
+            ' Six IVs are at 0x43–0x48, with Speed before the special stats, which is not the
+            ' order of the text boxes they fill further down.
+            Dim hpiv As String = infoRd.ReadByte()
+            Dim atkiv As String = infoRd.ReadByte()
+            Dim defiv As String = infoRd.ReadByte()
+            Dim spdiv As String = infoRd.ReadByte()
+            Dim spatkiv As String = infoRd.ReadByte()
+            Dim spdefiv As String = infoRd.ReadByte()
             infoRd.ReadByte()
 
             messagetemp = 0
@@ -445,14 +445,14 @@ Partial Public Class MysteryGift
                 tname = tname + messagestr2
             End While
 
-            'Pokerus and Balls
+            'OT gender, level and egg
             archive.Seek(&H5A, IO.SeekOrigin.Begin)
-            ' Bytes 0x5A–0x5C hold pokerus, the ball count and the ball type.
-            Dim pokerus As String = infoRd.ReadByte()
-            Dim npokeballs As String = infoRd.ReadByte()
-            Dim pokeballtype As String = infoRd.ReadByte()
+            ' Bytes 0x5A–0x5C hold the OT gender, the level and the egg flag.
+            Dim otgender As String = infoRd.ReadByte()
+            Dim level As String = infoRd.ReadByte()
+            Dim isegg As String = infoRd.ReadByte()
             ' Memories
-            Dim storymessage As String
+            Dim title As String
             messagetemp = 0
             archive.Seek(&H60, IO.SeekOrigin.Begin)
             ' The story text is 37 UTF-16 units at 0x60–0xA9, filtered the same way as the trainer
@@ -468,7 +468,7 @@ Partial Public Class MysteryGift
                     messagestr2 = ChrW(messagestr2)
                 End If
 
-                storymessage = storymessage + messagestr2
+                title = title + messagestr2
             End While
 
             ' Meeting Location
@@ -479,17 +479,17 @@ Partial Public Class MysteryGift
             Dim metday As String = infoRd.ReadByte()
             Dim metyear As String = infoRd.ReadUInt16()
 
-            Dim metlocationdate As String = metmonth + "/" + metday + "/" + metyear
+            Dim carddate As String = metmonth + "/" + metday + "/" + metyear
             ' This 16-bit value at 0xB0 is shown as a raw number.
-            Dim metdate As String = infoRd.ReadUInt16()
+            Dim cardid As String = infoRd.ReadUInt16()
 
             infoRd.ReadByte()
             ' Offset 0xB3 is read after skipping 0xB2. Values 1–3 select an entry, and any other
             ' value leaves ComboBox1 unchanged.
-            Dim rankmon As String = infoRd.ReadByte()
+            Dim cardtype As String = infoRd.ReadByte()
 
             ' Offset 0xB4. Only 1 and 3 change CheckBox1.
-            Dim dataformat As String = infoRd.ReadByte()
+            Dim cardflag As String = infoRd.ReadByte()
 
             ' Every read from the file is finished at this point. The code below only moves the
             ' values already read into controls.
@@ -500,16 +500,16 @@ Partial Public Class MysteryGift
             '--------------------------------------------
 
             'Receiver 
-            TextBox4.Text = slotship
-            TextBox5.Text = cardtype
-            ComboBox9.SelectedItem = cardtype0
-            TextBox6.Text = cardID
+            TextBox4.Text = otid
+            TextBox5.Text = otsid
+            ComboBox9.SelectedItem = game
+            TextBox6.Text = pid
 
             'Card Information
             ComboBox15.SelectedItem = ballID
-            ComboBox3.SelectedItem = itemno
-            ComboBox12.SelectedItem = Pokemonid.pkmid(pokeID)
-            ComboBox13.SelectedItem = version
+            ComboBox3.SelectedItem = item
+            ComboBox12.SelectedItem = Pokemonid.pkmid(speciesid)
+            ComboBox13.SelectedItem = language
             If CheckBox2.Checked = True Then
                 TextBox7.Text = messagestr
             Else
@@ -517,50 +517,50 @@ Partial Public Class MysteryGift
             End If
             ComboBox10.SelectedItem = nature
             ComboBox2.SelectedItem = gender
-            ComboBox4.SelectedItem = specialform
+            ComboBox4.SelectedItem = abilitytype
             ComboBox5.SelectedItem = location
 
             ' Show the Hex IDs
-            If tsvc = "255" Then
+            If hpiv = "255" Then
                 CheckBox3.Checked = True
             Else
                 CheckBox3.Checked = False
-                TextBox44.Text = tsvc
+                TextBox44.Text = hpiv
             End If
 
-            If tsvg = "255" Then
+            If atkiv = "255" Then
                 CheckBox4.Checked = True
             Else
                 CheckBox4.Checked = False
-                TextBox43.Text = tsvg
+                TextBox43.Text = atkiv
             End If
 
-            If tsvp = "255" Then
+            If defiv = "255" Then
                 CheckBox5.Checked = True
             Else
                 CheckBox5.Checked = False
-                TextBox42.Text = tsvp
+                TextBox42.Text = defiv
             End If
 
-            If tsvn = "255" Then
+            If spatkiv = "255" Then
                 CheckBox6.Checked = True
             Else
                 CheckBox6.Checked = False
-                TextBox41.Text = tsvn
+                TextBox41.Text = spatkiv
             End If
 
-            If tsvm = "255" Then
+            If spdefiv = "255" Then
                 CheckBox7.Checked = True
             Else
                 CheckBox7.Checked = False
-                TextBox40.Text = tsvm
+                TextBox40.Text = spdefiv
             End If
 
-            If tsvo = "255" Then
+            If spdiv = "255" Then
                 CheckBox8.Checked = True
             Else
                 CheckBox8.Checked = False
-                TextBox39.Text = tsvo
+                TextBox39.Text = spdiv
             End If
 
             'Trainer Info
@@ -572,7 +572,7 @@ Partial Public Class MysteryGift
             TextBox46.Text = tname
             ' Only 0, 1 and 3 change the radio buttons. Any other value, including 2, leaves the
             ' previous state.
-            Select Case pokerus
+            Select Case otgender
                 Case "0"
                     RadioButton7.Checked = True
                     RadioButton6.Checked = False
@@ -586,19 +586,19 @@ Partial Public Class MysteryGift
                     RadioButton6.Checked = False
                     RadioButton8.Checked = True
             End Select
-            TextBox8.Text = npokeballs ' Number of Pokeballs
+            TextBox8.Text = level
             ' Only 0 and 1 change CheckBox10.
-            Select Case pokeballtype
+            Select Case isegg
                 Case "0"
                     CheckBox10.Checked = False
                 Case "1"
                     CheckBox10.Checked = True
             End Select
             'Memories
-            TextBox1.Text = storymessage
-            TextBox2.Text = metlocationdate
-            TextBox3.Text = metdate
-            Select Case rankmon
+            TextBox1.Text = title
+            TextBox2.Text = carddate
+            TextBox3.Text = cardid
+            Select Case cardtype
                 Case "1"
                     ComboBox1.SelectedItem = "Pokémon"
                 Case "2"
@@ -608,14 +608,14 @@ Partial Public Class MysteryGift
             End Select
 
             ' General Card Info
-            Select Case dataformat
+            Select Case cardflag
                 Case "1"
                     CheckBox1.Checked = False
                 Case "3"
                     CheckBox1.Checked = True
             End Select
 
-            Select Case caughtball
+            Select Case pidtype
                 Case "0"
                     RadioButton3.Checked = True
                     RadioButton4.Checked = False
@@ -633,7 +633,7 @@ Partial Public Class MysteryGift
             If CheckBox11.Checked = False Then
                 ComboBox5.SelectedItem = locationid.locid(location)
             Else
-                ComboBox5.SelectedItem = locationid.locid(locatedisguise)
+                ComboBox5.SelectedItem = locationid.locid(egglocation)
             End If
 
         End If

@@ -62,23 +62,23 @@ Partial Public Class MysteryGift
         Dim dialog As DialogResult
         dialog = SaveFileDialog1.ShowDialog()
         If dialog = DialogResult.OK Then
-            Dim otid, receives, ribbon, itemid, move1, move2, move3, move4, pokemon, blank1, ioti As UInt16
-            Dim form As UInteger
-            Dim allowedgames, nature, gender, measuredtype, forme As Byte
-            Dim ikzr, level, blank2, cardtype, language As Byte
+            Dim otid, otsid, ribbon, itemid, move1, move2, move3, move4, speciesid, year, cardid As UInt16
+            Dim pid As UInteger
+            Dim abilitytype, nature, gender, pidtype, otgender As Byte
+            Dim month, day, isegg, cardtype, language As Byte
             Dim hp, attack, defense, spatk, spdef, speed As Byte
             Dim filestream As FileStream
             Dim binarystream As BinaryWriter
             Dim m As Integer
-            Dim movexparts(), v, variable2, nickparts() As String
-            Dim ot(), letrot, dexstring As String
-            Dim otid2 As UInt16
+            Dim otparts(), nickname, nickpart, nickparts() As String
+            Dim titleparts(), titlepart, title As String
+            Dim unit As UInt16
 
             ' Option Strict is off, so the text is converted to UInt16 implicitly. Empty or
             ' non-numeric text throws InvalidCastException, and a value above 65535 throws
             ' OverflowException. The byte fields below accept only 0 to 255.
             otid = TextBox4.Text
-            receives = TextBox5.Text
+            otsid = TextBox5.Text
             Dim game As Byte
             ' If nothing matches, game keeps its default of 0, the same byte as "Game received".
             Select Case ComboBox9.SelectedItem
@@ -116,7 +116,7 @@ Partial Public Class MysteryGift
                     game = 22
             End Select
 
-            form = TextBox6.Text
+            pid = TextBox6.Text
 
             ' Each ribbon is one bit of the 16-bit field, from 1 (bit 0) to 32768 (bit 15), so
             ' only one ribbon is ever set. With no selection the field stays 0.
@@ -219,7 +219,7 @@ Partial Public Class MysteryGift
             move3 = moveid.idmove(ComboBox7.SelectedItem)
             move4 = moveid.idmove(ComboBox8.SelectedItem)
 
-            pokemon = Pokemonid.idpkmcard(ComboBox12.SelectedItem)
+            speciesid = Pokemonid.idpkmcard(ComboBox12.SelectedItem)
 
             ' Language code 6 is never produced. If nothing matches, language stays 0.
             Select Case ComboBox13.SelectedItem
@@ -244,27 +244,27 @@ Partial Public Class MysteryGift
             ' Encodes the text as exactly 11 UTF-16 code units. Once the text runs out, the rest
             ' is filled with &HFFFF, and characters past the 11th are dropped. For example, "Ab"
             ' gives 0041, 0062, then nine FFFF.
-            Dim parray = New UInt16(10) {}
+            Dim nickunits = New UInt16(10) {}
             Dim l As Integer = 0
-            v = TextBox7.Text
-            m = v.Length
-            variable2 = ""
+            nickname = TextBox7.Text
+            m = nickname.Length
+            nickpart = ""
             While (l < 11)
-                If v = "" Then
-                    parray(l) = 65535
+                If nickname = "" Then
+                    nickunits(l) = 65535
                     l = l + 1
-                ElseIf (v.First = ("\")) Then
-                    nickparts = v.Split("\")
-                    variable2 = nickparts(1)
-                    otid2 = Convert.ToUInt16(CDec("&H" + variable2))
-                    parray(l) = otid2
+                ElseIf (nickname.First = ("\")) Then
+                    nickparts = nickname.Split("\")
+                    nickpart = nickparts(1)
+                    unit = Convert.ToUInt16(CDec("&H" + nickpart))
+                    nickunits(l) = unit
                     l = l + 1
-                    v = v.Remove(0, variable2.Length + 1)
+                    nickname = nickname.Remove(0, nickpart.Length + 1)
                 Else
-                    otid2 = AscW(v.First)
-                    parray(l) = otid2
+                    unit = AscW(nickname.First)
+                    nickunits(l) = unit
                     l = l + 1
-                    v = v.Remove(0, 1)
+                    nickname = nickname.Remove(0, 1)
                 End If
 
             End While
@@ -336,26 +336,26 @@ Partial Public Class MysteryGift
                     gender = &H2
             End Select
 
-            ' If nothing matches, allowedgames stays 0, the same as "0".
+            ' If nothing matches, abilitytype stays 0, the same as "0".
             Select Case ComboBox4.SelectedItem
                 Case "0"
-                    allowedgames = &H0
+                    abilitytype = &H0
                 Case "1"
-                    allowedgames = &H1
+                    abilitytype = &H1
                 Case "DW"
-                    allowedgames = &H2
+                    abilitytype = &H2
                 Case "Random"
-                    allowedgames = &H3
+                    abilitytype = &H3
                 Case "Random (Includes DW)"
-                    allowedgames = &H4
+                    abilitytype = &H4
             End Select
 
             ' Any choice other than RadioButton3 or RadioButton4 gives 2.
             If RadioButton3.Checked Then
-                measuredtype = &H0
+                pidtype = &H0
             ElseIf RadioButton4.Checked Then
-                measuredtype = &H1
-            Else : measuredtype = &H2
+                pidtype = &H1
+            Else : pidtype = &H2
             End If
 
             Dim placemet As UInt16
@@ -399,80 +399,80 @@ Partial Public Class MysteryGift
             l = 0
             ' Uses the same encoding as the 11-unit text above, with 8 code units written at
             ' offsets 74 to 89.
-            Dim movexarray = New UInt16(7) {}
-            Dim movexstring As String
-            movexstring = TextBox46.Text
-            Dim xc As String
-            xc = ""
+            Dim otunits = New UInt16(7) {}
+            Dim otname As String
+            otname = TextBox46.Text
+            Dim otpart As String
+            otpart = ""
             While (l < 8)
-                If movexstring = "" Then
-                    movexarray(l) = 65535
+                If otname = "" Then
+                    otunits(l) = 65535
                     l = l + 1
-                ElseIf (movexstring.First = ("\")) Then
-                    movexparts = movexstring.Split("\")
-                    xc = movexparts(1)
-                    otid2 = Convert.ToUInt16(CDec("&H" + xc))
-                    movexarray(l) = otid2
+                ElseIf (otname.First = ("\")) Then
+                    otparts = otname.Split("\")
+                    otpart = otparts(1)
+                    unit = Convert.ToUInt16(CDec("&H" + otpart))
+                    otunits(l) = unit
                     l = l + 1
-                    movexstring = movexstring.Remove(0, xc.Length + 1)
+                    otname = otname.Remove(0, otpart.Length + 1)
                 Else
-                    otid2 = AscW(movexstring.First)
-                    movexarray(l) = otid2
+                    unit = AscW(otname.First)
+                    otunits(l) = unit
                     l = l + 1
-                    movexstring = movexstring.Remove(0, 1)
+                    otname = otname.Remove(0, 1)
                 End If
             End While
 
             ' Only 0, 1 or 3 are written here, never 2.
             If RadioButton7.Checked Then
-                forme = &H0
+                otgender = &H0
             ElseIf RadioButton6.Checked Then
-                forme = &H1
-            Else : forme = &H3
+                otgender = &H1
+            Else : otgender = &H3
             End If
 
             If CheckBox10.Checked = True Then
-                blank2 = &H1
-            Else : blank2 = &H0
+                isegg = &H1
+            Else : isegg = &H0
             End If
 
             ' Uses the same encoding with 37 code units, written at offsets 96 to 169.
-            Dim modest = New UInt16(36) {}
+            Dim titleunits = New UInt16(36) {}
 
             l = 0
-            dexstring = TextBox1.Text
-            letrot = ""
+            title = TextBox1.Text
+            titlepart = ""
 
             While (l < 37)
-                If dexstring = "" Then
-                    modest(l) = 65535
+                If title = "" Then
+                    titleunits(l) = 65535
                     l = l + 1
-                ElseIf (dexstring.First = ("\")) Then
-                    ot = dexstring.Split("\")
-                    letrot = ot(1)
-                    otid2 = Convert.ToUInt16(CDec("&H" + letrot))
-                    modest(l) = otid2
+                ElseIf (title.First = ("\")) Then
+                    titleparts = title.Split("\")
+                    titlepart = titleparts(1)
+                    unit = Convert.ToUInt16(CDec("&H" + titlepart))
+                    titleunits(l) = unit
                     l = l + 1
-                    dexstring = dexstring.Remove(0, letrot.Length + 1)
+                    title = title.Remove(0, titlepart.Length + 1)
                 Else
-                    otid2 = AscW(dexstring.First)
-                    modest(l) = otid2
+                    unit = AscW(title.First)
+                    titleunits(l) = unit
                     l = l + 1
-                    dexstring = dexstring.Remove(0, 1)
+                    title = title.Remove(0, 1)
                 End If
 
             End While
 
-            Dim otid3 As String()
+            Dim dateparts As String()
             ' Expects three parts separated by "/", such as "1/50/300". The first two parts must
             ' fit in a byte and the third in UInt16. Fewer than three parts throws
             ' IndexOutOfRangeException.
-            otid3 = TextBox2.Text.Split("/")
-            ikzr = otid3(0)
-            level = otid3(1)
-            blank1 = otid3(2)
+            dateparts = TextBox2.Text.Split("/")
+            month = dateparts(0)
+            day = dateparts(1)
+            year = dateparts(2)
 
-            ioti = TextBox3.Text
+            cardid = TextBox3.Text
 
             Dim blank4 As Byte
             blank4 = &H0
@@ -500,16 +500,16 @@ Partial Public Class MysteryGift
             filestream = New FileStream(SaveFileDialog1.FileName, FileMode.Create)
             binarystream = New BinaryWriter(filestream)
             ' BinaryWriter writes little-endian, so otid 12345 (&H3039) is stored as bytes 39 30.
-            ' Layout: offset 0 otid, 2 receives, 4 game, 5 to 7 zero.
+            ' Layout: offset 0 otid, 2 otsid, 4 game, 5 to 7 zero.
             binarystream.Write(otid)
-            binarystream.Write(receives)
+            binarystream.Write(otsid)
             binarystream.Write(game)
             binarystream.Write(blank4)
             binarystream.Write(blank4)
             binarystream.Write(blank4)
-            ' form is a UInteger, so it fills 4 bytes at offsets 8 to 11. Narrowing it would shift
+            ' pid is a UInteger, so it fills 4 bytes at offsets 8 to 11. Narrowing it would shift
             ' every later offset.
-            binarystream.Write(form)
+            binarystream.Write(pid)
             binarystream.Write(ribbon)
             binarystream.Write(pokeball)
             binarystream.Write(blank4)
@@ -518,20 +518,20 @@ Partial Public Class MysteryGift
             binarystream.Write(move2)
             binarystream.Write(move3)
             binarystream.Write(move4)
-            binarystream.Write(pokemon)
+            binarystream.Write(speciesid)
             binarystream.Write(blank4)
             binarystream.Write(language)
             ' The 11 units occupy offsets 30 to 51.
             l = 0
             While l < 11
-                binarystream.Write(parray(l))
+                binarystream.Write(nickunits(l))
                 l = l + 1
             End While
-            ' Offsets 52 to 55 hold nature, gender, allowedgames and measuredtype.
+            ' Offsets 52 to 55 hold nature, gender, abilitytype and pidtype.
             binarystream.Write(nature)
             binarystream.Write(gender)
-            binarystream.Write(allowedgames)
-            binarystream.Write(measuredtype)
+            binarystream.Write(abilitytype)
+            binarystream.Write(pidtype)
             ' Both branches write 4 bytes at offsets 56 to 59. CheckBox11 selects which 16-bit
             ' slot holds placemet: 56 when checked, 58 when not. The other slot is zero.
             If CheckBox11.Checked = True Then
@@ -562,29 +562,29 @@ Partial Public Class MysteryGift
             binarystream.Write(blank4)
             l = 0
             While l < 8
-                binarystream.Write(movexarray(l))
+                binarystream.Write(otunits(l))
                 l = l + 1
             End While
-            ' Offset 90 is forme, 91 is metlevel again, and 92 is the CheckBox10 flag.
-            binarystream.Write(forme)
+            ' Offset 90 is otgender, 91 is metlevel again, and 92 is the CheckBox10 flag.
+            binarystream.Write(otgender)
             binarystream.Write(metlevel)
-            binarystream.Write(blank2)
+            binarystream.Write(isegg)
             binarystream.Write(blank4)
             binarystream.Write(blank4)
             binarystream.Write(blank4)
             l = 0
             While l < 37
-                binarystream.Write(modest(l))
+                binarystream.Write(titleunits(l))
                 l = l + 1
             End While
             binarystream.Write(blank4)
             binarystream.Write(blank4)
-            ' Offset 172 is ikzr, 173 is level, 174 is blank1 and 176 is ioti. cardfrom, cardtype
+            ' Offset 172 is month, 173 is day, 174 is year and 176 is cardid. cardfrom, cardtype
             ' and category follow at 178 to 180.
-            binarystream.Write(ikzr)
-            binarystream.Write(level)
-            binarystream.Write(blank1)
-            binarystream.Write(ioti)
+            binarystream.Write(month)
+            binarystream.Write(day)
+            binarystream.Write(year)
+            binarystream.Write(cardid)
             binarystream.Write(cardfrom)
             binarystream.Write(cardtype)
             binarystream.Write(category)
