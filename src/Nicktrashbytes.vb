@@ -2,17 +2,15 @@ Public Class Nicktrashbytes
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim nickname As String = TextBox1.Text & "\FFFF"
-        Dim currentnick As String = TextBox2.Text
-        Dim enternickasarrary() As String = TextBox3.Text.Split("\")
+        Dim enteredunits() As String = TextBox3.Text.Split("\")
         Dim counter, nick_count, current_nick As Integer
-        Dim gen5gen4 As String = (Form1.ComboBox12.Text.Length)
-        Dim bo5bo4 As String = (Form1.ComboBox12.Text)
-        Dim result = ""
+        Dim specieslength As String = Form1.ComboBox12.Text.Length
+        Dim speciesname As String = Form1.ComboBox12.Text
         '# Remove trash bytes in Nickname
         counter = TextBox1.Text.Length + 1
         nick_count = TextBox2.Text.Length + 1
         '# While counter is less than 11 add line
-        If counter >= nick_count And (counter >= gen5gen4 Or Form1.gen = 5) Then
+        If counter >= nick_count And (counter >= specieslength Or Form1.gen = 5) Then
             ' Ten character slots plus the FFFF terminator in slot 11, matching MaxLength 10. With
             ' a 7-letter ComboBox12 text, "Sparkyy" gives Sparkyy\FFFF\0000\0000\FFFF.
             While counter < 11
@@ -21,9 +19,9 @@ Public Class Nicktrashbytes
                     nickname &= "\FFFF"
                 Else
                     counter -= 1
-                    If counter < gen5gen4 And Form1.gen = 5 Then
-                        nickname &= "\" & Hex(AscW(bo5bo4.Substring(counter, 1)))
-                    ElseIf counter = gen5gen4 And Form1.gen = 5 Then
+                    If counter < specieslength And Form1.gen = 5 Then
+                        nickname &= "\" & Hex(AscW(speciesname.Substring(counter, 1)))
+                    ElseIf counter = specieslength And Form1.gen = 5 Then
                         nickname &= "\FFFF"
                     Else
                         nickname &= "\0000"
@@ -32,18 +30,17 @@ Public Class Nicktrashbytes
                 End If
             End While
 
-            result = nickname
-            Dim new_nickname_array() As String = result.Split("\")
+            Dim new_nickname_array() As String = nickname.Split("\")
             ' Runs only when TextBox3's name is shorter than the generated one; otherwise TextBox3
             ' stays unchanged.
-            If enternickasarrary(0).Length < new_nickname_array(0).Length Then
+            If enteredunits(0).Length < new_nickname_array(0).Length Then
 
-                Dim nick_counter, trash_counter, trash, current As Integer
+                Dim nick_counter, trash_counter, current As Integer
                 current = new_nickname_array(0).Length + 1
-                nick_counter = enternickasarrary.Length - 1
+                nick_counter = enteredunits.Length - 1
                 trash_counter = 10 - new_nickname_array.Length
-                current_nick = enternickasarrary(0).Length + 1
-                Dim nickname_generator As String = enternickasarrary(0) & "\FFFF"
+                current_nick = enteredunits(0).Length + 1
+                Dim nickname_generator As String = enteredunits(0) & "\FFFF"
                 ' Slot n holds character n-1, so the short name's FFFF is followed by the longer
                 ' name's leftover characters. Hex adds no leading zeros: "k" gives 6B.
                 While current_nick < current
@@ -60,7 +57,7 @@ Public Class Nicktrashbytes
                     current_nick += 1
                     If current_nick <> 11 Then
                         If trash_counter < nick_counter Then
-                            nickname_generator = nickname_generator & "\" & enternickasarrary(trash_counter)
+                            nickname_generator = nickname_generator & "\" & enteredunits(trash_counter)
                             trash_counter += 1
                         Else
                             nickname_generator &= "\0000"
