@@ -45,7 +45,7 @@ Module Ribbons
     ''' but the checkbox order does.
     ''' </summary>
     Public Function ribbonsinnoh1load(ribbon1 As String)
-        Dim ribbon, ribbon3, ribbon4, ribbon5, ribbon6, ribbon7, ribbon8, ribbon9, ribbon10, ribbon11, ribbon24, ribbon25, ribbon26, ribbon27, ribbon28, ribbon29, ribbon30, ribbon31, ribbon32, ribbon33, ribbon34 As Byte
+        Dim ribbon, ribbon3, ribbon4, ribbon5, ribbon6, ribbon7, ribbon8, ribbon9, ribbon10, ribbon11, ribbon24, ribbon25, ribbon26, ribbon27, ribbon28, ribbon29 As Byte
 
         ribbon = CByte((ribbon1 >> 0) And 1)
         ribbon3 = CByte((ribbon1 >> 1) And 1)
@@ -111,7 +111,7 @@ Module Ribbons
     ''' saving it gives back its lower 16 bits.
     ''' </summary>
     Public Function ribbonsinnoh1save()
-        Dim ribbon, ribbon3, ribbon4, ribbon5, ribbon6, ribbon7, ribbon8, ribbon9, ribbon10, ribbon11, ribbon24, ribbon25, ribbon26, ribbon27, ribbon28, ribbon29, ribbon30, ribbon31, ribbon32, ribbon33, ribbon34 As Integer
+        Dim ribbon, ribbon3, ribbon4, ribbon5, ribbon6, ribbon7, ribbon8, ribbon9, ribbon10, ribbon11, ribbon24, ribbon25, ribbon26, ribbon27, ribbon28, ribbon29 As Integer
 
         ribbon = ((CInt(Form1.CheckBox20.Checked)) And 1)
         ribbon3 = ((CInt(Form1.CheckBox21.Checked)) And 1) << 1
