@@ -872,7 +872,7 @@ Module Decryptpkm
         Dim Pokemon_extendedbattledata(42) As UInt16
         ' The length is captured while the stream is open, because it is tested after the Dispose
         ' below.
-        Dim eddate As Integer = pokemonfilestream.Length
+        Dim filelength As Integer = pokemonfilestream.Length
 
         ' Battle data is read only when the file is exactly 220 bytes; otherwise the array stays
         ' all zero and is never written.
@@ -1034,7 +1034,7 @@ Module Decryptpkm
         i = 0
 
         ' Without battle data the output is 136 bytes.
-        If (eddate <> 220) Then
+        If (filelength <> 220) Then
             newFilestream.Dispose()
             newBinaryWriter.Dispose()
 
@@ -1253,7 +1253,7 @@ Module Decryptpkm
         Dim Pokemon_extendedbattledata(42) As UInt16
         ' The length is captured before the stream is disposed, because it is tested after the
         ' file is reopened.
-        Dim eddate As Integer = pokemonfilestream.Length
+        Dim filelength As Integer = pokemonfilestream.Length
 
         If (pokemonfilestream.Length = 220) Then
             While (i < 42)
@@ -1410,7 +1410,7 @@ Module Decryptpkm
 
         i = 0
 
-        If (eddate <> 220) Then
+        If (filelength <> 220) Then
             newFilestream.Dispose()
             newBinaryWriter.Dispose()
 
