@@ -19,7 +19,7 @@ Public Class Form1
             If Not ComboBox3.Items.Contains(item) Then ComboBox3.Items.Add(item)
         Next
         For i = 0 To 559
-            ComboBox5.Items.Add(moveid.b(i))
+            ComboBox5.Items.Add(moveid.movefromid(i))
         Next
         For Each moves In {ComboBox6, ComboBox7, ComboBox8}
             moves.Items.AddRange(ComboBox5.Items.Cast(Of Object).ToArray())

@@ -140,10 +140,10 @@ Module Loadpkm
                 hexbyte2A = br.ReadUInt16
                 hexbyte2C = br.ReadUInt16
                 hexbyte2E = br.ReadUInt16
-                Form1.ComboBox5.SelectedItem = moveid.b(CInt(hexbyte28))
-                Form1.ComboBox6.SelectedItem = moveid.b(CInt(hexbyte2A))
-                Form1.ComboBox7.SelectedItem = moveid.b(CInt(hexbyte2C))
-                Form1.ComboBox8.SelectedItem = moveid.b(CInt(hexbyte2E))
+                Form1.ComboBox5.SelectedItem = moveid.movefromid(CInt(hexbyte28))
+                Form1.ComboBox6.SelectedItem = moveid.movefromid(CInt(hexbyte2A))
+                Form1.ComboBox7.SelectedItem = moveid.movefromid(CInt(hexbyte2C))
+                Form1.ComboBox8.SelectedItem = moveid.movefromid(CInt(hexbyte2E))
                 ' Eight single bytes at 0x30–0x37 go to TextBox34 through TextBox35.
                 hexbyte30up = br.ReadByte.ToString
                 Form1.TextBox34.Text = hexbyte30up

@@ -212,10 +212,10 @@ Partial Public Class MysteryGift
             Dim move3 As String = infoRd.ReadUInt16()
             Dim move4 As String = infoRd.ReadUInt16()
 
-            ComboBox11.SelectedItem = moveid.b(move1)
-            ComboBox6.SelectedItem = moveid.b(move2)
-            ComboBox7.SelectedItem = moveid.b(move3)
-            ComboBox8.SelectedItem = moveid.b(move4)
+            ComboBox11.SelectedItem = moveid.movefromid(move1)
+            ComboBox6.SelectedItem = moveid.movefromid(move2)
+            ComboBox7.SelectedItem = moveid.movefromid(move3)
+            ComboBox8.SelectedItem = moveid.movefromid(move4)
             ' The checkbox is checked only when all four move IDs resolve to "None".
             If (ComboBox11.SelectedItem = "None" And ComboBox6.SelectedItem = "None" And ComboBox7.SelectedItem = "None" And ComboBox8.SelectedItem = "None") Then
                 CheckBox12.Checked = True

@@ -129,10 +129,10 @@ Public Class Pkmprivateupload
             move2 = dr.ReadUInt16
             move3 = dr.ReadUInt16
             move4 = dr.ReadUInt16
-            movename1 = moveid.b(move1)
-            movename2 = moveid.b(move2)
-            movename3 = moveid.b(move3)
-            movename4 = moveid.b(move4)
+            movename1 = moveid.movefromid(move1)
+            movename2 = moveid.movefromid(move2)
+            movename3 = moveid.movefromid(move3)
+            movename4 = moveid.movefromid(move4)
             PP1c = dr.ReadByte().ToString()
             PP2c = dr.ReadByte().ToString()
             PP3c = dr.ReadByte().ToString()

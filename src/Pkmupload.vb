@@ -212,10 +212,10 @@ Public Class Pkmupload
             move2 = readpkm.ReadUInt16
             move3 = readpkm.ReadUInt16
             move4 = readpkm.ReadUInt16
-            move1 = moveid.b(move1)
-            move2 = moveid.b(move2)
-            move3 = moveid.b(move3)
-            move4 = moveid.b(move4)
+            move1 = moveid.movefromid(move1)
+            move2 = moveid.movefromid(move2)
+            move3 = moveid.movefromid(move3)
+            move4 = moveid.movefromid(move4)
             move1pp = readpkm.ReadByte.ToString
             move2pp = readpkm.ReadByte.ToString
             move3pp = readpkm.ReadByte.ToString

@@ -1,17 +1,18 @@
 ''' <summary>
-''' Converts between the numeric move codes kept in saved data and their display names. b maps a
-''' code to a name and idmove maps a name back to a code. Both lists hold the same pairs in the same
+''' Converts between the numeric move codes kept in saved data and their display names. movefromid
+''' maps a code to a name and idmove maps a name back to a code. Both lists hold the same pairs in the same
 ''' order, codes 0 through 559 with no gaps, so any edit has to be made in both places or a name
-''' shown by b will not map back through idmove.
+''' shown by movefromid will not map back through idmove.
 ''' </summary>
 Module moveid
     ''' <summary>
     ''' Returns the display name for a move code, or an empty string for any code outside 0 to 559,
-    ''' negative codes included. Example: b(1) gives "Pound", b(559) gives "Fusion Bolt", b(560) and
-    ''' b(-1) give "". With no As clause the result is typed Object, which compiles only with Option
-    ''' Strict Off, and callers receive a String inside it.
+    ''' negative codes included. Example: movefromid(1) gives "Pound", movefromid(559) gives
+    ''' "Fusion Bolt", movefromid(560) and movefromid(-1) give "". With no As clause the result is
+    ''' typed Object, which compiles only with Option Strict Off, and callers receive a String inside
+    ''' it.
     ''' </summary>
-    Function b(ByVal move As Integer)
+    Function movefromid(ByVal move As Integer)
         ' Every unmatched code leaves this empty string in place, so "" is the only unknown
         ' marker. Code 0 is not unknown and has its own name.
         Dim moveName As String = ""
@@ -1725,15 +1726,15 @@ Module moveid
     ''' unknown name, an empty string, Nothing or an empty slot. Nothing compares equal to "" under
     ''' the = operator and so also gives 0. Matching is on the whole string, so extra spaces before
     ''' or after the name give 0. Case sensitivity follows the project's Option Compare setting:
-    ''' under Binary, the default, "pound" gives 0 while "Pound" gives 1. As in b, the result is
+    ''' under Binary, the default, "pound" gives 0 while "Pound" gives 1. As in movefromid, the result is
     ''' typed Object and holds a boxed UShort.
     ''' </summary>
     Function idmove(ByVal move As String)
         ' A UShort starts at 0, and that is the result whenever no If matches. All codes used
         ' here, 0 to 559, fit well inside its 0 to 65535 range.
         Dim moveId As UShort
-        ' Every If runs on every call, as in b. A name listed twice would end up with the later
-        ' code.
+        ' Every If runs on every call, as in movefromid. A name listed twice would end up with the
+        ' later code.
         If move = "None" Then
             ' The right-hand side is a String literal that is converted to UShort by an implicit
             ' narrowing conversion, which Option Strict Off allows. Each literal must stay a plain
@@ -1747,8 +1748,8 @@ Module moveid
         If move = "Karate Chop" Then
             moveId = "2"
         End If
-        ' The key must be spelled exactly as b returns it for code 3. If the two spellings differ,
-        ' a name shown by b is not found here and the slot comes back as 0.
+        ' The key must be spelled exactly as movefromid returns it for code 3. If the two spellings
+        ' differ, a name shown by movefromid is not found here and the slot comes back as 0.
         If move = "DoubleSlap" Then
             moveId = "3"
         End If
@@ -1824,8 +1825,8 @@ Module moveid
         If move = "Rolling Kick" Then
             moveId = "27"
         End If
-        ' The hyphen must match b exactly. The same applies to the other hyphenated names such as
-        ' "Double-Edge", "Mud-Slap", "Lock-On", "Will-O-Wisp", "U-turn", "X-Scissor", "Wake-Up
+        ' The hyphen must match movefromid exactly. The same applies to the other hyphenated names
+        ' such as "Double-Edge", "Mud-Slap", "Lock-On", "Will-O-Wisp", "U-turn", "X-Scissor", "Wake-Up
         ' Slap" and "V-Create".
         If move = "Sand-Attack" Then
             moveId = "28"
@@ -3429,13 +3430,14 @@ Module moveid
         If move = "Fusion Flare" Then
             moveId = "558"
         End If
-        ' 559 is the last code this list knows. A name added to b must also be added here with the
+        ' 559 is the last code this list knows. A name added to movefromid must also be added here with the
         ' same spelling, or saving it produces 0.
         If move = "Fusion Bolt" Then
             moveId = "559"
         End If
-        ' While the two lists stay in step, idmove(b(x)) gives back x for every x from 0 to 559.
-        ' For an unknown code the chain does not give the code back: b(600) gives "", and
+        ' While the two lists stay in step, idmove(movefromid(x)) gives back x for every x from 0 to
+        ' 559.
+        ' For an unknown code the chain does not give the code back: movefromid(600) gives "", and
         ' idmove("") gives 0, so an unrecognised code passed through both functions becomes an
         ' empty slot.
         Return moveId

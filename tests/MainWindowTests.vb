@@ -24,7 +24,7 @@ Public Class MainWindowTests
                    Assert.Equal("PIKA\FFFF\0000\0000\0000\0000\0000\0000", Form1.TextBox2.Text)
                    Assert.Equal("Static", Form1.ComboBox4.SelectedItem)
                    Assert.Equal("Valid", Form1.abilitychanged)
-                   Assert.Equal(moveid.b(85), Form1.ComboBox5.SelectedItem)
+                   Assert.Equal(moveid.movefromid(85), Form1.ComboBox5.SelectedItem)
                    Assert.Equal("31", Form1.TextBox44.Text)
                    Assert.Equal("26", Form1.TextBox40.Text)
                    Assert.True(Form1.RadioButton2.Checked)
