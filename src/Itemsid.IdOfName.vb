@@ -5,7 +5,7 @@ Partial Module Itemsid
     ''' 0, the same value as "None". No return type is declared, so callers receive an Object
     ''' holding an Integer.
     ''' </summary>
-    Public Function itemidcard2(ByVal item2 As String)
+    Public Function iditemcard(ByVal item2 As String)
         ' An Integer starts at 0, and that default is what makes every unmatched name come back as
         ' 0.
         Dim itemid2 As Integer

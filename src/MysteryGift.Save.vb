@@ -212,7 +212,7 @@ Partial Public Class MysteryGift
             End Select
 
 
-            itemid = Itemsid.itemidcard2(ComboBox3.SelectedItem)
+            itemid = Itemsid.iditemcard(ComboBox3.SelectedItem)
 
             move1 = moveid.idmove(ComboBox11.SelectedItem)
             move2 = moveid.idmove(ComboBox6.SelectedItem)
