@@ -13,7 +13,7 @@ Partial Module Speciesupdate
         ' Math.Floor, which is converted to Integer on assignment. The value is already whole, so
         ' nothing is rounded, but a result above 2,147,483,647 throws OverflowException. For
         ' example, level 1300 in Medium Fast gives 2,197,000,000.
-        Dim tx As Integer
+        Dim exp As Integer
         ' Nothing limits level. Zero, negative numbers and values above 100 all go straight into
         ' the formulas, and the clamp to 0 at the end is the only range handling.
         Dim level As Integer
@@ -32,7 +32,7 @@ Partial Module Speciesupdate
             level = 1
         End If
         ' Name of the growth group. It stays "" when nothing is selected or when the selected text
-        ' is not in the table below. "" matches no formula block, so tx keeps its starting 0 and
+        ' is not in the table below. "" matches no formula block, so exp keeps its starting 0 and
         ' the function returns 0 without any error.
         Dim spt As String = ""
 
@@ -2004,7 +2004,7 @@ Partial Module Speciesupdate
             ' Computes 5L³/4. Level 5 gives 625/4 = 156.25, floored to 156, and level 100 gives
             ' 1,250,000. A negative level gives a negative result, which the clamp at the end
             ' raises to 0.
-            tx = Math.Floor((5 * (level ^ 3)) / 4)
+            exp = Math.Floor((5 * (level ^ 3)) / 4)
         End If
         If spt = "Medium Slow" Then
             ' Computes 6L³/5 − 15L² + 100L − 140. This is the only group that goes negative at low
@@ -2012,18 +2012,18 @@ Partial Module Speciesupdate
             ' toward negative infinity to −54 before the clamp sets it to 0. Level 0 gives −140,
             ' which is also clamped. Level 2 gives 9.6 − 60 + 200 − 140 = 9.6, floored to 9. Level
             ' 100 gives 1,200,000 − 150,000 + 10,000 − 140 = 1,059,860.
-            tx = Math.Floor(((6 * (level ^ 3)) / 5) - (15 * (level ^ 2)) + (100 * level) - 140)
+            exp = Math.Floor(((6 * (level ^ 3)) / 5) - (15 * (level ^ 2)) + (100 * level) - 140)
         End If
         If spt = "Medium Fast" Then
             ' Computes L³ exactly, so level 100 gives 1,000,000. Math.Floor changes no value here
             ' and only passes the Double through. A negative level gives a negative cube, which is
             ' clamped to 0.
-            tx = Math.Floor(level ^ 3)
+            exp = Math.Floor(level ^ 3)
         End If
         If spt = "Fast" Then
             ' Computes 4L³/5. Level 1 gives 0.8, floored to 0. Level 10 gives 800 and level 100
             ' gives 800,000.
-            tx = Math.Floor(4 * (level ^ 3) / 5)
+            exp = Math.Floor(4 * (level ^ 3) / 5)
         End If
         If spt = "Fluctuating" Then
             ' Fluctuating uses three bands: below 15, 15 to 35, and 36 and up. Level 15 takes the
@@ -2032,17 +2032,17 @@ Partial Module Speciesupdate
                 ' (level + 1) \ 3 is whole-number division, as the growth formula floors it. Level
                 ' 10 gives 11 \ 3 + 24 = 27, then /50 = 0.54, then × 1000 = 540. Level 1 gives
                 ' 24/50 = 0.48, floored to 0.
-                tx = Math.Floor((level ^ 3) * ((((level + 1) \ 3) + 24) / 50))
+                exp = Math.Floor((level ^ 3) * ((((level + 1) \ 3) + 24) / 50))
             ElseIf level < 36 Then
                 ' Level 15 gives 3375 × 29/50 = 1957.5, floored to 1957. Level 20 gives 8000 ×
                 ' 34/50 = 5440.
-                tx = Math.Floor((level ^ 3) * ((level + 14) / 50))
+                exp = Math.Floor((level ^ 3) * ((level + 14) / 50))
             Else
                 ' Half the level is floored, so level 37 counts as 18. Level 36 gives 46,656 × 50/50 =
                 ' 46,656. Level 100 gives 1,000,000 × 82/50 = 1,640,000. Above 100 the results keep
                 ' rising, and near level 1000 they reach the Integer overflow described at the
-                ' declaration of tx.
-                tx = Math.Floor((level ^ 3) * ((level \ 2 + 32) / 50))
+                ' declaration of exp.
+                exp = Math.Floor((level ^ 3) * ((level \ 2 + 32) / 50))
             End If
         End If
         If spt = "Erratic" Then
@@ -2053,33 +2053,33 @@ Partial Module Speciesupdate
                 ' gives 1000 × 90/50 = 1800. Level 49 gives 117,649 × 51/50 = 120,001.98, floored
                 ' to 120,001. For a negative level the cube is negative and the factor positive,
                 ' so the product is clamped to 0.
-                tx = Math.Floor((level ^ 3) * (100 - level) / 50)
+                exp = Math.Floor((level ^ 3) * (100 - level) / 50)
             ElseIf level < 68 Then
                 ' Computes L³(150 − L)/100. Level 50 gives 125,000 × 100/100 = 125,000. Level 67
                 ' gives 300,763 × 83/100 = 249,633.29, floored to 249,633.
-                tx = Math.Floor(((level ^ 3) * (150 - level)) / 100)
+                exp = Math.Floor(((level ^ 3) * (150 - level)) / 100)
             ElseIf level < 98 Then
                 ' (1911 − 10L) \ 3 is whole-number division, as the growth formula floors it. Level
                 ' 70 gives 1211 \ 3 = 403, then 343,000 × 403 = 138,229,000, then /500 =
                 ' 276,458.
-                tx = Math.Floor(((level ^ 3) * ((1911 - (10 * level)) \ 3)) / 500)
+                exp = Math.Floor(((level ^ 3) * ((1911 - (10 * level)) \ 3)) / 500)
             Else
                 ' Covers level 98 and up. Level 98 gives 941,192 × 62/100 = 583,539.04, floored to
                 ' 583,539. Level 100 gives 1,000,000 × 60/100 = 600,000. The factor reaches 0 at
                 ' level 160, and above that the result is negative and clamped to 0.
-                tx = Math.Floor(((level ^ 3) * (160 - level)) / 100)
+                exp = Math.Floor(((level ^ 3) * (160 - level)) / 100)
             End If
         End If
         ' Negative results come from Medium Slow at levels 1 and 0, from negative levels in most
         ' groups, and from Erratic above level 160. This clamp turns all of them into 0, so no
         ' negative value is ever returned.
-        If tx < 0 Then
-            tx = 0
+        If exp < 0 Then
+            exp = 0
         End If
 
         ' A returned 0 can mean an unlisted or unselected species, a low level, or a clamped
         ' negative result. The caller cannot tell these cases apart from the value alone.
-        Return tx
+        Return exp
 
     End Function
 
