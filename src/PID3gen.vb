@@ -31,17 +31,17 @@ Public Class PID3gen
             Dim i As Integer = 0
             Dim pid As String
             Dim nature As String = ComboBox10.SelectedItem
-            Dim gender2 As String = ComboBox2.SelectedItem
-            Dim last0 As Integer = TextBox44.Text
-            Dim last1 As Integer = TextBox43.Text
-            Dim last2 As Integer = TextBox42.Text
-            Dim last3 As Integer = TextBox39.Text
-            Dim last4 As Integer = TextBox41.Text
-            Dim last5 As Integer = TextBox40.Text
+            Dim ability As String = ComboBox2.SelectedItem
+            Dim hpiv As Integer = TextBox44.Text
+            Dim atkiv As Integer = TextBox43.Text
+            Dim defiv As Integer = TextBox42.Text
+            Dim spdiv As Integer = TextBox39.Text
+            Dim spatkiv As Integer = TextBox41.Text
+            Dim spdefiv As Integer = TextBox40.Text
             Dim pokename As String = Form1.ComboBox14.SelectedItem
             Dim shiny As Boolean = Form1.CheckBox7.Checked
-            Dim secretID As Integer = TextBox3.Text
-            Dim shinyid As Integer = TextBox2.Text
+            Dim trainerid As Integer = TextBox3.Text
+            Dim secretid As Integer = TextBox2.Text
             Dim gender As String
             Dim ratio As String
             If RadioButton1.Checked = True Then
@@ -88,71 +88,71 @@ Public Class PID3gen
             If RadioButton3.Checked = True Then
                 gender = "Genderless"
             End If
-            If gender2 = "DW" Then
-                gender2 = rand.Next(0, 2)
-                Me.Invoke(Sub() ComboBox2.SelectedItem = gender2)
+            If ability = "DW" Then
+                ability = rand.Next(0, 2)
+                Me.Invoke(Sub() ComboBox2.SelectedItem = ability)
             ElseIf pokename = "Shaymin Land Form" Or pokename = "Shaymin Sky Form" Or pokename = "Giratina Altered Form" Or pokename = "Giratina Origin Form" Then
 
-                gender2 = rand.Next(0, 2)
+                ability = rand.Next(0, 2)
             End If
-            gender2 = gender2 Mod 2
+            ability = ability Mod 2
 
             Dim genderr As String
-            genderr = gender2
+            genderr = ability
             Dim stringer As String
             stringer = ""
-            Dim pp As String
+            Dim naturecode As String
             Select Case nature
                 Case Is = "Hardy"
-                    pp = 0
+                    naturecode = 0
                 Case Is = "Lonely"
-                    pp = 1
+                    naturecode = 1
                 Case Is = "Brave"
-                    pp = 2
+                    naturecode = 2
                 Case Is = "Adamant"
-                    pp = 3
+                    naturecode = 3
                 Case Is = "Naughty"
-                    pp = 4
+                    naturecode = 4
                 Case Is = "Bold"
-                    pp = 5
+                    naturecode = 5
                 Case Is = "Docile"
-                    pp = 6
+                    naturecode = 6
                 Case Is = "Relaxed"
-                    pp = 7
+                    naturecode = 7
                 Case Is = "Impish"
-                    pp = 8
+                    naturecode = 8
                 Case Is = "Lax"
-                    pp = 9
+                    naturecode = 9
                 Case Is = "Timid"
-                    pp = 10
+                    naturecode = 10
                 Case Is = "Hasty"
-                    pp = 11
+                    naturecode = 11
                 Case Is = "Serious"
-                    pp = 12
+                    naturecode = 12
                 Case Is = "Jolly"
-                    pp = 13
+                    naturecode = 13
                 Case Is = "Naive"
-                    pp = 14
+                    naturecode = 14
                 Case Is = "Modest"
-                    pp = 15
+                    naturecode = 15
                 Case Is = "Mild"
-                    pp = 16
+                    naturecode = 16
                 Case Is = "Quiet"
-                    pp = 17
+                    naturecode = 17
                 Case Is = "Bashful"
-                    pp = 18
+                    naturecode = 18
                 Case Is = "Rash"
-                    pp = 19
+                    naturecode = 19
                 Case Is = "Calm"
-                    pp = 20
+                    naturecode = 20
                 Case Is = "Gentle"
-                    pp = 21
+                    naturecode = 21
                 Case Is = "Sassy"
-                    pp = 22
+                    naturecode = 22
                 Case Is = "Careful"
-                    pp = 23
+                    naturecode = 23
                 Case Is = "Quirky"
-                    pp = 24
+                    naturecode = 24
             End Select
             If gender = "Male" Then
                 Me.Invoke(Sub() Form1.RadioButton1.Checked = True)
@@ -163,68 +163,68 @@ Public Class PID3gen
             If gender = "Unknown" Or gender = "Genderless" Then
                 Me.Invoke(Sub() Form1.RadioButton3.Checked = True)
             End If
-            Dim question As Boolean
-            Dim gender3 As Boolean
-            Dim nature1 As Boolean
+            Dim gendermatches As Boolean
+            Dim abilitymatches As Boolean
+            Dim naturematches As Boolean
             Dim jj As Integer = 0
             Dim num1 As Integer = 0
-            Dim newbниз0 As Object
-            Dim newbверх0 As Object
-            newbверх0 = last3 + (last4 * 32) + (last5 * 32 * 32)
-            newbниз0 = last0 + (last1 * 32) + (last2 * 32 * 32)
+            Dim lowerivs As Object
+            Dim upperivs As Object
+            upperivs = spdiv + (spatkiv * 32) + (spdefiv * 32 * 32)
+            lowerivs = hpiv + (atkiv * 32) + (defiv * 32 * 32)
             Do Until jj > 131071
-                num = newbверх0 * 65536 + ((jj) Mod 65536)
+                num = upperivs * 65536 + ((jj) Mod 65536)
                 If jj >= 65536 Then
                     num += 2147483648L
                 End If
 
                 srand(num)
                 Dim upper As UInteger = prand()
-                If upper Mod 32768 = newbниз0 Then
+                If upper Mod 32768 = lowerivs Then
                     Dim rand1 As String = prand()
                     Dim rand2 As String = prand()
                     pid = rand1 * 65536 + rand2
                     If gender = "Male" Then
                         If pid Mod 256 > ratio Then
-                            question = True
+                            gendermatches = True
                         Else
-                            question = False
+                            gendermatches = False
                         End If
                     ElseIf gender = "Female" Then
                         If pid Mod 256 <= ratio Then
-                            question = True
+                            gendermatches = True
                         Else
-                            question = False
+                            gendermatches = False
                         End If
                     Else
-                        question = True
+                        gendermatches = True
                     End If
 
-                    If gender2 = pid Mod 2 Then
-                        gender3 = True
+                    If ability = pid Mod 2 Then
+                        abilitymatches = True
                     Else
-                        gender3 = False
+                        abilitymatches = False
                     End If
-                    If pid Mod 25 = pp Then
-                        nature1 = True
+                    If pid Mod 25 = naturecode Then
+                        naturematches = True
                     Else
-                        nature1 = False
+                        naturematches = False
                     End If
 
-                    If nature1 = True And question = True And gender3 = True Then
+                    If naturematches = True And gendermatches = True And abilitymatches = True Then
                         Me.Invoke(Sub() ListView1.Items.Add(pid))
-                        Dim a As Integer 'xoring inputs
-                        a = secretID Xor shinyid
-                        Dim b1 As Long
-                        b1 = CLng(rand2) Xor CLng(rand1)
-                        If CLng(b1 Xor a) < 8 Then
-                            sidall(num1) = shinyid
+                        Dim idxor As Integer 'xoring inputs
+                        idxor = trainerid Xor secretid
+                        Dim pidxor As Long
+                        pidxor = CLng(rand2) Xor CLng(rand1)
+                        If CLng(pidxor Xor idxor) < 8 Then
+                            sidall(num1) = secretid
                         Else
                             i = 0
                             Do Until i >= 65535
-                                a = secretID Xor i
-                                b1 = CLng(rand2) Xor CLng(rand1)
-                                If CLng(b1 Xor a) < 8 Then
+                                idxor = trainerid Xor i
+                                pidxor = CLng(rand2) Xor CLng(rand1)
+                                If CLng(pidxor Xor idxor) < 8 Then
                                     sidall(num1) = i
                                     i = 65535
                                 End If
@@ -250,17 +250,17 @@ Public Class PID3gen
             Dim i As Integer = 0
             Dim pid As String
             Dim nature As String = ComboBox10.SelectedItem
-            Dim gender2 As String = ComboBox2.SelectedItem
-            Dim last0 As Integer = TextBox44.Text
-            Dim last1 As Integer = TextBox43.Text
-            Dim last2 As Integer = TextBox42.Text
-            Dim last3 As Integer = TextBox39.Text
-            Dim last4 As Integer = TextBox41.Text
-            Dim last5 As Integer = TextBox40.Text
+            Dim ability As String = ComboBox2.SelectedItem
+            Dim hpiv As Integer = TextBox44.Text
+            Dim atkiv As Integer = TextBox43.Text
+            Dim defiv As Integer = TextBox42.Text
+            Dim spdiv As Integer = TextBox39.Text
+            Dim spatkiv As Integer = TextBox41.Text
+            Dim spdefiv As Integer = TextBox40.Text
             Dim pokename As String = Form1.ComboBox14.SelectedItem
             Dim shiny As Boolean = Form1.CheckBox7.Checked
-            Dim secretID As Integer = TextBox3.Text
-            Dim shinyid As Integer = TextBox2.Text
+            Dim trainerid As Integer = TextBox3.Text
+            Dim secretid As Integer = TextBox2.Text
             Dim gender As String
             Dim ratio As String
             If RadioButton1.Checked = True Then
@@ -307,71 +307,71 @@ Public Class PID3gen
             If RadioButton3.Checked = True Then
                 gender = "Genderless"
             End If
-            If gender2 = "DW" Then
-                gender2 = rand.Next(0, 2)
-                Me.Invoke(Sub() ComboBox2.SelectedItem = gender2)
+            If ability = "DW" Then
+                ability = rand.Next(0, 2)
+                Me.Invoke(Sub() ComboBox2.SelectedItem = ability)
             ElseIf pokename = "Shaymin Land Form" Or pokename = "Shaymin Sky Form" Or pokename = "Giratina Altered Form" Or pokename = "Giratina Origin Form" Then
 
-                gender2 = rand.Next(0, 2)
+                ability = rand.Next(0, 2)
             End If
-            gender2 = gender2 Mod 2
+            ability = ability Mod 2
 
             Dim genderr As String
-            genderr = gender2
+            genderr = ability
             Dim stringer As String
             stringer = ""
-            Dim pp As String
+            Dim naturecode As String
             Select Case nature
                 Case Is = "Hardy"
-                    pp = 0
+                    naturecode = 0
                 Case Is = "Lonely"
-                    pp = 1
+                    naturecode = 1
                 Case Is = "Brave"
-                    pp = 2
+                    naturecode = 2
                 Case Is = "Adamant"
-                    pp = 3
+                    naturecode = 3
                 Case Is = "Naughty"
-                    pp = 4
+                    naturecode = 4
                 Case Is = "Bold"
-                    pp = 5
+                    naturecode = 5
                 Case Is = "Docile"
-                    pp = 6
+                    naturecode = 6
                 Case Is = "Relaxed"
-                    pp = 7
+                    naturecode = 7
                 Case Is = "Impish"
-                    pp = 8
+                    naturecode = 8
                 Case Is = "Lax"
-                    pp = 9
+                    naturecode = 9
                 Case Is = "Timid"
-                    pp = 10
+                    naturecode = 10
                 Case Is = "Hasty"
-                    pp = 11
+                    naturecode = 11
                 Case Is = "Serious"
-                    pp = 12
+                    naturecode = 12
                 Case Is = "Jolly"
-                    pp = 13
+                    naturecode = 13
                 Case Is = "Naive"
-                    pp = 14
+                    naturecode = 14
                 Case Is = "Modest"
-                    pp = 15
+                    naturecode = 15
                 Case Is = "Mild"
-                    pp = 16
+                    naturecode = 16
                 Case Is = "Quiet"
-                    pp = 17
+                    naturecode = 17
                 Case Is = "Bashful"
-                    pp = 18
+                    naturecode = 18
                 Case Is = "Rash"
-                    pp = 19
+                    naturecode = 19
                 Case Is = "Calm"
-                    pp = 20
+                    naturecode = 20
                 Case Is = "Gentle"
-                    pp = 21
+                    naturecode = 21
                 Case Is = "Sassy"
-                    pp = 22
+                    naturecode = 22
                 Case Is = "Careful"
-                    pp = 23
+                    naturecode = 23
                 Case Is = "Quirky"
-                    pp = 24
+                    naturecode = 24
             End Select
             If gender = "Male" Then
                 Me.Invoke(Sub() Form1.RadioButton1.Checked = True)
@@ -382,69 +382,69 @@ Public Class PID3gen
             If gender = "Unknown" Or gender = "Genderless" Then
                 Me.Invoke(Sub() Form1.RadioButton3.Checked = True)
             End If
-            Dim question As Boolean
-            Dim gender3 As Boolean
-            Dim nature1 As Boolean
+            Dim gendermatches As Boolean
+            Dim abilitymatches As Boolean
+            Dim naturematches As Boolean
             Dim jj As Integer = 0
             Dim num1 As Integer = 0
-            Dim newbниз0 As Object
-            Dim newbверх0 As Object
-            newbверх0 = last3 + (last4 * 32) + (last5 * 32 * 32)
-            newbниз0 = last0 + (last1 * 32) + (last2 * 32 * 32)
+            Dim lowerivs As Object
+            Dim upperivs As Object
+            upperivs = spdiv + (spatkiv * 32) + (spdefiv * 32 * 32)
+            lowerivs = hpiv + (atkiv * 32) + (defiv * 32 * 32)
             Do Until jj > 131071
-                num = newbверх0 * 65536 + ((jj) Mod 65536)
+                num = upperivs * 65536 + ((jj) Mod 65536)
                 If jj >= 65536 Then
                     num += 2147483648L
                 End If
 
                 srand(num)
                 Dim upper As UInteger = prand()
-                If upper Mod 32768 = newbниз0 Then
+                If upper Mod 32768 = lowerivs Then
                     prand()
                     Dim rand1 As String = prand()
                     Dim rand2 As String = prand()
                     pid = rand1 * 65536 + rand2
                     If gender = "Male" Then
                         If pid Mod 256 > ratio Then
-                            question = True
+                            gendermatches = True
                         Else
-                            question = False
+                            gendermatches = False
                         End If
                     ElseIf gender = "Female" Then
                         If pid Mod 256 <= ratio Then
-                            question = True
+                            gendermatches = True
                         Else
-                            question = False
+                            gendermatches = False
                         End If
                     Else
-                        question = True
+                        gendermatches = True
                     End If
 
-                    If gender2 = pid Mod 2 Then
-                        gender3 = True
+                    If ability = pid Mod 2 Then
+                        abilitymatches = True
                     Else
-                        gender3 = False
+                        abilitymatches = False
                     End If
-                    If pid Mod 25 = pp Then
-                        nature1 = True
+                    If pid Mod 25 = naturecode Then
+                        naturematches = True
                     Else
-                        nature1 = False
+                        naturematches = False
                     End If
 
-                    If nature1 = True And question = True And gender3 = True Then
+                    If naturematches = True And gendermatches = True And abilitymatches = True Then
                         Me.Invoke(Sub() ListView1.Items.Add(pid))
-                        Dim a As Integer 'xoring inputs
-                        a = secretID Xor shinyid
-                        Dim b1 As Long
-                        b1 = CLng(rand2) Xor CLng(rand1)
-                        If CLng(b1 Xor a) < 8 Then
-                            sidall(num1) = shinyid
+                        Dim idxor As Integer 'xoring inputs
+                        idxor = trainerid Xor secretid
+                        Dim pidxor As Long
+                        pidxor = CLng(rand2) Xor CLng(rand1)
+                        If CLng(pidxor Xor idxor) < 8 Then
+                            sidall(num1) = secretid
                         Else
                             i = 0
                             Do Until i >= 65535
-                                a = secretID Xor i
-                                b1 = CLng(rand2) Xor CLng(rand1)
-                                If CLng(b1 Xor a) < 8 Then
+                                idxor = trainerid Xor i
+                                pidxor = CLng(rand2) Xor CLng(rand1)
+                                If CLng(pidxor Xor idxor) < 8 Then
                                     sidall(num1) = i
                                     i = 65535
                                 End If
@@ -471,17 +471,17 @@ Public Class PID3gen
             Dim i As Integer = 0
             Dim pid As String
             Dim nature As String = ComboBox10.SelectedItem
-            Dim gender2 As String = ComboBox2.SelectedItem
-            Dim last0 As Integer = TextBox44.Text
-            Dim last1 As Integer = TextBox43.Text
-            Dim last2 As Integer = TextBox42.Text
-            Dim last3 As Integer = TextBox39.Text
-            Dim last4 As Integer = TextBox41.Text
-            Dim last5 As Integer = TextBox40.Text
+            Dim ability As String = ComboBox2.SelectedItem
+            Dim hpiv As Integer = TextBox44.Text
+            Dim atkiv As Integer = TextBox43.Text
+            Dim defiv As Integer = TextBox42.Text
+            Dim spdiv As Integer = TextBox39.Text
+            Dim spatkiv As Integer = TextBox41.Text
+            Dim spdefiv As Integer = TextBox40.Text
             Dim pokename As String = Form1.ComboBox14.SelectedItem
             Dim shiny As Boolean = Form1.CheckBox7.Checked
-            Dim secretID As Integer = TextBox3.Text
-            Dim shinyid As Integer = TextBox2.Text
+            Dim trainerid As Integer = TextBox3.Text
+            Dim secretid As Integer = TextBox2.Text
             Dim gender As String
             Dim ratio As String
             If RadioButton1.Checked = True Then
@@ -528,71 +528,71 @@ Public Class PID3gen
             If RadioButton3.Checked = True Then
                 gender = "Genderless"
             End If
-            If gender2 = "DW" Then
-                gender2 = rand.Next(0, 2)
-                Me.Invoke(Sub() ComboBox2.SelectedItem = gender2)
+            If ability = "DW" Then
+                ability = rand.Next(0, 2)
+                Me.Invoke(Sub() ComboBox2.SelectedItem = ability)
             ElseIf pokename = "Shaymin Land Form" Or pokename = "Shaymin Sky Form" Or pokename = "Giratina Altered Form" Or pokename = "Giratina Origin Form" Then
 
-                gender2 = rand.Next(0, 2)
+                ability = rand.Next(0, 2)
             End If
-            gender2 = gender2 Mod 2
+            ability = ability Mod 2
 
             Dim genderr As String
-            genderr = gender2
+            genderr = ability
             Dim stringer As String
             stringer = ""
-            Dim pp As String
+            Dim naturecode As String
             Select Case nature
                 Case Is = "Hardy"
-                    pp = 0
+                    naturecode = 0
                 Case Is = "Lonely"
-                    pp = 1
+                    naturecode = 1
                 Case Is = "Brave"
-                    pp = 2
+                    naturecode = 2
                 Case Is = "Adamant"
-                    pp = 3
+                    naturecode = 3
                 Case Is = "Naughty"
-                    pp = 4
+                    naturecode = 4
                 Case Is = "Bold"
-                    pp = 5
+                    naturecode = 5
                 Case Is = "Docile"
-                    pp = 6
+                    naturecode = 6
                 Case Is = "Relaxed"
-                    pp = 7
+                    naturecode = 7
                 Case Is = "Impish"
-                    pp = 8
+                    naturecode = 8
                 Case Is = "Lax"
-                    pp = 9
+                    naturecode = 9
                 Case Is = "Timid"
-                    pp = 10
+                    naturecode = 10
                 Case Is = "Hasty"
-                    pp = 11
+                    naturecode = 11
                 Case Is = "Serious"
-                    pp = 12
+                    naturecode = 12
                 Case Is = "Jolly"
-                    pp = 13
+                    naturecode = 13
                 Case Is = "Naive"
-                    pp = 14
+                    naturecode = 14
                 Case Is = "Modest"
-                    pp = 15
+                    naturecode = 15
                 Case Is = "Mild"
-                    pp = 16
+                    naturecode = 16
                 Case Is = "Quiet"
-                    pp = 17
+                    naturecode = 17
                 Case Is = "Bashful"
-                    pp = 18
+                    naturecode = 18
                 Case Is = "Rash"
-                    pp = 19
+                    naturecode = 19
                 Case Is = "Calm"
-                    pp = 20
+                    naturecode = 20
                 Case Is = "Gentle"
-                    pp = 21
+                    naturecode = 21
                 Case Is = "Sassy"
-                    pp = 22
+                    naturecode = 22
                 Case Is = "Careful"
-                    pp = 23
+                    naturecode = 23
                 Case Is = "Quirky"
-                    pp = 24
+                    naturecode = 24
             End Select
             If gender = "Male" Then
                 Me.Invoke(Sub() Form1.RadioButton1.Checked = True)
@@ -603,24 +603,24 @@ Public Class PID3gen
             If gender = "Unknown" Or gender = "Genderless" Then
                 Me.Invoke(Sub() Form1.RadioButton3.Checked = True)
             End If
-            Dim question As Boolean
-            Dim gender3 As Boolean
-            Dim nature1 As Boolean
+            Dim gendermatches As Boolean
+            Dim abilitymatches As Boolean
+            Dim naturematches As Boolean
             Dim jj As Integer = 0
             Dim num1 As Integer = 0
-            Dim newbниз0 As Object
-            Dim newbверх0 As Object
-            newbверх0 = last3 + (last4 * 32) + (last5 * 32 * 32)
-            newbниз0 = last0 + (last1 * 32) + (last2 * 32 * 32)
+            Dim lowerivs As Object
+            Dim upperivs As Object
+            upperivs = spdiv + (spatkiv * 32) + (spdefiv * 32 * 32)
+            lowerivs = hpiv + (atkiv * 32) + (defiv * 32 * 32)
             Do Until jj > 131071
-                num = newbверх0 * 65536 + ((jj) Mod 65536)
+                num = upperivs * 65536 + ((jj) Mod 65536)
                 If jj >= 65536 Then
                     num += 2147483648L
                 End If
 
                 srand(num)
                 Dim upper As UInteger = prand()
-                If upper Mod 32768 = newbниз0 Then
+                If upper Mod 32768 = lowerivs Then
 
                     Dim rand1 As String = prand()
                     prand()
@@ -630,45 +630,45 @@ Public Class PID3gen
                     pid = rand1 * 65536 + rand2
                     If gender = "Male" Then
                         If pid Mod 256 > ratio Then
-                            question = True
+                            gendermatches = True
                         Else
-                            question = False
+                            gendermatches = False
                         End If
                     ElseIf gender = "Female" Then
                         If pid Mod 256 <= ratio Then
-                            question = True
+                            gendermatches = True
                         Else
-                            question = False
+                            gendermatches = False
                         End If
                     Else
-                        question = True
+                        gendermatches = True
                     End If
 
-                    If gender2 = pid Mod 2 Then
-                        gender3 = True
+                    If ability = pid Mod 2 Then
+                        abilitymatches = True
                     Else
-                        gender3 = False
+                        abilitymatches = False
                     End If
-                    If pid Mod 25 = pp Then
-                        nature1 = True
+                    If pid Mod 25 = naturecode Then
+                        naturematches = True
                     Else
-                        nature1 = False
+                        naturematches = False
                     End If
 
-                    If nature1 = True And question = True And gender3 = True Then
+                    If naturematches = True And gendermatches = True And abilitymatches = True Then
                         Me.Invoke(Sub() ListView1.Items.Add(pid))
-                        Dim a As Integer 'xoring inputs
-                        a = secretID Xor shinyid
-                        Dim b1 As Long
-                        b1 = CLng(rand2) Xor CLng(rand1)
-                        If CLng(b1 Xor a) < 8 Then
-                            sidall(num1) = shinyid
+                        Dim idxor As Integer 'xoring inputs
+                        idxor = trainerid Xor secretid
+                        Dim pidxor As Long
+                        pidxor = CLng(rand2) Xor CLng(rand1)
+                        If CLng(pidxor Xor idxor) < 8 Then
+                            sidall(num1) = secretid
                         Else
                             i = 0
                             Do Until i >= 65535
-                                a = secretID Xor i
-                                b1 = CLng(rand2) Xor CLng(rand1)
-                                If CLng(b1 Xor a) < 8 Then
+                                idxor = trainerid Xor i
+                                pidxor = CLng(rand2) Xor CLng(rand1)
+                                If CLng(pidxor Xor idxor) < 8 Then
                                     sidall(num1) = i
                                     i = 65535
                                 End If
@@ -694,17 +694,17 @@ Public Class PID3gen
             Dim i As Integer = 0
             Dim pid As String
             Dim nature As String = ComboBox10.SelectedItem
-            Dim gender2 As String = ComboBox2.SelectedItem
-            Dim last0 As Integer = TextBox44.Text
-            Dim last1 As Integer = TextBox43.Text
-            Dim last2 As Integer = TextBox42.Text
-            Dim last3 As Integer = TextBox39.Text
-            Dim last4 As Integer = TextBox41.Text
-            Dim last5 As Integer = TextBox40.Text
+            Dim ability As String = ComboBox2.SelectedItem
+            Dim hpiv As Integer = TextBox44.Text
+            Dim atkiv As Integer = TextBox43.Text
+            Dim defiv As Integer = TextBox42.Text
+            Dim spdiv As Integer = TextBox39.Text
+            Dim spatkiv As Integer = TextBox41.Text
+            Dim spdefiv As Integer = TextBox40.Text
             Dim pokename As String = Form1.ComboBox14.SelectedItem
             Dim shiny As Boolean = Form1.CheckBox7.Checked
-            Dim secretID As Integer = TextBox3.Text
-            Dim shinyid As Integer = TextBox2.Text
+            Dim trainerid As Integer = TextBox3.Text
+            Dim secretid As Integer = TextBox2.Text
             Dim gender As String
             Dim ratio As String
             If RadioButton1.Checked = True Then
@@ -751,71 +751,71 @@ Public Class PID3gen
             If RadioButton3.Checked = True Then
                 gender = "Genderless"
             End If
-            If gender2 = "DW" Then
-                gender2 = rand.Next(0, 2)
-                Me.Invoke(Sub() ComboBox2.SelectedItem = gender2)
+            If ability = "DW" Then
+                ability = rand.Next(0, 2)
+                Me.Invoke(Sub() ComboBox2.SelectedItem = ability)
             ElseIf pokename = "Shaymin Land Form" Or pokename = "Shaymin Sky Form" Or pokename = "Giratina Altered Form" Or pokename = "Giratina Origin Form" Then
 
-                gender2 = rand.Next(0, 2)
+                ability = rand.Next(0, 2)
             End If
-            gender2 = gender2 Mod 2
+            ability = ability Mod 2
 
             Dim genderr As String
-            genderr = gender2
+            genderr = ability
             Dim stringer As String
             stringer = ""
-            Dim pp As String
+            Dim naturecode As String
             Select Case nature
                 Case Is = "Hardy"
-                    pp = 0
+                    naturecode = 0
                 Case Is = "Lonely"
-                    pp = 1
+                    naturecode = 1
                 Case Is = "Brave"
-                    pp = 2
+                    naturecode = 2
                 Case Is = "Adamant"
-                    pp = 3
+                    naturecode = 3
                 Case Is = "Naughty"
-                    pp = 4
+                    naturecode = 4
                 Case Is = "Bold"
-                    pp = 5
+                    naturecode = 5
                 Case Is = "Docile"
-                    pp = 6
+                    naturecode = 6
                 Case Is = "Relaxed"
-                    pp = 7
+                    naturecode = 7
                 Case Is = "Impish"
-                    pp = 8
+                    naturecode = 8
                 Case Is = "Lax"
-                    pp = 9
+                    naturecode = 9
                 Case Is = "Timid"
-                    pp = 10
+                    naturecode = 10
                 Case Is = "Hasty"
-                    pp = 11
+                    naturecode = 11
                 Case Is = "Serious"
-                    pp = 12
+                    naturecode = 12
                 Case Is = "Jolly"
-                    pp = 13
+                    naturecode = 13
                 Case Is = "Naive"
-                    pp = 14
+                    naturecode = 14
                 Case Is = "Modest"
-                    pp = 15
+                    naturecode = 15
                 Case Is = "Mild"
-                    pp = 16
+                    naturecode = 16
                 Case Is = "Quiet"
-                    pp = 17
+                    naturecode = 17
                 Case Is = "Bashful"
-                    pp = 18
+                    naturecode = 18
                 Case Is = "Rash"
-                    pp = 19
+                    naturecode = 19
                 Case Is = "Calm"
-                    pp = 20
+                    naturecode = 20
                 Case Is = "Gentle"
-                    pp = 21
+                    naturecode = 21
                 Case Is = "Sassy"
-                    pp = 22
+                    naturecode = 22
                 Case Is = "Careful"
-                    pp = 23
+                    naturecode = 23
                 Case Is = "Quirky"
-                    pp = 24
+                    naturecode = 24
             End Select
             If gender = "Male" Then
                 Me.Invoke(Sub() Form1.RadioButton1.Checked = True)
@@ -826,17 +826,17 @@ Public Class PID3gen
             If gender = "Unknown" Or gender = "Genderless" Then
                 Me.Invoke(Sub() Form1.RadioButton3.Checked = True)
             End If
-            Dim question As Boolean
-            Dim gender3 As Boolean
-            Dim nature1 As Boolean
+            Dim gendermatches As Boolean
+            Dim abilitymatches As Boolean
+            Dim naturematches As Boolean
             Dim jj As Integer = 0
             Dim num1 As Integer = 0
-            Dim newbниз0 As Object
-            Dim newbверх0 As Object
-            newbверх0 = last3 + (last4 * 32) + (last5 * 32 * 32)
-            newbниз0 = last0 + (last1 * 32) + (last2 * 32 * 32)
+            Dim lowerivs As Object
+            Dim upperivs As Object
+            upperivs = spdiv + (spatkiv * 32) + (spdefiv * 32 * 32)
+            lowerivs = hpiv + (atkiv * 32) + (defiv * 32 * 32)
             Do Until jj > 131071
-                num = newbверх0 * 65536 + ((jj) Mod 65536)
+                num = upperivs * 65536 + ((jj) Mod 65536)
                 If jj >= 65536 Then
                     num += 2147483648L
                 End If
@@ -844,51 +844,51 @@ Public Class PID3gen
                 srand(num)
                 prand()
                 Dim upper As UInteger = prand()
-                If upper Mod 32768 = newbниз0 Then
+                If upper Mod 32768 = lowerivs Then
                     Dim rand1 As String = prand()
                     Dim rand2 As String = prand()
                     pid = rand1 * 65536 + rand2
                     If gender = "Male" Then
                         If pid Mod 256 > ratio Then
-                            question = True
+                            gendermatches = True
                         Else
-                            question = False
+                            gendermatches = False
                         End If
                     ElseIf gender = "Female" Then
                         If pid Mod 256 <= ratio Then
-                            question = True
+                            gendermatches = True
                         Else
-                            question = False
+                            gendermatches = False
                         End If
                     Else
-                        question = True
+                        gendermatches = True
                     End If
 
-                    If gender2 = pid Mod 2 Then
-                        gender3 = True
+                    If ability = pid Mod 2 Then
+                        abilitymatches = True
                     Else
-                        gender3 = False
+                        abilitymatches = False
                     End If
-                    If pid Mod 25 = pp Then
-                        nature1 = True
+                    If pid Mod 25 = naturecode Then
+                        naturematches = True
                     Else
-                        nature1 = False
+                        naturematches = False
                     End If
 
-                    If nature1 = True And question = True And gender3 = True Then
+                    If naturematches = True And gendermatches = True And abilitymatches = True Then
                         Me.Invoke(Sub() ListView1.Items.Add(pid))
-                        Dim a As Integer 'xoring inputs
-                        a = secretID Xor shinyid
-                        Dim b1 As Long
-                        b1 = CLng(rand2) Xor CLng(rand1)
-                        If CLng(b1 Xor a) < 8 Then
-                            sidall(num1) = shinyid
+                        Dim idxor As Integer 'xoring inputs
+                        idxor = trainerid Xor secretid
+                        Dim pidxor As Long
+                        pidxor = CLng(rand2) Xor CLng(rand1)
+                        If CLng(pidxor Xor idxor) < 8 Then
+                            sidall(num1) = secretid
                         Else
                             i = 0
                             Do Until i >= 65535
-                                a = secretID Xor i
-                                b1 = CLng(rand2) Xor CLng(rand1)
-                                If CLng(b1 Xor a) < 8 Then
+                                idxor = trainerid Xor i
+                                pidxor = CLng(rand2) Xor CLng(rand1)
+                                If CLng(pidxor Xor idxor) < 8 Then
                                     sidall(num1) = i
                                     i = 65535
                                 End If
