@@ -32,73 +32,73 @@ Public Class PID4gen
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Dim r As New Random
         Dim i As Integer
-        Dim IVhpall As Integer
-        Dim IVatkall As Integer
-        Dim gndr As String
-        Dim IVspe As Integer
-        Dim IVdef As Integer
-        Dim IVsatk As Integer
-        Dim IVsdef As Integer
-        Dim IVspd As Integer
+        Dim spatkiv As Integer
+        Dim spdefiv As Integer
+        Dim formname As String
+        Dim hpiv As Integer
+        Dim atkiv As Integer
+        Dim defiv As Integer
+        Dim trainerid As Integer
+        Dim spdiv As Integer
         Dim Shinyall As Boolean
         Dim shinyText As String
-        Dim finalSID As Integer
-        Dim gndrrio As String
-        Dim pidd As String
+        Dim secretid As Integer
+        Dim gender As String
+        Dim pid As String
         Dim shinyval As String
-        Dim nature As String
+        Dim abilitybit As String
         Dim naturenum As String
-        Dim direction As Boolean
-        Dim infinity As Boolean
-        Dim floored As Boolean
-        Dim origPIDLOW As Object
-        Dim buffer As Integer
-        Dim tsv As Long
+        Dim gendermatches As Boolean
+        Dim naturematches As Boolean
+        Dim abilitymatches As Boolean
+        Dim startseed As Object
+        Dim idxor As Integer
+        Dim pidxor As Long
 
         Dim selectednature As String
-        Dim selectedMethod As String
+        Dim ability As String
 
         selectednature = ComboBox10.SelectedItem
-        selectedMethod = ComboBox2.SelectedItem
-        IVspe = TextBox44.Text
-        IVdef = TextBox43.Text
-        IVsatk = TextBox42.Text
-        IVspd = TextBox39.Text
-        IVhpall = TextBox41.Text
-        IVatkall = TextBox40.Text
-        gndr = Form1.ComboBox14.SelectedItem
+        ability = ComboBox2.SelectedItem
+        hpiv = TextBox44.Text
+        atkiv = TextBox43.Text
+        defiv = TextBox42.Text
+        spdiv = TextBox39.Text
+        spatkiv = TextBox41.Text
+        spdefiv = TextBox40.Text
+        formname = Form1.ComboBox14.SelectedItem
         Shinyall = Form1.CheckBox7.Checked
-        IVsdef = TextBox3.Text
-        finalSID = TextBox2.Text
+        trainerid = TextBox3.Text
+        secretid = TextBox2.Text
         If RadioButton1.Checked = True Then
-            gndrrio = "Male"
+            gender = "Male"
         ElseIf RadioButton2.Checked = True Then
-            gndrrio = "Female"
+            gender = "Female"
         Else
-            gndrrio = "Unknown"
+            gender = "Unknown"
         End If
         ' Here we use the game's values.
-        Dim genderrand As String
-        genderrand = Me.ComboBox1.SelectedItem
-        Select Case genderrand
+        Dim ratio As String
+        ratio = Me.ComboBox1.SelectedItem
+        Select Case ratio
             Case "100% Male"
-                genderrand = -1
+                ratio = -1
             Case "100% Female"
-                genderrand = 255
+                ratio = 255
             Case "Genderless"
-                genderrand = 255
+                ratio = 255
             Case "87.5% Male-12.5% Female"
-                genderrand = 30
+                ratio = 30
             Case "75% Male-25% Female"
-                genderrand = 62
+                ratio = 62
             Case "50% Male-50% Female"
-                genderrand = 126
+                ratio = 126
             Case "25% Male-75% Female"
-                genderrand = 190
+                ratio = 190
             Case "12.5% Male-87.5% Female"
-                genderrand = 223
+                ratio = 223
             Case Else
-                genderrand = 126
+                ratio = 126
         End Select
         ' Shiny values
         If CheckBox1.Checked Then
@@ -107,27 +107,27 @@ Public Class PID4gen
             shinyval = 0
         End If
         If RadioButton1.Checked = True Then
-            gndrrio = "Male"
+            gender = "Male"
         End If
         If RadioButton2.Checked = True Then
-            gndrrio = "Female"
+            gender = "Female"
         End If
         If RadioButton3.Checked = True Then
-            gndrrio = "Genderless"
+            gender = "Genderless"
         End If
-        If selectedMethod = "DW" Then
+        If ability = "DW" Then
             ' Random.Next excludes its upper bound, so these branches pick method 0 or 1.
-            selectedMethod = r.Next(0, 2)
-            Me.Invoke(Sub() ComboBox2.SelectedItem = selectedMethod)
-        ElseIf gndr = "Shaymin Land Form" Or _
-                    gndr = "Shaymin Sky Form" Or _
-                    gndr = "Giratina Altered Form" Or _
-                    gndr = "Giratina Origin Form" Then
-            selectedMethod = r.Next(0, 2)
+            ability = r.Next(0, 2)
+            Me.Invoke(Sub() ComboBox2.SelectedItem = ability)
+        ElseIf formname = "Shaymin Land Form" Or _
+                    formname = "Shaymin Sky Form" Or _
+                    formname = "Giratina Altered Form" Or _
+                    formname = "Giratina Origin Form" Then
+            ability = r.Next(0, 2)
         End If
         ' Cuts the method to 0 or 1 for the ability check.
-        selectedMethod = selectedMethod Mod 2
-        nature = selectedMethod
+        ability = ability Mod 2
+        abilitybit = ability
         shinyText = ""
         Select Case selectednature
             Case "Hardy"
@@ -181,113 +181,114 @@ Public Class PID4gen
             Case "Quirky"
                 naturenum = 24
         End Select
-        If gndrrio = "Male" Then
+        If gender = "Male" Then
             Me.Invoke(Sub() Form1.RadioButton1.Checked = True)
         End If
-        If gndrrio = "Female" Then
+        If gender = "Female" Then
             Me.Invoke(Sub() Form1.RadioButton2.Checked = True)
         End If
-        If gndrrio = "Unknown" Or gndrrio = "Genderless" Then
+        If gender = "Unknown" Or gender = "Genderless" Then
             Me.Invoke(Sub() Form1.RadioButton3.Checked = True)
         End If
 
         i = 0
         Dim listIndex As Integer = 0
 
-        Dim num As String
-        Dim numlow As String
-        Dim numtwo As UInt32
-        Dim fc As Integer = 0
+        Dim pidhigh As String
+        Dim pidlow As String
+        Dim seedivs As UInt32
+        Dim candidatesid As Integer = 0
 
 
         ' Packs TextBox39, TextBox41 and TextBox40 into five bits each, e.g. 1, 2, 3 give 1 + 64 +
         ' 3072 = 3137; at most 32767, so fifteen bits.
-        Dim ivall As Object = (IVspd + (IVhpall * 32) + (IVatkall * 1024))
+        Dim upperivs As Object = (spdiv + (spatkiv * 32) + (spdefiv * 1024))
         ' Same packing for TextBox44, 43 and 42, checked against a fifteen-bit value below.
-        Dim ivlowered As Object = (IVspe + (IVdef * 32) + (IVsatk * 1024))
+        Dim lowerivs As Object = (hpiv + (atkiv * 32) + (defiv * 1024))
 
         ' Runs 131072 times: every low half 0 to 65535 once with bit 31 clear and once with it
         ' set.
         While i <= 131071
 
-            ' ivall times 65536 fills bits 16 to 30, so bit 31 stays free.
-            origPIDLOW = (ivall * 65536) + (i Mod 65536)
-            ' The high half is ivall. The low half advances by one.
+            ' upperivs times 65536 fills bits 16 to 30, so bit 31 stays free.
+            startseed = (upperivs * 65536) + (i Mod 65536)
+            ' The high half is upperivs. The low half advances by one.
             If i >= 65536 Then
                 ' 2147483648 is bit 31, the one bit the packed values cannot reach.
-                origPIDLOW = origPIDLOW + 2147483648
+                startseed = startseed + 2147483648
             End If
 
             ' Calcuates based on the previous seed.
-            srand(origPIDLOW)
+            srand(startseed)
             ' Makes a number.
-            numtwo = prand()
+            seedivs = prand()
             ' Mod 32768 drops the top bit of the 16-bit result so it can match the fifteen-bit
-            ' ivlowered.
-            If numtwo Mod 32768 = ivlowered Then
+            ' lowerivs.
+            If seedivs Mod 32768 = lowerivs Then
                 ' Now we get the high PID.
-                num = prand()
-                numlow = prand()
+                pidhigh = prand()
+                pidlow = prand()
                 ' Finalizes everything.
-                pidd = num * 65536 + numlow
-                If gndrrio = "Male" Then
-                    ' The low byte is checked against genderrand; with -1 every byte counts as
+                pid = pidhigh * 65536 + pidlow
+                If gender = "Male" Then
+                    ' The low byte is checked against ratio; with -1 every byte counts as
                     ' male, with 255 none does.
-                    If pidd Mod 256 > genderrand Then
-                        direction = 1
+                    If pid Mod 256 > ratio Then
+                        gendermatches = 1
                     Else
-                        direction = 0
+                        gendermatches = 0
                     End If
-                ElseIf gndrrio = "Female" Then
-                    If pidd Mod 256 <= genderrand Then
-                        direction = 1
+                ElseIf gender = "Female" Then
+                    If pid Mod 256 <= ratio Then
+                        gendermatches = 1
                     Else
-                        direction = 0
+                        gendermatches = 0
                     End If
                 Else
                     ' Any other gender accepts every low byte.
-                    direction = 1
+                    gendermatches = 1
                 End If
 
                 ' Checks if the ability corresponds to the PID.
-                If selectedMethod = pidd Mod 2 Then
-                    floored = 1
+                If ability = pid Mod 2 Then
+                    abilitymatches = 1
                 Else
-                    floored = 0
+                    abilitymatches = 0
 
                 End If
                 ' Checks if nature and PID correspond to each other.
-                If pidd Mod 25 = naturenum Then
-                    infinity = 1
+                If pid Mod 25 = naturenum Then
+                    naturematches = 1
                 Else
-                    infinity = 0
+                    naturematches = 0
                 End If
 
                 'Checks if PID is correct.
-                If infinity And direction And floored Then
+                If naturematches And gendermatches And abilitymatches Then
                     ' Sets the outputs
-                    Me.Invoke(Sub() ListView1.Items.Add(pidd))
+                    Me.Invoke(Sub() ListView1.Items.Add(pid))
 
                     ' Makes the shiny SID.
-                    buffer = IVsdef Xor finalSID
-                    tsv = CLng(numlow) Xor CLng(num)
-                    ' IVsdef holds TextBox3, the ID; a match is accepted when the XOR result is
+                    idxor = trainerid Xor secretid
+                    pidxor = CLng(pidlow) Xor CLng(pidhigh)
+                    ' trainerid holds TextBox3, the ID; a match is accepted when the XOR result is
                     ' below 8.
-                    If (tsv Xor buffer) < 8 Then
-                        sidall(listIndex) = finalSID
+                    If (pidxor Xor idxor) < 8 Then
+                        sidall(listIndex) = secretid
                     Else
-                        fc = 0
+                        candidatesid = 0
                         ' That checks every single SID
-                        While fc < 65535
-                            buffer = IVsdef Xor fc
-                            tsv = CLng(numlow) Xor CLng(num)
-                            If (tsv Xor buffer) < 8 Then
+                        While candidatesid < 65535
+                            idxor = trainerid Xor candidatesid
+                            pidxor = CLng(pidlow) Xor CLng(pidhigh)
+                            If (pidxor Xor idxor) < 8 Then
                                 ' Makes the outputs equal the actual SID if one is found.
-                                sidall(listIndex) = fc
-                                ' Setting fc to 65535 ends the loop after the next increment.
-                                fc = 65535
+                                sidall(listIndex) = candidatesid
+                                ' Setting candidatesid to 65535 ends the loop after the next
+                                ' increment.
+                                candidatesid = 65535
                             End If
-                            fc = fc + 1
+                            candidatesid = candidatesid + 1
                         End While
                     End If
                     ' Row listIndex was just added, so its sub-item lines up with
