@@ -1,15 +1,15 @@
 Public Class PID
     ''' <summary>
     ''' Form fields shared by the button handler and the three workers. ratio first holds the combo
-    ''' text, then the numeric gender threshold. de holds the target ability bit the workers compare
-    ''' against.
+    ''' text, then the numeric gender threshold. targetability holds the target ability bit the
+    ''' workers compare against.
     ''' </summary>
     Public pid As String
     Public ability As String
     Public id As String
     Public sid As String
     Public ratio As String
-    Public de As String
+    Public targetability As String
     Public gender As String
     Public pid3 As String
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -20,7 +20,7 @@ Public Class PID
             ' cancel it.
             If Me.BackgroundWorker1.IsBusy <> True Then
                 Dim count As Integer
-                Dim pokestr As String = Form1.ComboBox14.SelectedItem
+                Dim formname As String = Form1.ComboBox14.SelectedItem
                 ability = ComboBox2.SelectedItem
                 id = Form1.TextBox14.Text
                 sid = Form1.TextBox13.Text
@@ -30,7 +30,7 @@ Public Class PID
                 Dim shininess As String
                 Dim holder As String = ""
                 Dim ar() As String = New String(1) {}
-                Dim ability3 As String = ""
+                Dim abilitydigit As String = ""
                 Dim pidstr5 As String
                 Dim abilitychk As Integer
                 Dim i As Integer = 0
@@ -49,14 +49,14 @@ Public Class PID
                 If ability = "DW" Then
                     ability = rand.Next(0, 2)
 
-                ElseIf pokestr = "Shaymin Land Form" Or pokestr = "Shaymin Sky Form" Or pokestr = "Giratina Altered Form" Or pokestr = "Giratina Origin Form" Or pokestr = "Tornadus Incarnate" Or pokestr = "Thundurus Incarnate" Or pokestr = "Landorus Incarnate" Or pokestr = "Thundurus Therian" Or pokestr = "Tornadus Therian" Or pokestr = "Landorus Therian" Then
+                ElseIf formname = "Shaymin Land Form" Or formname = "Shaymin Sky Form" Or formname = "Giratina Altered Form" Or formname = "Giratina Origin Form" Or formname = "Tornadus Incarnate" Or formname = "Thundurus Incarnate" Or formname = "Landorus Incarnate" Or formname = "Thundurus Therian" Or formname = "Tornadus Therian" Or formname = "Landorus Therian" Then
                     ability = rand.Next(0, 2)
                 End If
 
                 ' ComboBox2 items "0" and "1" convert to numbers here. "DW" must be replaced above
                 ' first, or this conversion would throw.
                 ability = ability Mod 2
-                de = ability
+                targetability = ability
 
                 ' Unknown covers both Genderless and no radio checked.
                 If RadioButton1.Checked = True Then
@@ -120,31 +120,31 @@ Public Class PID
                     ratio = rand.Next(0, 255)
                 End If
 
-                Do While (holder = ability3)
-                    ability3 = rand.Next(0, 15)
-                    ability3 = ability3 >> 0 And 1
-                    If ability3 = ability Then
-                        ability = ability3
+                Do While (holder = abilitydigit)
+                    abilitydigit = rand.Next(0, 15)
+                    abilitydigit = abilitydigit >> 0 And 1
+                    If abilitydigit = ability Then
+                        ability = abilitydigit
 
                     Else
-                        ability3 = ""
+                        abilitydigit = ""
                         holder = ""
                     End If
 
                 Loop
 
-                ability3 = ""
+                abilitydigit = ""
                 If CheckBox1.Checked = False Then
                     pid = PIDgen.genpid(ability, ratio)
                     Do While i = 0
                         ' Takes the fourth hex digit. With an eight-digit string its low bit is
                         ' bit 16, the ability bit.
-                        ability3 = pid.Remove(0, 3)
-                        ability3 = ability3.First
-                        ' Regenerates until that bit equals de.
-                        ability3 = CDec("&H" & ability3)
-                        ability3 = ability3 >> 0 And 1
-                        If ability3 = de Then
+                        abilitydigit = pid.Remove(0, 3)
+                        abilitydigit = abilitydigit.First
+                        ' Regenerates until that bit equals targetability.
+                        abilitydigit = CDec("&H" & abilitydigit)
+                        abilitydigit = abilitydigit >> 0 And 1
+                        If abilitydigit = targetability Then
                             i = 1
                         Else
                             pid = PIDgen.genpid(ability, ratio)
@@ -225,84 +225,84 @@ Public Class PID
     ''' cases the final candidate is kept and CheckBox1 is cleared.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        Dim PIDa As String = PIDgen.pids(ability, ratio)
-        Dim pidstr5 As String
-        Dim ar() As String
-        Dim idfc As String
-        Dim idxor As String
-        Dim idxor1 As String
-        Dim idxor2 As String
-        Dim pidstr As String
-        Dim abilitychk As Integer
+        Dim pidhex As String = PIDgen.pids(ability, ratio)
+        Dim abilitydigit As String
+        Dim halves() As String
+        Dim lowhalf As String
+        Dim shinyvalue As String
+        Dim idxorsid As String
+        Dim halvesxor As String
+        Dim highhalf As String
+        Dim abilityfound As Integer
 
-        Do While abilitychk = 0
+        Do While abilityfound = 0
             ' pids returns two hex halves separated by "/". The low bit of the first half's last
             ' digit is the ability bit.
-            ar = PIDa.Split("/")
-            pidstr = ar(0)
-            pidstr5 = ar(0).Last
-            pidstr5 = CDec("&H" & pidstr5)
-            idfc = ar(1)
-            pidstr5 = pidstr5 >> 0 And 1
-            If pidstr5 = de Then
-                abilitychk = 1
+            halves = pidhex.Split("/")
+            highhalf = halves(0)
+            abilitydigit = halves(0).Last
+            abilitydigit = CDec("&H" & abilitydigit)
+            lowhalf = halves(1)
+            abilitydigit = abilitydigit >> 0 And 1
+            If abilitydigit = targetability Then
+                abilityfound = 1
             Else
-                PIDa = PIDgen.pids(ability, ratio)
+                pidhex = PIDgen.pids(ability, ratio)
             End If
         Loop
         ' Joined as one hex string for the decimal conversion at the end.
-        PIDa = pidstr & idfc
-        pidstr = CDec("&H" & pidstr)
-        idfc = CDec("&H" & idfc)
+        pidhex = highhalf & lowhalf
+        highhalf = CDec("&H" & highhalf)
+        lowhalf = CDec("&H" & lowhalf)
         ' Shiny value is first half Xor second half Xor id Xor sid. The loop below repeats while
         ' it exceeds 8.
-        idxor = pidstr Xor idfc
-        idxor1 = id Xor sid
-        idxor = idxor Xor idxor1
-        Do While (idxor > 8)
-            If idxor <= 8 Then
+        shinyvalue = highhalf Xor lowhalf
+        idxorsid = id Xor sid
+        shinyvalue = shinyvalue Xor idxorsid
+        Do While (shinyvalue > 8)
+            If shinyvalue <= 8 Then
             ElseIf Me.ProgressBar1.Value <> Me.ProgressBar1.Maximum Then
-                abilitychk = 0
-                PIDa = PIDgen.pids(ability, ratio)
+                abilityfound = 0
+                pidhex = PIDgen.pids(ability, ratio)
                 Me.Invoke(Sub()
                               Me.ProgressBar1.Value += 1
                               Me.Label3.Text = "Searching shiny PID " & (ProgressBar1.Value / ProgressBar1.Maximum) * 100 & "%" & vbTab & " No. of PID generated: " & Me.ProgressBar1.Value
                               Me.Label3.Refresh()
                           End Sub)
-                Do While abilitychk = 0
-                    ar = PIDa.Split("/")
-                    pidstr = ar(0)
-                    pidstr5 = ar(0).Last
-                    pidstr5 = CDec("&H" & pidstr5)
-                    idfc = ar(1)
-                    pidstr5 = pidstr5 >> 0 And 1
-                    If pidstr5 = de Then
-                        abilitychk = 1
+                Do While abilityfound = 0
+                    halves = pidhex.Split("/")
+                    highhalf = halves(0)
+                    abilitydigit = halves(0).Last
+                    abilitydigit = CDec("&H" & abilitydigit)
+                    lowhalf = halves(1)
+                    abilitydigit = abilitydigit >> 0 And 1
+                    If abilitydigit = targetability Then
+                        abilityfound = 1
                     Else
-                        PIDa = PIDgen.pids(ability, ratio)
+                        pidhex = PIDgen.pids(ability, ratio)
                     End If
                 Loop
 
-                abilitychk = 0
-                PIDa = pidstr & idfc
-                pidstr = CDec("&H" & pidstr)
-                idfc = CDec("&H" & idfc)
-                idxor2 = pidstr Xor idfc
-                idxor1 = id Xor sid
-                idxor = idxor2 Xor idxor1
+                abilityfound = 0
+                pidhex = highhalf & lowhalf
+                highhalf = CDec("&H" & highhalf)
+                lowhalf = CDec("&H" & lowhalf)
+                halvesxor = highhalf Xor lowhalf
+                idxorsid = id Xor sid
+                shinyvalue = halvesxor Xor idxorsid
 
-                ' Setting idxor to 0 ends the loop. Clearing CheckBox1 makes the label and
+                ' Setting shinyvalue to 0 ends the loop. Clearing CheckBox1 makes the label and
                 ' Form1.CheckBox6 report a non-shiny result.
                 If Me.BackgroundWorker1.CancellationPending = True Then
                     Me.Invoke(Sub() CheckBox1.Checked = False)
-                    idxor = 0
+                    shinyvalue = 0
                     Me.Invoke(Sub() CheckBox1.Checked = False)
                     BackgroundWorker1.Dispose()
                 End If
 
             Else
                 ' Attempt cap reached: the last non-shiny candidate is used.
-                idxor = 0
+                shinyvalue = 0
                 Me.Invoke(Sub() CheckBox1.Checked = False)
             End If
         Loop
@@ -325,8 +325,8 @@ Public Class PID
             Me.Invoke(Sub() Form1.RadioButton3.Checked = 1)
         End If
 
-        PIDa = CDec("&H" & PIDa)
-        Me.Invoke(Sub() TextBox1.Text = PIDa)
+        pidhex = CDec("&H" & pidhex)
+        Me.Invoke(Sub() TextBox1.Text = pidhex)
     End Sub
 
     ''' <summary>
@@ -368,7 +368,7 @@ Public Class PID
     ''' ability bit and gender both match.
     ''' </summary>
     Private Sub BackgroundWorker2_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
-        Dim pokestr As String = Form1.ComboBox14.SelectedItem
+        Dim formname As String = Form1.ComboBox14.SelectedItem
 
         ability = ComboBox2.SelectedItem
         ratio = ComboBox1.SelectedItem
@@ -378,21 +378,21 @@ Public Class PID
         Dim holder As String = ""
         Dim ar() As String = New String(1) {}
         Dim i As Integer = 0
-        Dim click As Boolean
-        Dim fetchID As Integer
-        Dim fetchgen As Integer
-        Dim genders As Boolean
+        Dim abilitymatches As Boolean
+        Dim pidability As Integer
+        Dim targetbit As Integer
+        Dim gendermatches As Boolean
         Dim abilitychk As Integer
-        Dim idxor As String
+        Dim bit0 As String
         Dim pidnum As Object
-        Dim pidc As Double
-        Dim idc As Long
-        Dim idc1 As Long
-        Dim idxor1 As Boolean
-        Dim idxor6 As String
-        Dim idxor7 As Long
-        Dim idc6 As Long
-        Dim idstr5 As String
+        Dim candidate As Double
+        Dim sidbit As Long
+        Dim idbit As Long
+        Dim found As Boolean
+        Dim abilitydraw As String
+        Dim idsidbit As Long
+        Dim pidbits As Long
+        Dim bit31 As String
         Dim count As Integer
 
         Me.Invoke(Sub()
@@ -402,20 +402,20 @@ Public Class PID
                       Label3.Visible = False
                   End Sub)
         abilitychk = 0
-        idxor6 = ""
+        abilitydraw = ""
         count = 0
 
         'Dual ability check
         If ability = "DW" Then
             ability = rand.Next(0, 2)
 
-        ElseIf pokestr = "Shaymin Land Form" Or pokestr = "Shaymin Sky Form" Or pokestr = "Giratina Altered Form" Or pokestr = "Giratina Origin Form" Or pokestr = "Tornadus Incarnate" Or pokestr = "Thundurus Incarnate" Or pokestr = "Landorus Incarnate" Or pokestr = "Thundurus Therian" Or pokestr = "Tornadus Therian" Or pokestr = "Landorus Therian" Then
+        ElseIf formname = "Shaymin Land Form" Or formname = "Shaymin Sky Form" Or formname = "Giratina Altered Form" Or formname = "Giratina Origin Form" Or formname = "Tornadus Incarnate" Or formname = "Thundurus Incarnate" Or formname = "Landorus Incarnate" Or formname = "Thundurus Therian" Or formname = "Tornadus Therian" Or formname = "Landorus Therian" Then
             ability = rand.Next(0, 2)
         End If
 
         ability = ability Mod 2
-        de = ability
-        fetchgen = de
+        targetability = ability
+        targetbit = targetability
 
         If RadioButton1.Checked = True Then
             Me.gender = "Male"
@@ -453,88 +453,88 @@ Public Class PID
             shininess = 0
         End If
 
-        Do While (holder = idxor6)
-            idxor6 = rand.Next(0, 15)
-            idxor6 = idxor6 >> 0 And 1
-            If idxor6 = ability Then
-                ability = idxor6
+        Do While (holder = abilitydraw)
+            abilitydraw = rand.Next(0, 15)
+            abilitydraw = abilitydraw >> 0 And 1
+            If abilitydraw = ability Then
+                ability = abilitydraw
             Else
-                idxor6 = ""
+                abilitydraw = ""
                 holder = ""
             End If
         Loop
 
-        idxor6 = ""
+        abilitydraw = ""
 
-        idxor1 = False
-        click = False
-        genders = False
+        found = False
+        abilitymatches = False
+        gendermatches = False
 
 
-        While (idxor1 = False)
+        While (found = False)
             ' High part scaled by 65536 plus a low 16-bit part. Random.Next excludes each upper
             ' bound.
-            pidc = (rand.Next(0, 1) * 2147483648) + (de * 65536) + (rand.Next(0, 32766) * 65536) + rand.Next(0, 65535)
+            candidate = (rand.Next(0, 1) * 2147483648) + (targetability * 65536) + (rand.Next(0, 32766) * 65536) + rand.Next(0, 65535)
             ' Flips bit 16, the bit read back as the ability bit below.
-            pidnum = pidc Xor 65536
-            idc = sid And 1
-            idc1 = id And 1
+            pidnum = candidate Xor 65536
+            sidbit = sid And 1
+            idbit = id And 1
             ' Bit 31 as 0 or 1.
-            idstr5 = (pidnum And 2147483648) / 2147483648
-            idxor = pidnum And 1
+            bit31 = (pidnum And 2147483648) / 2147483648
+            bit0 = pidnum And 1
 
-            idxor7 = idc Xor idc1
-            idc6 = idstr5 Xor idxor
+            idsidbit = sidbit Xor idbit
+            pidbits = bit31 Xor bit0
 
             ' Flips bit 31 when bit 31 Xor bit 0 differs from the low bits of id Xor sid.
-            If (idxor7 Xor idc6) = 1 Then
+            If (idsidbit Xor pidbits) = 1 Then
                 pidnum = pidnum Xor 2147483648
             End If
 
-            idstr5 = (pidnum And 2147483648) / 2147483648
-            idxor = pidnum And 1
+            bit31 = (pidnum And 2147483648) / 2147483648
+            bit0 = pidnum And 1
 
-            idxor7 = idc Xor idc1
-            idc6 = idstr5 Xor idxor
+            idsidbit = sidbit Xor idbit
+            pidbits = bit31 Xor bit0
 
             ' Holds when bit 31 Xor bit 0 now equals the low bits of id Xor sid.
-            If (idxor7 Xor idc6) = 0 Then
-                fetchID = ((pidnum >> 16) And 1)
+            If (idsidbit Xor pidbits) = 0 Then
+                pidability = ((pidnum >> 16) And 1)
 
-                If fetchID = fetchgen Then
-                    click = True
+                If pidability = targetbit Then
+                    abilitymatches = True
                 Else
-                    click = False
+                    abilitymatches = False
                 End If
 
                 If gender = "Male" Then
                     ' Uses the threshold straight from the Select; this path does not re-randomize
                     ' it. A genderless species takes any low byte.
                     If (pidnum Mod 256) > ratio Or ratio = 255 Then
-                        genders = True
+                        gendermatches = True
                     Else
-                        genders = False
+                        gendermatches = False
                     End If
                 ElseIf gender = "Female" Then
                     If (pidnum Mod 256) <= ratio Then
-                        genders = True
+                        gendermatches = True
                     Else
-                        genders = False
+                        gendermatches = False
                     End If
 
                 Else
-                    genders = True
+                    gendermatches = True
                 End If
 
-                If genders = True And click = True Then
-                    idxor1 = True
+                If gendermatches = True And abilitymatches = True Then
+                    found = True
 
                 Else
-                    idxor1 = False
+                    found = False
                 End If
 
             Else
-                idxor1 = False
+                found = False
 
             End If
 
@@ -560,7 +560,7 @@ Public Class PID
     ''' and gender tests count toward Maximum.
     ''' </summary>
     Private Sub BackgroundWorker3_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker3.DoWork
-        Dim pokestr As String = Form1.ComboBox14.SelectedItem
+        Dim formname As String = Form1.ComboBox14.SelectedItem
         ability = ComboBox2.SelectedItem
         ratio = ComboBox1.SelectedItem
         Dim rand As New Random
@@ -568,24 +568,24 @@ Public Class PID
         Dim holder As String = ""
         Dim ar() As String = New String(1) {}
         Dim i As Integer = 0
-        Dim click As Boolean
-        Dim fetchID As Integer
-        Dim fetchgen As Integer
-        Dim genders As Boolean
+        Dim abilitymatches As Boolean
+        Dim pidability As Integer
+        Dim targetbit As Integer
+        Dim gendermatches As Boolean
         Dim abilitychk As Integer
-        Dim idxor As String
+        Dim bit0 As String
         Dim pidnum As Object
-        Dim pidc As Double
-        Dim idc As Long
-        Dim idc1 As Long
-        Dim idxor1 As Boolean
-        Dim idxor6 As String
-        Dim idxor7 As Long
-        Dim idc6 As Long
-        Dim idstr5 As String
-        Dim idstr7
-        Dim idstr8 As Integer
-        Dim idstr9 As Long
+        Dim candidate As Double
+        Dim sidbit As Long
+        Dim idbit As Long
+        Dim found As Boolean
+        Dim abilitydraw As String
+        Dim idsidbit As Long
+        Dim pidbits As Long
+        Dim bit31 As String
+        Dim halvesxor
+        Dim shinyvalue As Integer
+        Dim idxorsid As Long
         Dim count As Integer
 
         Me.Invoke(Sub()
@@ -594,20 +594,20 @@ Public Class PID
                       Label3.Text = "0%"
                   End Sub)
         abilitychk = 0
-        idxor6 = ""
+        abilitydraw = ""
         count = 0
 
         'Dual ability check
         If ability = "DW" Then
             ability = rand.Next(0, 2)
 
-        ElseIf pokestr = "Shaymin Land Form" Or pokestr = "Shaymin Sky Form" Or pokestr = "Giratina Altered Form" Or pokestr = "Giratina Origin Form" Or pokestr = "Tornadus Incarnate" Or pokestr = "Thundurus Incarnate" Or pokestr = "Landorus Incarnate" Or pokestr = "Thundurus Therian" Or pokestr = "Tornadus Therian" Or pokestr = "Landorus Therian" Then
+        ElseIf formname = "Shaymin Land Form" Or formname = "Shaymin Sky Form" Or formname = "Giratina Altered Form" Or formname = "Giratina Origin Form" Or formname = "Tornadus Incarnate" Or formname = "Thundurus Incarnate" Or formname = "Landorus Incarnate" Or formname = "Thundurus Therian" Or formname = "Tornadus Therian" Or formname = "Landorus Therian" Then
             ability = rand.Next(0, 2)
         End If
 
         ability = ability Mod 2
-        de = ability
-        fetchgen = de
+        targetability = ability
+        targetbit = targetability
 
         If RadioButton1.Checked = True Then
             Me.gender = "Male"
@@ -646,93 +646,93 @@ Public Class PID
             shininess = 0
         End If
 
-        Do While (holder = idxor6)
-            idxor6 = rand.Next(0, 15)
-            idxor6 = idxor6 >> 0 And 1
-            If idxor6 = ability Then
-                ability = idxor6
+        Do While (holder = abilitydraw)
+            abilitydraw = rand.Next(0, 15)
+            abilitydraw = abilitydraw >> 0 And 1
+            If abilitydraw = ability Then
+                ability = abilitydraw
             Else
-                idxor6 = ""
+                abilitydraw = ""
                 holder = ""
             End If
         Loop
 
-        idxor6 = ""
-        idxor1 = False
-        click = False
-        genders = False
+        abilitydraw = ""
+        found = False
+        abilitymatches = False
+        gendermatches = False
 
         ' Stops on a shiny match or once Maximum valid candidates have failed the shiny test.
-        While (idxor1 = False And ProgressBar1.Value <> ProgressBar1.Maximum)
+        While (found = False And ProgressBar1.Value <> ProgressBar1.Maximum)
             Me.Invoke(Sub() Label3.Text = "Searching shiny PID " & (ProgressBar1.Value / ProgressBar1.Maximum) * 100 & "%" & vbTab & " No. of valid PID generated: " & ProgressBar1.Value)
-            pidc = (rand.Next(0, 1) * 2147483648) + (de * 65536) + (rand.Next(0, 32766) * 65536) + rand.Next(0, 65535)
-            pidnum = pidc Xor 65536
-            idc = sid And 1
-            idc1 = id And 1
-            idstr5 = (pidnum And 2147483648) / 2147483648
-            idxor = pidnum And 1
+            candidate = (rand.Next(0, 1) * 2147483648) + (targetability * 65536) + (rand.Next(0, 32766) * 65536) + rand.Next(0, 65535)
+            pidnum = candidate Xor 65536
+            sidbit = sid And 1
+            idbit = id And 1
+            bit31 = (pidnum And 2147483648) / 2147483648
+            bit0 = pidnum And 1
 
-            idxor7 = idc Xor idc1
-            idc6 = idstr5 Xor idxor
+            idsidbit = sidbit Xor idbit
+            pidbits = bit31 Xor bit0
 
-            If (idxor7 Xor idc6) = 1 Then
+            If (idsidbit Xor pidbits) = 1 Then
                 pidnum = pidnum Xor 2147483648
 
             End If
 
-            idstr5 = (pidnum And 2147483648) / 2147483648
-            idxor = pidnum And 1
+            bit31 = (pidnum And 2147483648) / 2147483648
+            bit0 = pidnum And 1
 
-            idxor7 = idc Xor idc1
-            idc6 = idstr5 Xor idxor
+            idsidbit = sidbit Xor idbit
+            pidbits = bit31 Xor bit0
 
-            If (idxor7 Xor idc6) = 0 Then
-                fetchID = ((pidnum >> 16) And 1)
+            If (idsidbit Xor pidbits) = 0 Then
+                pidability = ((pidnum >> 16) And 1)
 
-                If fetchID = fetchgen Then
-                    click = True
+                If pidability = targetbit Then
+                    abilitymatches = True
                 Else
-                    click = False
+                    abilitymatches = False
                 End If
 
                 If gender = "Male" Then
                     If (pidnum Mod 256) > ratio Or ratio = 255 Then
-                        genders = True
+                        gendermatches = True
                     Else
-                        genders = False
+                        gendermatches = False
                     End If
                 ElseIf gender = "Female" Then
                     If (pidnum Mod 256) <= ratio Then
-                        genders = True
+                        gendermatches = True
                     Else
-                        genders = False
+                        gendermatches = False
                     End If
 
                 Else
-                    genders = True
+                    gendermatches = True
                 End If
 
-                If genders = True And click = True Then
-                    idstr9 = (sid Xor id)
+                If gendermatches = True And abilitymatches = True Then
+                    idxorsid = (sid Xor id)
                     ' Low 16 bits Xor high 16 bits. Example: with id and sid both 0, 0x12341230
                     ' gives 0x1234 Xor 0x1230 = 4, which is 8 or less, so it counts as shiny.
-                    idstr7 = (pidnum And 65535) Xor (pidnum >> 16)
-                    idstr8 = idstr9 Xor idstr7
+                    halvesxor = (pidnum And 65535) Xor (pidnum >> 16)
+                    shinyvalue = idxorsid Xor halvesxor
 
-                    If idstr8 <= 8 Then
-                        idxor1 = True
+                    If shinyvalue <= 8 Then
+                        found = True
 
                     Else
                         Me.Invoke(Sub() ProgressBar1.Value += 1)
-                        idxor1 = False
+                        found = False
                     End If
 
                 Else
-                    idxor1 = False
+                    found = False
                 End If
 
             Else
-                idxor1 = False
+                found = False
 
             End If
 
@@ -740,7 +740,7 @@ Public Class PID
 
         ' TextBox1 is left unchanged here, so the completed handler passes its previous text to
         ' Form1.
-        If idxor1 = False And ProgressBar1.Maximum = ProgressBar1.Value Then
+        If found = False And ProgressBar1.Maximum = ProgressBar1.Value Then
             Me.Invoke(Sub() Label3.Text = "No shiny PID found")
         Else
             Me.Invoke(Sub()
