@@ -25,8 +25,8 @@ Module Savepkm
         Dim savedata As String
         Dim savedatade As String = ""
 
-        'Unused pokerus
-        Dim pokerus2 As Byte = 0
+        'Zero byte for the unused fields
+        Dim zerobyte As Byte = 0
         Dim defev As Byte
         Dim servers As String
         Dim formname As String
@@ -49,8 +49,8 @@ Module Savepkm
         savedat.Write(pid)
 
         'Unused bytes
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
 
         'Pokemon ID
         speciesid = idpkm()
@@ -78,8 +78,8 @@ Module Savepkm
         Dim ability1 As Byte
         ability1 = CType(idab(), Byte)
 
-        'Unused savedata
-        Dim pokerus3 As Byte = 0
+        'Markings, saved as none
+        Dim markings As Byte = 0
 
         'Language
         Dim language1 As Byte
@@ -237,70 +237,70 @@ Module Savepkm
         female = female * &H2
         genderless = genderless * &H4
 
-        'amount of bytes added
-        Dim bytestobeadded As Integer
+        'form index times 8
+        Dim formbits As Integer
         formname = Form1.ComboBox14.SelectedItem
         Select Case formname
             ' Each step of 8 is the next form index, so Unown "?" at &HD8 is index 27. Unlisted
             ' entries use index 0.
             Case "None", "Unown A", "Kyurem Normal", "Shaymin Land", "Giratina Altered", "Shellos/Gastrodon West", "Deoxys Normal", "Burmy/Wormadam Plant", "Rotom Normal"
-                bytestobeadded = &H0
+                formbits = &H0
             Case "Unown B", "White Kyurem", "Shaymin Sky", "Giratina Origin", "Shellos/Gastrodon East", "Deoxys Attack", "Burmy/Wormadam Sandy", "Rotom Heat"
-                bytestobeadded = &H8
+                formbits = &H8
             Case "Unown C", "Black Kyurem", "Deoxys Defense", "Burmy/Wormadam Thrash", "Rotom Wash"
-                bytestobeadded = &H10
+                formbits = &H10
             Case "Unown D", "Deoxys Speed", "Rotom Frost"
-                bytestobeadded = &H18
+                formbits = &H18
             Case "Unown E", "Rotom Fan"
-                bytestobeadded = &H20
+                formbits = &H20
             Case "Unown F", "Rotom Mow"
-                bytestobeadded = &H28
+                formbits = &H28
             Case "Unown G"
-                bytestobeadded = &H30
+                formbits = &H30
             Case "Unown H"
-                bytestobeadded = &H38
+                formbits = &H38
             Case "Unown I"
-                bytestobeadded = &H40
+                formbits = &H40
             Case "Unown J"
-                bytestobeadded = &H48
+                formbits = &H48
             Case "Unown K"
-                bytestobeadded = &H50
+                formbits = &H50
             Case "Unown L"
-                bytestobeadded = &H58
+                formbits = &H58
             Case "Unown M"
-                bytestobeadded = &H60
+                formbits = &H60
             Case "Unown N"
-                bytestobeadded = &H68
+                formbits = &H68
             Case "Unown O"
-                bytestobeadded = &H70
+                formbits = &H70
             Case "Unown P"
-                bytestobeadded = &H78
+                formbits = &H78
             Case "Unown Q"
-                bytestobeadded = &H80
+                formbits = &H80
             Case "Unown R"
-                bytestobeadded = &H88
+                formbits = &H88
             Case "Unown S"
-                bytestobeadded = &H90
+                formbits = &H90
             Case "Unown T"
-                bytestobeadded = &H98
+                formbits = &H98
             Case "Unown U"
-                bytestobeadded = &HA0
+                formbits = &HA0
             Case "Unown V"
-                bytestobeadded = &HA8
+                formbits = &HA8
             Case "Unown W"
-                bytestobeadded = &HB0
+                formbits = &HB0
             Case "Unown X"
-                bytestobeadded = &HB8
+                formbits = &HB8
             Case "Unown Y"
-                bytestobeadded = &HC0
+                formbits = &HC0
             Case "Unown Z"
-                bytestobeadded = &HC8
+                formbits = &HC8
             Case "Unown !"
-                bytestobeadded = &HD0
+                formbits = &HD0
             Case "Unown ?"
-                bytestobeadded = &HD8
+                formbits = &HD8
             Case Else
-                bytestobeadded = 0
+                formbits = 0
         End Select
 
         'form and flags byte
@@ -308,7 +308,7 @@ Module Savepkm
         ' Bit 0 is CheckBox3, bit 1 is RadioButton2, bit 2 is RadioButton3, and bits 3-7 hold the
         ' form index times 8. Rotom Wash (&H10) with only CheckBox3 set gives &H11. The largest
         ' value, &HD8 + 7, still fits a byte.
-        flagsbyte = CType(genderless + female + fateful + bytestobeadded, Byte)
+        flagsbyte = CType(genderless + female + fateful + formbits, Byte)
 
         Dim nature As Byte
         Dim nature1 As String = Form1.ComboBox10.Text
@@ -628,7 +628,7 @@ Module Savepkm
         savedata2.Write(exp)
         savedata2.Write(friendship)
         savedata2.Write(ability1)
-        savedata2.Write(pokerus3)
+        savedata2.Write(markings)
         savedata2.Write(language1)
         savedata2.Write(hpev)
         savedata2.Write(atkev)
@@ -636,12 +636,12 @@ Module Savepkm
         savedata2.Write(spdev)
         savedata2.Write(spatkev)
         savedata2.Write(spdefev)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
 
         savedata2.Write(ribbons1)
         savedata2.Write(ribbons2)
@@ -660,18 +660,18 @@ Module Savepkm
         savedata2.Write(ppups4)
 
         savedata2.Write(ivword)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
         savedata2.Write(flagsbyte)
         savedata2.Write(nature)
         savedata2.Write(dwability)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
 
         ' The fixed fields of the block take 90 bytes, so the nickname and trainer name together
         ' must encode to 19 code units (38 bytes), for example 11 + 8, to make up the 128 bytes
@@ -703,18 +703,18 @@ Module Savepkm
             End If
         End While
 
-        savedata2.Write(pokerus2)
+        savedata2.Write(zerobyte)
         savedata2.Write(version)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
         ' The zero byte before version and the eight after it belong to the 90 fixed bytes counted
         ' for the block.
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
 
         savedatade = Form1.TextBox17.Text
         savedata = ""
@@ -753,8 +753,8 @@ Module Savepkm
         savedata2.Write(ballcaughtin)
         savedata2.Write(metlevelbyte)
         savedata2.Write(encountertype)
-        savedata2.Write(pokerus2)
-        savedata2.Write(pokerus2)
+        savedata2.Write(zerobyte)
+        savedata2.Write(zerobyte)
 
         ' Closing the stream flushes the block to disk before the file is reopened for the
         ' checksum.
@@ -798,7 +798,7 @@ Module Savepkm
         savedat.Write(exp)
         savedat.Write(friendship)
         savedat.Write(ability1)
-        savedat.Write(pokerus3)
+        savedat.Write(markings)
         savedat.Write(language1)
         savedat.Write(hpev)
         savedat.Write(atkev)
@@ -806,12 +806,12 @@ Module Savepkm
         savedat.Write(spdev)
         savedat.Write(spatkev)
         savedat.Write(spdefev)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
 
         savedat.Write(ribbons1)
         savedat.Write(ribbons2)
@@ -830,18 +830,18 @@ Module Savepkm
         savedat.Write(ppups4)
 
         savedat.Write(ivword)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
         savedat.Write(flagsbyte)
         savedat.Write(nature)
         savedat.Write(dwability)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
 
         savedatade = ""
         savedata = ""
@@ -867,16 +867,16 @@ Module Savepkm
             End If
         End While
 
-        savedat.Write(pokerus2)
+        savedat.Write(zerobyte)
         savedat.Write(version)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
 
         temp = 0
         savedatade2 = ""
@@ -919,8 +919,8 @@ Module Savepkm
         savedat.Write(ballcaughtin)
         savedat.Write(metlevelbyte)
         savedat.Write(encountertype)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
 
         'checking filter
         If Form1.SaveFileDialog1.FilterIndex = 2 Then
@@ -984,15 +984,15 @@ Module Savepkm
         condition = conditionbadlypoisoned + conditionparalyzed + conditionfrozen + conditionburned + conditionpoisoned + conditionasleep
         savedat.Write(condition)
 
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
-        savedat.Write(pokerus2)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
+        savedat.Write(zerobyte)
 
         'level
         Dim level As Byte
         level = CType(Form1.TextBox4.Text, Byte)
         savedat.Write(level)
-        savedat.Write(pokerus2)
+        savedat.Write(zerobyte)
         temp = 0
 
         'main stats
@@ -1022,7 +1022,7 @@ Module Savepkm
         ' The battle part is 4 status bytes + 2 level bytes + 14 stat bytes + these 64 zero bytes
         ' = 84.
         While temp < 64
-            savedat.Write(pokerus2)
+            savedat.Write(zerobyte)
             temp += 1
         End While
         Finally
